@@ -1,0 +1,447 @@
+Partial Public Class calcform
+    Inherits System.Windows.Forms.Form
+
+    Private AppNameChanged As Boolean
+    Private _inletHeatTransfer As Single
+
+
+    Private Sub ValidateInputs(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        MessageBox.Show(StringTable.qa(-1645756660), StringTable.qa(-1645756593), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ' The sender's property, read by name at run time, decides which tab is shown and which
+        ' field gets focus. The warning appears first in every case.
+        Select Case CallByName(sender, StringTable.qa(-1645763293), CallType.Get)
+            Case StringTable.qa(-1645771415), StringTable.qa(-1645769781)
+                ShowTab(StringTable.qa(-1645769332))
+                KeyTextBox39.Focus()
+            Case StringTable.qa(-1645771444)
+                ShowTab(StringTable.qa(-1645770432))
+                Edit_JobNum.Focus()
+            Case StringTable.qa(-1645769812)
+                ShowTab(StringTable.qa(-1645769332))
+                KeyTextBox39.Focus()
+            Case StringTable.qa(-1645770147), StringTable.qa(-1645770216)
+                ShowTab(StringTable.qa(-1645769332))
+                ReportFieldC.Focus()
+            Case StringTable.qa(-1645771307)
+                ShowTab(StringTable.qa(-1645769332))
+                KeyTextBox39.Focus()
+        End Select
+
+    End Sub
+
+    Private Sub SendReportByEmail(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        'sends the calc results by email as text in the body
+        'must be validated for  incompleteness before this can be completed.
+
+
+        If AreInputsValid() Then
+
+            ' Or evaluates both sides. Either a missing attachment path or a changed application
+            ' name forces a save before sending.
+            If _attachmentPath Is Nothing Or AppNameChanged Then
+                MessageBox.Show(StringTable.qa(-1645756558), StringTable.qa(-1645756541), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+                ' save automatically
+                My.Forms.MainForm.SaveCalc(True)
+
+            End If
+
+            ' Same test as above, checked again after the save. If the save did not set the
+            ' attachment path or clear the rename flag, nothing is sent and no further message
+            ' appears.
+            If Not (_attachmentPath Is Nothing Or AppNameChanged) Then
+
+                ' Body for the direct send. The saved calculation travels as the attachment.
+                Dim strb As New System.Text.StringBuilder
+
+                With strb
+                    .Append(StringTable.qa(-1645756493)).AppendLine()
+                    .AppendLine()
+                    .Append(StringTable.qa(-1645756506) & My.Forms.MainForm.My_DLLCustomerName).AppendLine()
+                    .AppendLine()
+                    .Append(StringTable.qa(-1645756430) & Format(Now, StringTable.qa(-1645756433))).AppendLine()
+                    .Append(StringTable.qa(-1645757424) & TextBoxL.Text).AppendLine()
+                    .Append(StringTable.qa(-1645757434) & TextBoxK.Text).AppendLine()
+                    .Append(StringTable.qa(-1645757397) & TextBoxM.Text).AppendLine()
+                    .AppendLine()
+                    .Append(StringTable.qa(-1645757348)).AppendLine()
+                    .AppendLine()
+                    .Append(StringTable.qa(-1645757313))
+                    .AppendLine()
+
+
+                End With
+
+
+                Dim res As Boolean
+                ' Fixed recipient, with the customer address from TextBoxL as the copy recipient.
+                res = SendMailWithAttachment(StringTable.qa(-1645757329), TextBoxL.Text, StringTable.qa(-1645757300) & My.Forms.MainForm.My_DLLCustomerName, strb.ToString)
+                ' Fallback when direct sending fails. This path gets no attachment path, so the
+                ' notes text goes into the body instead.
+                If res = False Then
+
+                    ' The body is rebuilt for the fallback and gets the notes text appended after
+                    ' the separator line.
+                    strb = New System.Text.StringBuilder
+
+                    With strb
+                        .Append(StringTable.qa(-1645756493)).AppendLine()
+                        .AppendLine()
+                        .Append(StringTable.qa(-1645756506) & My.Forms.MainForm.My_DLLCustomerName).AppendLine()
+                        .AppendLine()
+                        .Append(StringTable.qa(-1645756430) & Format(Now, StringTable.qa(-1645756433))).AppendLine()
+                        .Append(StringTable.qa(-1645757424) & TextBoxL.Text).AppendLine()
+                        .Append(StringTable.qa(-1645757434) & TextBoxK.Text).AppendLine()
+                        .Append(StringTable.qa(-1645757397) & TextBoxM.Text).AppendLine()
+                        .AppendLine()
+                        .Append(StringTable.qa(-1645757259)).AppendLine()
+                        .Append("_"c, 30).Append(StringTable.qa(-1645757278)).Append("_"c, 30).AppendLine()
+                        .AppendLine()
+
+
+                        ' The notes reach the body through the clipboard, so whatever the user had
+                        ' on the clipboard is replaced.
+                        RichTextBoxA.SelectAll()
+                        RichTextBoxA.Copy()
+                        .Append(Clipboard.GetText())
+
+                    End With
+
+                    res = Utilities.OpenLink(StringTable.qa(-1645757329), StringTable.qa(-1645757300) & My.Forms.MainForm.My_DLLCustomerName, strb.ToString)
+                    If res = False Then
+                        MessageBox.Show(StringTable.qa(-1645757225), StringTable.qa(-1645757184), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    End If
+
+
+
+                Else
+                    ' Reached only when direct sending succeeded.
+                    MessageBox.Show(StringTable.qa(-1645757133), StringTable.qa(-1645757061), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+
+
+            End If
+
+
+
+        End If
+
+    End Sub
+
+
+    Public Function SendMailWithAttachment(ByVal ToAddress As String, ByVal CCAddress As String, ByVal EmailSubject As String, ByVal EmailBody As String) As Boolean
+
+        Me.Cursor = Cursors.WaitCursor
+
+        Dim Success As Boolean
+        Dim smtp As New System.Net.Mail.SmtpClient
+        Dim mail As New System.Net.Mail.MailMessage
+
+        mail.From = New System.Net.Mail.MailAddress(StringTable.qa(-1645757074), StringTable.qa(-1645757055))
+        mail.CC.Add(CCAddress)
+
+
+        mail.To.Add(ToAddress)
+        mail.Subject = EmailSubject
+
+        mail.Body = EmailBody
+
+
+        mail.Attachments.Add(New System.Net.Mail.Attachment(_attachmentPath))
+
+        smtp.Host = StringTable.qa(-1645757015)
+        smtp.UseDefaultCredentials = False
+        ' Port 587 with EnableSsl makes SmtpClient upgrade the plain connection with STARTTLS.
+        ' SmtpClient does not support implicit TLS on a separate port.
+        smtp.Port = 587
+        smtp.EnableSsl = True
+        ' UseDefaultCredentials is set to False first so that it cannot replace these explicit
+        ' credentials afterwards.
+        smtp.Credentials = New System.Net.NetworkCredential(StringTable.qa(-1645756962), StringTable.qa(-1645756988))
+        ' Only Send is guarded. An empty or malformed address, or a missing attachment file,
+        ' throws while the message is built and reaches the caller instead of returning False. The
+        ' wait cursor then stays set.
+        Try
+            smtp.Send(mail)
+            Success = True
+        Catch ex As Exception
+            Success = False
+        End Try
+
+        smtp = Nothing
+        mail = Nothing
+
+        Me.Cursor = Cursors.Default
+        Return Success
+
+    End Function
+
+    Private Function AreInputsValid() As Boolean
+        Dim cancel As Boolean = False
+
+        ' Or does not short-circuit, so every condition is checked. The address box must contain
+        ' both required substrings and be at least 4 characters long.
+        If Not TextBoxL.Text.Contains(StringTable.qa(-1645756939)) Or Not TextBoxL.Text.Contains(StringTable.qa(-1645762911)) _
+        Or TextBoxL.Text.Length < 4 Then
+            cancel = True
+            MessageBox.Show(StringTable.qa(-1645756947), StringTable.qa(-1645755843), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+        End If
+
+
+        ' Both checks always run, so the user may see two warnings before the send is refused.
+        If TextBoxK.Text.Length < 2 Then
+            cancel = True
+            MessageBox.Show(StringTable.qa(-1645755871), StringTable.qa(-1645755843), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+
+
+        ' True only when no check failed.
+        Return Not cancel
+
+    End Function
+
+    Sub PrintReport()
+
+        'produces a proper print head
+        Dim pageSetUp As New PageSetupDialog
+        pageSetUp.Document = PrintDocument1
+        ' Margins are in hundredths of an inch, so 100 equals one inch.
+        Dim Gutter As Int32 = 100
+        pageSetUp.PageSettings.Margins.Left = Gutter 'set left margin to one inch
+        pageSetUp.PageSettings.Margins.Right = Gutter 'set right margin to one inch
+        pageSetUp.PageSettings.Margins.Top = Gutter 'set top margin to one inch
+        pageSetUp.PageSettings.Margins.Bottom = Gutter 'set bottom margin to one inch
+        PrintDocument1.DocumentName = StringTable.qa(-1645755792) & Me.Text
+
+
+        If pageSetUp.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' Copied back because OnPrintPage reads its margins and paper size from
+            ' DefaultPageSettings.
+            PrintDocument1.DefaultPageSettings = pageSetUp.PageSettings
+            PrintDocument1.PrinterSettings = pageSetUp.PrinterSettings
+            'Print the document because We clicked OK From print dialog
+            If pageSetUp.PrinterSettings.IsValid Then
+
+                PrintDocument1.Print()
+
+            End If
+        End If
+
+        pageSetUp = Nothing
+    End Sub
+
+
+    Sub ExportReport()
+
+        Dim strExportFile As String
+        Dim SaveasExport As New SaveFileDialog
+
+        SaveasExport.DefaultExt = StringTable.qa(-1645755805)
+        SaveasExport.Filter = StringTable.qa(-1645755760)
+        SaveasExport.Title = StringTable.qa(-1645755694)
+        SaveasExport.FileName = Me.Text & StringTable.qa(-1645755649)
+
+        If SaveasExport.ShowDialog = Windows.Forms.DialogResult.OK Then
+            strExportFile = SaveasExport.FileName
+            Dim ExportFile As New System.IO.FileStream(strExportFile, System.IO.FileMode.Create)
+            Dim sw As New System.IO.StreamWriter(ExportFile)
+
+            ' write the RTF export..
+            If UCase(strExportFile).Contains(StringTable.qa(-1645755666)) Then
+                sw.Write(RichTextBoxA.Rtf)
+            ElseIf UCase(strExportFile).Contains(StringTable.qa(-1645755623)) Then
+                sw.Write(Utilities.ConvertRichTextToMarkup(RichTextBoxA))
+            End If
+            ' Closing the writer also closes the underlying FileStream.
+            sw.Close()
+            sw = Nothing
+
+        End If
+        SaveasExport = Nothing
+
+    End Sub
+
+    Private Sub OnPrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+
+        Dim printFont As New Drawing.Font(StringTable.qa(-1645764830), 10, Drawing.GraphicsUnit.Point)
+        Dim printFontBold As New Drawing.Font(StringTable.qa(-1645764830), 10, Drawing.FontStyle.Bold, Drawing.GraphicsUnit.Point)
+
+        Dim rptHeading, rptTextUnits As String
+
+        rptTextUnits = String.Empty
+
+        ' Len of an unset AppNameOutput is 0, so the application name line is left out rather than
+        ' printed empty.
+        rptHeading = _
+         StringTable.qa(-1645755627) & My.Forms.MainForm.My_DLLCustomerName & StringTable.qa(-1645755590) & Me.Text & _
+                        StringTable.qa(-1645755601) & FormatDateTime(Now, DateFormat.GeneralDate) & StringTable.qa(-1645755561) & _
+                        My.Application.Info.Version.ToString & StringTable.qa(-1645761735) & _
+                        IIf(Len(AppNameOutput) > 0, StringTable.qa(-1645755535) & AppNameOutput & StringTable.qa(-1645761735), String.Empty) & _
+                        StringTable.qa(-1645755504) & StringTable.qa(-1645755464) & CaseDescription & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645755472) & StringTable.qa(-1645755464) & JobRunNumber & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645755482) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & ItemNumber & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645755447) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & RemarksSpec & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645755400) & StringTable.qa(-1645755464) & MaterialRequired & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645761735) & StringTable.qa(-1645755423) & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645769190) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & BundleType & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645756399) & quickExtTubeLength.Text & StringTable.qa(-1645756409) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & _
+                        (CSng(quickExtTubeDia.Text) - 2 * CSng(quickExtWallThickness.Text)) & StringTable.qa(-1645759219) & quickExtTubeDia.Text & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645756376) & quickExtNumTubeInBundle.Text & StringTable.qa(-1645756324) & _
+                        StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & quickIntMaterial.Text & StringTable.qa(-1645761735)
+
+
+        rptHeading = rptHeading & _
+        StringTable.qa(-1645756331) & NumTubePassesBundle & StringTable.qa(-1645756299) & TotalTubesBundle & _
+        StringTable.qa(-1645756275) & FluidName & StringTable.qa(-1645756208) & EventLabel52.Text & StringTable.qa(-1645756161) & ReportFieldA.Text & _
+        StringTable.qa(-1645756183) & EventLabel34.Text & StringTable.qa(-1645756161) & KeyTextBox39.Text & StringTable.qa(-1645756159) & PressureUnit.Text & _
+        StringTable.qa(-1645756161) & ReportFieldB.Text & StringTable.qa(-1645756072) & EventLabel33.Text & StringTable.qa(-1645756089) & ReportFieldC.Text & _
+        StringTable.qa(-1645756046) & PressureUnit.Text & StringTable.qa(-1645756161) & _combinedPressureDrop & StringTable.qa(-1645756023) & EventLabel36.Text & _
+        StringTable.qa(-1645756161) & KeyTextBox41.Text & StringTable.qa(-1645755986) & ReportFieldD.Text & StringTable.qa(-1645756161) & KeyTextBox40.Text & _
+        StringTable.qa(-1645755964) & HtcUnit.Text & StringTable.qa(-1645756324) & ReportFieldE.Text & StringTable.qa(-1645754853) & ChoiceCombo15.Text & _
+        StringTable.qa(-1645754823) & EventLabel9.Text & StringTable.qa(-1645754842) & KeyTextBox14.Text & StringTable.qa(-1645754798) & ChangeTextBox13.Text & _
+        StringTable.qa(-1645754755)
+
+        rptTextUnits = StringTable.qa(-1645754776) & ResultFieldA.Text & StringTable.qa(-1645759249) & LabelI.Text & StringTable.qa(-1645757445) & TextBoxA.Text & StringTable.qa(-1645772729) & LabelE.Text & _
+                        StringTable.qa(-1645754696) & ResultFieldB.Text & StringTable.qa(-1645759249) & LabelH.Text & StringTable.qa(-1645757445) & ResultFieldC.Text & StringTable.qa(-1645772729) & LabelD.Text & _
+                        StringTable.qa(-1645754662) & TextBoxG.Text & StringTable.qa(-1645759249) & LabelG.Text & StringTable.qa(-1645757445) & TextBoxC.Text & StringTable.qa(-1645772729) & LabelC.Text & _
+                        StringTable.qa(-1645754627) & TextBoxH.Text & StringTable.qa(-1645759249) & LabelF.Text & StringTable.qa(-1645757445) & TextBoxD.Text & StringTable.qa(-1645772729) & LabelB.Text & _
+                        StringTable.qa(-1645754608) & TextBoxJ.Text & StringTable.qa(-1645759249) & LabelK.Text & StringTable.qa(-1645757445) & TextBoxI.Text & StringTable.qa(-1645772729) & LabelJ.Text & _
+                        StringTable.qa(-1645754569)
+        Dim U1, U2, U10, U11, U14 As Single
+        U1 = (DensityInlet + DensityOutlet) / 2
+        ' Inner diameter scaled by 1/1000. For example, 25 and 2 give 0.021.
+        U2 = (TubeOD - 2 * WallThickness) / 1000
+        ' Viscosities are scaled by 1/1000 and specific heats by 1000 before they are passed to
+        ' the calculation helpers.
+        U10 = FluidViscosityInlet / 1000
+        U11 = FluidViscosityOutlet / 1000
+        U14 = FluidViscoWallInlet / 1000
+        Dim UH15 As Single = FluidViscoWallOutlet / 1000
+        Dim UH10, UH11, UH14 As Single
+        UH10 = SpecificHeatInlet * 1000
+        UH11 = SpecificHeatOutlet * 1000
+        UH14 = (UH10 + UH11) / 2
+        Dim UH12, UH13 As Single
+
+        UH12 = ConductivityInlet
+        UH13 = ConductivityOutlet
+        Dim UH16 As Single = (ConductivityInlet + ConductivityOutlet) / 2
+        ' The mean temperature feeds the third, mean-condition column. UH18 and UH19 are the bulk
+        ' and wall viscosities derived for that temperature.
+        Dim UH17 As Single = (InletTempTubeside + OutletTempTubeside) / 2
+        Dim UH18 As Single = Utilities.CalculateLogRatio(U10, U11, InletTempTubeside, OutletTempTubeside, UH17)
+        Dim UH19 As Single = Utilities.CalculateLogRatio(U14, UH15, InletTempTubeside, OutletTempTubeside, UH17)
+        Dim CUU1, CUU2, CUU3, CUH10, CUH11, CUH14 As Single
+
+        ' Each value is computed twice: once to round it and once to choose the number of
+        ' decimals. Math.Round accepts only 0 to 15 digits and throws otherwise. CDbl widens the
+        ' result, but the assignment narrows it back to Single.
+        CUU1 = CDbl(Math.Round(Utilities.CalculateFlowVelocity(U10, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateFlowVelocity(U10, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle))))
+        CUU2 = CDbl(Math.Round(Utilities.CalculateFlowVelocity(U11, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateFlowVelocity(U11, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle))))
+        CUU3 = CDbl(Math.Round(Utilities.CalculateFlowVelocity(UH18, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateFlowVelocity(UH18, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle))))
+        CUH10 = CDbl(Math.Round(Utilities.CalculateRatio(U10, UH10, UH12), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(U10, UH10, UH12))))
+        CUH11 = CDbl(Math.Round(Utilities.CalculateRatio(U11, UH11, UH13), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(U11, UH11, UH13))))
+        CUH14 = CDbl(Math.Round(Utilities.CalculateRatio(UH18, UH14, UH16), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(UH18, UH14, UH16))))
+
+        Dim CC1, CC2, CC3 As Single
+
+        ' The first argument of each column is the same field printed for that column in the
+        ' pressure row below. Column one uses inlet properties, column two outlet properties and
+        ' column three mean values.
+        CC1 = Utilities.CalculateHeatTransferCoefficient(_fouling, U2, DensityInlet, TubeLength, NumTubePassesBundle, CUU1, U10, U14)
+        CC1 = CDbl(Math.Round(CC1, Utilities.GetDecimalPlaceCode(CC1)))
+        CC2 = Utilities.CalculateHeatTransferCoefficient(_outletPressure, U2, DensityOutlet, TubeLength, NumTubePassesBundle, CUU2, U11, UH15)
+        CC2 = CDbl(Math.Round(CC2, Utilities.GetDecimalPlaceCode(CC2)))
+        CC3 = Utilities.CalculateHeatTransferCoefficient(_totalPressureDrop, U2, U1, TubeLength, NumTubePassesBundle, CUU3, UH18, UH19)
+        CC3 = CDbl(Math.Round(CC3, Utilities.GetDecimalPlaceCode(CC3)))
+
+        Dim CH1, CH2, CH3 As Single
+
+        ' The HTC columns follow the same inlet, outlet and mean pattern, and the heating or
+        ' cooling case selects the variant.
+        CH1 = Utilities.CalculateFactorByType(_inletHeatTransfer, U2, ConductivityInlet, CUH10, U10, U14, HeatingOrCoolingCase)
+        CH1 = CDbl(Math.Round(CH1, Utilities.GetDecimalPlaceCode(CH1)))
+        CH2 = Utilities.CalculateFactorByType(_conductDelta, U2, ConductivityOutlet, CUH11, U11, UH15, HeatingOrCoolingCase)
+        CH2 = CDbl(Math.Round(CH2, Utilities.GetDecimalPlaceCode(CH2)))
+        CH3 = Utilities.CalculateFactorByType(TubesideHTC, U2, UH16, CUH14, UH18, UH19, HeatingOrCoolingCase)
+        CH3 = CDbl(Math.Round(CH3, Utilities.GetDecimalPlaceCode(CH3)))
+
+        rptTextUnits = rptTextUnits & _
+        StringTable.qa(-1645754589)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754556) & CUU1 & StringTable.qa(-1645759219) & CUU2
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & CUU3 & StringTable.qa(-1645761735)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754467) & CUH10 & StringTable.qa(-1645759219) & CUH11
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & CUH14 & StringTable.qa(-1645761735)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754442) & _passCount & StringTable.qa(-1645759219) & _reynoldsValue & StringTable.qa(-1645759219) & _columnCount & StringTable.qa(-1645761735)
+        ' Stored pressures are converted from the symbol looked up for the stored value into the
+        ' unit selected in PressureUnit. The HTC rows below do the same with HtcUnit.
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754429) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _fouling, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _outletPressure, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & PressureUnit.Text & StringTable.qa(-1645755370)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755392) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, _inletHeatTransfer, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & HtcUnit.Text & StringTable.qa(-1645755370)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755298) & CC1 & StringTable.qa(-1645759219) & CC2 & StringTable.qa(-1645759219) & CC3 & StringTable.qa(-1645761735)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755288) & CH1 & StringTable.qa(-1645759219) & CH2 & StringTable.qa(-1645759219) & CH3 & StringTable.qa(-1645754755)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755262)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755107)
+
+        'part two report
+        Dim rptScriptHTC, rptText As String
+        rptScriptHTC = GetStatusText(_errorCode) & StringTable.qa(-1645754755)
+        ' Separators are stripped from the part number before it is printed with the status text.
+        rptScriptHTC = rptScriptHTC & StringTable.qa(-1645755102) & Utilities.RemoveSeparators(HitranPartNum) & StringTable.qa(-1645755063)
+
+        ' Only authorisation level 1 gets the detailed property and result section. All other
+        ' levels get the heading and the status text only.
+        If My.Forms.MainForm.My_DLLAuthorisationLevel = 1 Then
+            rptText = rptHeading & rptTextUnits & rptScriptHTC
+        Else
+            rptText = rptHeading & rptScriptHTC
+        End If
+
+        Dim e1 As Drawing.Graphics
+        e1 = e.Graphics
+        e1.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+
+        With PrintDocument1
+
+            Dim pageMargins As Printing.Margins = .DefaultPageSettings.Margins
+            Dim leftMargin As Integer = pageMargins.Left
+            Dim rightMargin As Integer = pageMargins.Right
+            Dim topMargin As Integer = pageMargins.Top
+            Dim bottomMargin As Integer = pageMargins.Bottom
+
+            Dim pageSize As Printing.PaperSize = .DefaultPageSettings.PaperSize
+            ' Paper size and margins are both in hundredths of an inch, which is the default page
+            ' unit of a printer Graphics. The frame therefore lines up with the margins.
+            Dim contentWidth As Integer = pageSize.Width - leftMargin - rightMargin
+            Dim contentHeight As Integer = pageSize.Height - topMargin - bottomMargin
+            Dim contentRect As New Rectangle(leftMargin, topMargin, contentWidth, contentHeight)
+
+            With e1
+                .DrawRectangle(Pens.Black, contentRect)
+                ' Logos are placed 10 units inside the top-left corner of the frame.
+                .DrawImage(Resources2.GetBitmapOne(), New Point(leftMargin + 10, topMargin + 10))
+                .DrawImage(Resources2.GetBitmapThree(), New Point(contentWidth - 100, topMargin + 10))
+                .DrawString(StringTable.qa(-1645754999), printFontBold, Brushes.DarkBlue, New Point(275, topMargin + 25))
+                .DrawLine(Pens.Black, leftMargin, topMargin + 70, contentWidth + leftMargin, topMargin + 70)
+
+                ' The whole report is drawn as one string on a single page. HasMorePages is never
+                ' set, so text below the page edge is cut off.
+                .DrawString(rptText, printFont, Brushes.Black, CSng(leftMargin), CSng(topMargin + 80))
+            End With
+
+
+        End With
+        PrintDocument1.Dispose()
+
+    End Sub
+
+
+End Class

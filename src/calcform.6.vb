@@ -1,0 +1,268 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Math
+Imports System.Drawing.Printing
+Imports System.Runtime.InteropServices
+
+Partial Public Class calcform
+    Inherits System.Windows.Forms.Form
+
+    'holds whether data in form was changed by user or not
+
+
+    ''' <summary>
+    ''' Routing is by the sender's Name, not by the control that raised the event, so each Case
+    ''' reads the control listed under it. With Option Strict Off, e.Name is resolved at run time,
+    ''' and a sender without a Name property throws here. A control name matching no Case still
+    ''' reaches validation and sets the dirty flag.
+    ''' </summary>
+    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs)
+        Dim tso As Object
+        tso = e.Name
+
+        'save the change in what ever variable the control is linked to
+        Select Case tso
+            Case "TextBox_HitNum_CaseDes"
+                CaseDescription = Me.TextBoxN.Text
+            Case "TextBox_Job_Run_Num"
+                JobRunNumber = Me.TextBoxO.Text
+            Case "TextBox_Item_Num"
+                ItemNumber = Me.TextBoxP.Text
+            Case "TextBox_HitNum_RemarksSpec"
+                RemarksSpec = Me.GetInputBox.Text
+            Case "TextBox_BundleType"
+                BundleType = Me.TextBox_BundleType.Text
+                'numeric variable case checking update
+            Case "NumberComboBox_TubePassBundle"
+                ' IsNumeric accepts forms like "2.5" or "1e3". CInt then rounds half to even, so
+                ' "2.5" gives 2 and "1e3" gives 1000. Text beyond the Integer range passes
+                ' IsNumeric but makes CInt throw.
+                If IsNumeric(Me.NumberComboBox_TubePassBundle.Text) Then
+                    NumTubePassesBundle = CInt(Me.NumberComboBox_TubePassBundle.Text)
+                Else
+                    ' Empty or non-numeric text stores 0 rather than keeping the previous count.
+                    NumTubePassesBundle = 0
+                End If
+                ' This copies the raw combo text, not the parsed value. An entry such as "abc"
+                ' appears as typed in the nozzle-detail box while NumTubePassesBundle holds 0.
+                Me.TextBox_Hit_NzlDet_TubePasesBunele.Text = Me.NumberComboBox_TubePassBundle.Text
+            Case "ComboBox_Normal_Total_Tubes_Bundle"
+                ' This follows the same rule as the tube passes: CInt for numeric text, 0
+                ' otherwise.
+                If IsNumeric(Me.ComboBox_Normal_Total_Tubes_Bundle.Text) Then
+                    TotalTubesBundle = CInt(Me.ComboBox_Normal_Total_Tubes_Bundle.Text)
+                Else
+                    TotalTubesBundle = 0
+                End If
+                'update of text values 
+            Case "TextBox_HitNum_FluidName"
+                FluidName = Me.ChangeTextBox55.Text
+            Case "TextBox_MaterialRequired"
+                MaterialRequired = Me.ComboBoxA.Text
+            Case "TextBox_Shellside_FlowDirection"
+                ShellsideFlowDirection = Me.TextBox_Shellside_FlowDirection.Text
+            Case "TextBox_Fouling_Tendency"
+                FoulingTendency = Me.ChoiceCombo15.Text
+            Case "TextBox_FoulingType"
+                FoulingType = Me.ChangeTextBox13.Text
+        End Select
+
+        'cause a save and revaldiation
+        PerformValidation()
+        _isDirty = True
+    End Sub
+
+    ''' <summary>
+    ''' Checked hides the inlet/outlet tubeside label and checkbox and gives the wall-temperature
+    ''' button the plain Control colour. Unchecked shows them and uses ButtonHighlight.
+    ''' </summary>
+    Private Sub OnAdvancedToggled(ByVal e As Object, ByVal [as] As EventArgs)
+        'user selects to go to HiTRAN with wall tube program to get the tubw wall 
+        '  temperature or not to go to the tube wall program
+        If MethodRadioButton_Go_TW_Prog.Checked Then
+            Me.ButtonInstr_Wall_Temp.BackColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Control)
+            Me.Label_Inlet_Outlet_Tubeside.Visible = False
+            Me.CheckBox_InOut_TubesideHTC.Visible = False
+        Else
+            Me.ButtonInstr_Wall_Temp.BackColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ButtonHighlight)
+            Me.Label_Inlet_Outlet_Tubeside.Visible = True
+            Me.CheckBox_InOut_TubesideHTC.Visible = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' This copies the public case fields into the form. Each physical value is passed through
+    ''' ConvertUnitValueToName with its own numeric argument and UnitKind: pressures share 15,
+    ''' temperatures 10, the heat transfer coefficients 30, the short lengths 1, and the densities
+    ''' 18. Any exception stops the remaining fields, leaves the ones already filled, and is
+    ''' reported in a message box.
+    ''' </summary>
+    Public Sub RetrieveAllFieldsandUnits()
+        Try
+            ' update all the fields
+            ' labels and textboxes
+
+            Me.TextBox_HitranPartNum.Text = Utilities.RemoveSeparators(HitranPartNum)
+
+            Me.TextBoxN.Text = CaseDescription
+
+            Me.ChangeTextBox55.Text = FluidName
+
+            Me.TextBoxO.Text = JobRunNumber
+
+            Me.TextBoxP.Text = ItemNumber
+
+            Me.GetInputBox.Text = RemarksSpec
+
+            Me.TextBox_BundleType.Text = BundleType
+
+            Me.ComboBoxA.Text = MaterialRequired
+
+            'unit changes
+            Me.TextBox_Normal_Total_Flowrate.Text = CStr(UnitConversion.ConvertUnitValueToName(5, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
+
+            ' The unit label is replaced only when a unit name was stored. An empty or Nothing
+            ' unit leaves the label the form already shows, while the value above is still
+            ' converted with that empty unit. The same rule applies to every unit label below.
+            If Not String.IsNullOrEmpty(TotalFlowRate_Units) Then Me.EventLabel52.Text = TotalFlowRate_Units
+            '  allow presure drop in tubes
+            Me.KeyTextBox39.Text = CStr(UnitConversion.ConvertUnitValueToName(15, AllowTubesidePresDrop_Units, AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure))
+
+            If Not String.IsNullOrEmpty(AllowTubesidePresDrop_Units) Then Me.EventLabel34.Text = AllowTubesidePresDrop_Units
+            ' allowed presure drop
+            Me.TextBox_HitNum_Nzl_Det_AllowableNozzlePresDrop.Text = CStr(UnitConversion.ConvertUnitValueToName(15, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure))
+
+            If Not String.IsNullOrEmpty(NozzlePresDrop_Units) Then Me.EventLabel33.Text = NozzlePresDrop_Units
+            ' inlet shell temp
+            Me.KeyTextBox32.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletTempShellside_Units, InletTempShellside, UnitConversion.UnitKind.Temperature))
+
+            If Not String.IsNullOrEmpty(InletTempShellside_Units) Then Me.EventLabel28.Text = InletTempShellside_Units
+            ' outlet shellside temp
+            Me.KeyTextBox30.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempShellside_Units, OutletTempShellside, UnitConversion.UnitKind.Temperature))
+
+            If Not String.IsNullOrEmpty(OutletTempShellside_Units) Then Me.EventLabel26.Text = OutletTempShellside_Units
+            'inlet tubeside temp
+            Me.KeyTextBox41.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletTempTubeside_Units, InletTempTubeside, UnitConversion.UnitKind.Temperature))
+
+            If Not String.IsNullOrEmpty(InletTempTubeside_Units) Then Me.EventLabel36.Text = InletTempTubeside_Units
+            'outlet tubeside temp
+            Me.KeyTextBox40.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempTubeside_Units, OutletTempTubeside, UnitConversion.UnitKind.Temperature))
+
+            If Not String.IsNullOrEmpty(OutletTempTubeside_Units) Then Me.ComboBox_Hit_Nzl_Dtl_OutletTempTubesideUnits.Text = OutletTempTubeside_Units
+            ' inlet wall temp
+            Me.KeyTextBox46.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletWallTemp_Units, InletWallTemp, UnitConversion.UnitKind.Temperature))
+
+            If Not String.IsNullOrEmpty(InletWallTemp_Units) Then Me.EventLabel44.Text = InletWallTemp_Units
+            'outlet wall temp
+            Me.TextBox_Hit_Nzl_Dtl_OutletTempWall.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
+
+            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.ComboBox_Hit_Nzl_Dtl_OutletTempTubesideUnits.Text = OutletTempWall_Units
+            'flow direction 
+            Me.TextBox_Shellside_FlowDirection.Text = ShellsideFlowDirection
+            ' shell side htc
+            Me.KeyTextBox31.Text = CStr(UnitConversion.ConvertUnitValueToName(30, ShellsideHTC_Units, ShellsideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
+
+            If Not String.IsNullOrEmpty(ShellsideHTC_Units) Then Me.EventLabel27.Text = ShellsideHTC_Units
+            'tubeside htc
+            Me.KeyTextBox18.Text = CStr(UnitConversion.ConvertUnitValueToName(30, TubesideHTC_Units, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
+
+            If Not String.IsNullOrEmpty(TubesideHTC_Units) Then Me.EventLabel17.Text = TubesideHTC_Units
+            ' tubepasses bundle
+            Me.NumberComboBox_TubePassBundle.Text = CStr(NumTubePassesBundle)
+            'tube od
+            Me.TextBox_Hit_Nzl_Det_Tube_OD.Text = CStr(UnitConversion.ConvertUnitValueToName(1, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength))
+
+            If Not String.IsNullOrEmpty(TubeOD_Units) Then Me.ComboBox_Hit_Nzl_Det_Tube_OD_Units.Text = TubeOD_Units
+            'wall thickness
+            Me.TextBox_Hit_Nzl_Det_Tube_Wall_Thickness.Text = CStr(UnitConversion.ConvertUnitValueToName(1, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength))
+
+            If Not String.IsNullOrEmpty(WallThickness_Units) Then Me.EventLabel1.Text = WallThickness_Units
+            'total tubes bundle
+            Me.ComboBox_Normal_Total_Tubes_Bundle.Text = CStr(TotalTubesBundle)
+            'tubes lengths
+            Me.TextBox_Hit_Nzl_Det_Tube_Length.Text = CStr(UnitConversion.ConvertUnitValueToName(4, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength))
+
+            If Not String.IsNullOrEmpty(TubeLength_Units) Then Me.ComboBox_Hit_Nzl_Det_Tube_Length_Units.Text = TubeLength_Units
+            'tubeside density inlet
+            Me.TextBox_Hit_Nzl_Det_DensityInlet.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density))
+
+            If Not String.IsNullOrEmpty(DensityInlet_Units) Then Me.LabelI.Text = DensityInlet_Units
+            'tubeside specific heat inlet
+            Me.TextBoxG.Text = CStr(UnitConversion.ConvertUnitValueToName(23, SpecificHeatInlet_Units, SpecificHeatInlet, UnitConversion.UnitKind.SpecificHeat))
+
+            If Not String.IsNullOrEmpty(SpecificHeatInlet_Units) Then Me.LabelG.Text = SpecificHeatInlet_Units
+            'tubeside viscosity inlet
+            Me.TextBoxH.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscosityInlet_Units, FluidViscosityInlet, UnitConversion.UnitKind.DynamicViscosity))
+
+            If Not String.IsNullOrEmpty(FluidViscosityInlet_Units) Then Me.LabelF.Text = FluidViscosityInlet_Units
+            ' tubeside conductivity inlet
+            Me.TextBox_Hit_Nzl_Det_ConductivityInlet.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
+
+            If Not String.IsNullOrEmpty(ConductivityInlet_Units) Then Me.LabelH.Text = ConductivityInlet_Units
+            'tubeside density outlet
+            Me.TextBoxA.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityOutlet_Units, DensityOutlet, UnitConversion.UnitKind.Density))
+
+            If Not String.IsNullOrEmpty(DensityOutlet_Units) Then Me.LabelE.Text = DensityOutlet_Units
+            'tubeside specific heat outlet
+            Me.TextBoxC.Text = CStr(UnitConversion.ConvertUnitValueToName(23, SpecificHeatOutlet_Units, SpecificHeatOutlet, UnitConversion.UnitKind.SpecificHeat))
+
+            If Not String.IsNullOrEmpty(SpecificHeatOutlet_Units) Then Me.LabelC.Text = SpecificHeatOutlet_Units
+
+            'tubeside viscosity outlet
+
+            Me.TextBoxD.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscosityOutlet_Units, FluidViscosityOutlet, UnitConversion.UnitKind.DynamicViscosity))
+
+            If Not String.IsNullOrEmpty(FluidViscosityOutlet_Units) Then Me.LabelB.Text = FluidViscosityOutlet_Units
+            'tubeside conductivity outlet
+            Me.TextBox_Hit_Nzl_Det_ConductivityOutlet.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity))
+
+            If Not String.IsNullOrEmpty(ConductivityOutlet_Units) Then Me.LabelD.Text = ConductivityOutlet_Units
+            'wall viscosity inlet
+            Me.TextBoxJ.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscoWallInlet_Units, FluidViscoWallInlet, UnitConversion.UnitKind.DynamicViscosity))
+
+            If Not String.IsNullOrEmpty(FluidViscoWallInlet_Units) Then Me.LabelK.Text = FluidViscoWallInlet_Units
+            'wall viscosity outlet
+            Me.TextBoxI.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscoWallOutlet_Units, FluidViscoWallOutlet, UnitConversion.UnitKind.DynamicViscosity))
+
+            If Not String.IsNullOrEmpty(FluidViscoWallOutlet_Units) Then Me.LabelJ.Text = FluidViscoWallOutlet_Units
+            'update fouling tendency
+            Me.ChoiceCombo15.Text = FoulingTendency
+            ' tubeside fouling resistance
+            Me.KeyTextBox14.Text = CStr(UnitConversion.ConvertUnitValueToName(33, FoulingResistTube_Units, FoulingResistTube, UnitConversion.UnitKind.Fouling))
+
+            If Not String.IsNullOrEmpty(FoulingResistTube_Units) Then Me.EventLabel9.Text = FoulingResistTube_Units
+
+            Me.ChangeTextBox13.Text = FoulingType
+
+            ' Only one button of each pair is set True. Radio buttons sharing a container uncheck
+            ' their sibling, so the other is cleared.
+            If ProcessOptWalltempProgramSet Then
+                Me.CheckRadio48.Checked = True
+            Else
+                Me.OptionRadio47.Checked = True
+            End If
+            ' radio buttons
+
+            If PropOptWallViscoProgramset Then
+                Me.RadioButtonB.Checked = True
+            Else
+                Me.RadioButtonA.Checked = True
+            End If
+
+            'simply a diplay not input
+            SyncDisplayedUnits()
+            ' redo validation
+            PerformValidation()
+            ' set menu buttons
+            Me.SetPasteButton.Text = Me.EventLabel17.Text
+            Me.SetUndoButton.Text = Me.EventLabel34.Text
+
+            ' The end-of-retrieval message appears only when Utilities.HasRun is True.
+            If Utilities.HasRun Then MessageBox.Show("End Retrieval")
+        Catch ex As Exception
+            MessageBox.Show("HiTran Retrieve Update Fields " & ex.Message & "", "Program Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+    End Sub
+End Class

@@ -1,0 +1,415 @@
+Partial Public Class calcform
+    Inherits System.Windows.Forms.Form
+
+#Region "Global Variable Declarations"
+
+    'Copied Variables for report
+
+    Private _inletCoefficient As Single
+
+#End Region
+
+    ''' <summary>
+    ''' Builds the RTF report from the provider's last results together with the report values
+    ''' worked out here, then refreshes the pressure-drop limit list and the chart. Error codes 4
+    ''' and 8 stop the run with a message-only report. Any other nonzero code still produces the
+    ''' full report, with its status text placed in the footer.
+    ''' </summary>
+    Private Sub CalculateAndReport(ByVal noteText As String)
+
+        'Checking for missing viscosities. If missing then this is fatal to calculations so exit.
+        _errorCode = GetImageListProvider.HiPerfCheckMissingViscosities()
+
+        _entryCount = GetImageListProvider.HiPerfCheckOutletTempsPresence()
+
+        If Utilities.HasRun = True Then
+            MessageBox.Show(StringTable.GetString(-1645761841) & _errorCode & StringTable.GetString(-1645761804) & _entryCount, StringTable.GetString(-1645761771), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+
+        _displayText = String.Empty
+
+        If _errorCode > 0 Then
+            ' Only codes 4 and 8 end the run. A code with no case here, or one whose status text
+            ' is empty, falls through to the full calculation.
+            Select Case _errorCode
+                Case 4
+                    _displayText = GetStatusText(4).Replace(StringTable.GetString(-1645761735), StringTable.GetString(-1645761742))
+                Case 8
+                    _displayText = GetStatusText(8).Replace(StringTable.GetString(-1645761735), StringTable.GetString(-1645761742))
+            End Select
+
+            If _displayText.Length > 0 Then
+                RichTextBoxA.Clear() : RichTextBoxA.Rtf = StringTable.GetString(-1645761746) & _displayText & StringTable.GetString(-1645762559) : ShowTab(StringTable.GetString(-1645764911))
+                Exit Sub
+            End If
+        End If
+
+        Dim headerText, detailText, footerText As String
+
+        ' The bore in metres comes from millimetre inputs. For example, a 25.4 mm OD with a 2.11
+        ' mm wall gives 21.18 mm, which is 0.02118 m.
+        Dim _DTube As Single = (TubeOD - 2 * WallThickness) / 1000
+
+        Dim InTubeViscosityInletUsed As Single
+        Dim InTubeViscosityOutletUsed As Single
+        Dim BulkViscosityNozzleCalc As Single
+
+        Dim OutTubeViscosityInletUsed As Single
+        Dim OutTubeViscosityOutletUsed As Single
+        Dim WallViscosityForNozzleCalc As Single
+
+        Dim InletSpecificHeatForNozzleCalc As Single
+        Dim OutletSpecificHeatForNozzleCalc As Single
+        Dim AverageSpecificHeatNozzleCalc As Single
+
+        Dim InletConductivityNozzleCalc As Single
+        Dim OutletConductivityNozzleCalc As Single
+        Dim AvgThermConductivity As Single
+
+        Dim InletTempForNozzleCalc As Single
+        Dim OutletTempForNozzleCalc As Single
+        Dim AverageTempNozzleCalc As Single
+
+        'CALCULATE AVERAGES
+        Dim AvgDensity As Single = (DensityInlet + DensityOutlet) / 2
+
+        'Convert to correct units - viscosities from mP to P, Specific Heats from J/g C to J/kg/C
+        InTubeViscosityInletUsed = FluidViscosityInlet / 1000 ' Dynamic Viscosities (from mP to P)
+        InTubeViscosityOutletUsed = FluidViscosityOutlet / 1000
+        OutTubeViscosityInletUsed = FluidViscoWallInlet / 1000 ' Viscosity near tube - inletside 
+        OutTubeViscosityOutletUsed = FluidViscoWallOutlet / 1000 ' Viscosity near tube - outletside
+
+        InletSpecificHeatForNozzleCalc = SpecificHeatInlet * 1000 'Converted to j/kg/oC
+        OutletSpecificHeatForNozzleCalc = SpecificHeatOutlet * 1000
+
+        AverageSpecificHeatNozzleCalc = (InletSpecificHeatForNozzleCalc + OutletSpecificHeatForNozzleCalc) / 2
+
+        InletConductivityNozzleCalc = ConductivityInlet
+        OutletConductivityNozzleCalc = ConductivityOutlet
+        AvgThermConductivity = (ConductivityInlet + ConductivityOutlet) / 2
+
+        InletTempForNozzleCalc = InletTempTubeside
+        OutletTempForNozzleCalc = OutletTempTubeside
+
+        AverageTempNozzleCalc = (InletTempForNozzleCalc + OutletTempForNozzleCalc) / 2
+
+        ' Both the bulk and the wall viscosity are taken at the tube-side inlet, outlet and mean
+        ' temperatures. InletWallTemp and OutletTempWall are not used in this method.
+        BulkViscosityNozzleCalc = CSng(Utilities.CalculateLogRatio(InTubeViscosityInletUsed, InTubeViscosityOutletUsed, InletTempForNozzleCalc, OutletTempForNozzleCalc, AverageTempNozzleCalc))
+        WallViscosityForNozzleCalc = CSng(Utilities.CalculateLogRatio(OutTubeViscosityInletUsed, OutTubeViscosityOutletUsed, InletTempForNozzleCalc, OutletTempForNozzleCalc, AverageTempNozzleCalc))
+
+        ' Each value is calculated twice, once to be rounded and once to choose the number of
+        ' decimals. The decimal count therefore depends on the unrounded result. The inlet, outlet
+        ' and mean sets use the inlet, outlet and bulk viscosities respectively.
+        Dim FinalInwardNozzleRounded As Single = CSng(Math.Round(Utilities.CalculateFlowVelocity(InTubeViscosityInletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateFlowVelocity(InTubeViscosityInletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle)))))
+        Dim FinalOutwardNozzleRounded As Single = CSng(Math.Round(Utilities.CalculateFlowVelocity(InTubeViscosityOutletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateFlowVelocity(InTubeViscosityOutletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle)))))
+        Dim FinalMeanNozzleRounded As Single = CSng(Math.Round(Utilities.CalculateFlowVelocity(BulkViscosityNozzleCalc, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateFlowVelocity(BulkViscosityNozzleCalc, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle)))))
+
+        ' This follows the same round-by-own-magnitude pattern. It takes viscosity, specific heat
+        ' in J/kg/°C and conductivity, so the conversions above must run first.
+        Dim FinalInwardShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(InTubeViscosityInletUsed, InletSpecificHeatForNozzleCalc, InletConductivityNozzleCalc), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(InTubeViscosityInletUsed, InletSpecificHeatForNozzleCalc, InletConductivityNozzleCalc)))))
+        Dim FinalOutwardShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatForNozzleCalc, OutletConductivityNozzleCalc), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatForNozzleCalc, OutletConductivityNozzleCalc)))))
+        Dim FinalMeanShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity)))))
+
+        TubesideHTC = GetImageListProvider.GetTubesideHTC()
+        KeyTextBox18.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, EventLabel17.Text, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
+
+        If Utilities.HasRun = True Then MessageBox.Show(StringTable.GetString(-1645762519), StringTable.GetString(-1645762494), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+        ' The text box holds the part number with separators removed, while HitranPartNum keeps it
+        ' as returned. RecalculatePressureDrop pads the text box form and passes that on.
+        PartNumberTextBox.Text = Utilities.RemoveSeparators(GetImageListProvider.GetPartNumber())
+        HitranPartNum = GetImageListProvider.GetPartNumber()
+
+        TubesideHTChiTRAN = GetImageListProvider.GetTubesideHTC()
+        HtcHitranTextBox.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
+
+        TotalPresDrophiTRAN = GetImageListProvider.GetTotalPresDrop()
+        PresDropHitranTextBox.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+
+        SyncDisplayedUnits()
+
+        ' Both drops are treated as kPa and added before conversion. For example, a 12 kPa nozzle
+        ' drop plus a 48 kPa bundle drop shows as 60 kPa.
+        TotalPresDropTextBox.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+
+        ' These provider results are passed in fixed pairs as the first arguments below. _fouling,
+        ' _outletPressure and _totalPressureDrop feed the inlet, outlet and mean calls to
+        ' CalculateHeatTransferCoefficient. _inletCoefficient, _conductDelta and TubesideHTC feed
+        ' the same three calls to CalculateFactorByType. Keep that pairing if any of these reads
+        ' change.
+        _passCount = GetImageListProvider.GetPassCount()
+        _reynoldsValue = GetImageListProvider.GetReynoldsValue()
+        _columnCount = GetImageListProvider.GetColumnCount()
+        _fouling = GetImageListProvider.GetFouling()
+        _outletPressure = GetImageListProvider.GetOutletPressure()
+        _totalPressureDrop = GetImageListProvider.GetTotalPresDrop()
+        _inletCoefficient = GetImageListProvider.GetInletCoefficient()
+        _conductDelta = GetImageListProvider.GetConductDelta()
+        _combinedPressureDrop = UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, TotalPresDrophiTRAN + NozzlePresDrop, UnitConversion.UnitKind.Pressure)
+
+        Dim FinalInwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_fouling, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
+        FinalInwardTube = CSng(Math.Round(FinalInwardTube, Utilities.GetDecimalPlaceCode(FinalInwardTube)))
+        Dim FinalOutwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_outletPressure, _DTube, DensityOutlet, TubeLength, NumTubePassesBundle, FinalOutwardNozzleRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed)
+        FinalOutwardTube = CSng(Math.Round(FinalOutwardTube, Utilities.GetDecimalPlaceCode(FinalOutwardTube)))
+        Dim FinalMeanTube As Single = Utilities.CalculateHeatTransferCoefficient(_totalPressureDrop, _DTube, AvgDensity, TubeLength, NumTubePassesBundle, FinalMeanNozzleRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc)
+        FinalMeanTube = CSng(Math.Round(FinalMeanTube, Utilities.GetDecimalPlaceCode(FinalMeanTube)))
+
+        Dim FinalInwardWall As Single = Utilities.CalculateFactorByType(_inletCoefficient, _DTube, ConductivityInlet, FinalInwardShellRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed, HeatingOrCoolingCase)
+        FinalInwardWall = CSng(Math.Round(FinalInwardWall, Utilities.GetDecimalPlaceCode(FinalInwardWall)))
+        Dim FinalOutwardWall As Single = Utilities.CalculateFactorByType(_conductDelta, _DTube, ConductivityOutlet, FinalOutwardShellRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed, HeatingOrCoolingCase)
+        FinalOutwardWall = CSng(Math.Round(FinalOutwardWall, Utilities.GetDecimalPlaceCode(FinalOutwardWall)))
+        Dim FinalMeanWall As Single = Utilities.CalculateFactorByType(TubesideHTC, _DTube, AvgThermConductivity, FinalMeanShellRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc, HeatingOrCoolingCase)
+        FinalMeanWall = CSng(Math.Round(FinalMeanWall, Utilities.GetDecimalPlaceCode(FinalMeanWall)))
+
+        ' The optional segment is added only when AppNameOutput is non-empty. The placeholders in
+        ' this template are filled by the Replace calls that follow.
+        headerText = StringTable.GetString(-1645762434) & IIf(Len(AppNameOutput) > 0, StringTable.GetString(-1645760967), String.Empty) &
+            StringTable.GetString(-1645760959) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760888) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760806) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760777) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760767) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760694) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760699) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760667) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760594) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761512) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761458) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761399) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760694) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761330) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761297) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761246) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761121) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645761028) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645759909) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645759868) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645759773) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645759660) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645759560) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645759502) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760458) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760410) & StringTable.GetString(-1645761735)
+
+        detailText = StringTable.GetString(-1645760350)
+
+        ' The footer status block appears only when the status text for _errorCode is non-empty.
+        ' At this point the code is 0, or one that did not end the run above.
+        footerText = StringTable.GetString(-1645758663) & IIf(GetStatusText(_errorCode).Length > 0, StringTable.GetString(-1645758666) & GetStatusText(_errorCode).Replace(StringTable.GetString(-1645761735), StringTable.GetString(-1645761742)) & StringTable.GetString(-1645758688), String.Empty) &
+            StringTable.GetString(-1645758634) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645760694) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645758618) & StringTable.GetString(-1645761735) &
+            StringTable.GetString(-1645758503)
+
+        ' Each Replace acts on every occurrence. A value inserted here that contains a later
+        ' placeholder token would also be substituted.
+        headerText = headerText.Replace(StringTable.GetString(-1645758511), My.Forms.MainForm.My_DLLCustomerName)
+        headerText = headerText.Replace(StringTable.GetString(-1645758471), Me.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645758481), FormatDateTime(Now, DateFormat.GeneralDate))
+        headerText = headerText.Replace(StringTable.GetString(-1645759480), My.Application.Info.Version.ToString())
+        headerText = headerText.Replace(StringTable.GetString(-1645759439), AppNameOutput)
+        headerText = headerText.Replace(StringTable.GetString(-1645759398), CaseDescription)
+        headerText = headerText.Replace(StringTable.GetString(-1645759417), JobRunNumber)
+        headerText = headerText.Replace(StringTable.GetString(-1645759391), ItemNumber)
+        headerText = headerText.Replace(StringTable.GetString(-1645759351), RemarksSpec)
+        headerText = headerText.Replace(StringTable.GetString(-1645759298), MaterialRequired)
+        headerText = headerText.Replace(StringTable.GetString(-1645759268), BundleType)
+        headerText = headerText.Replace(StringTable.GetString(-1645759292), StringTable.GetString(-1645759249) & TubeOdUnitLabel.Text & StringTable.GetString(-1645772688))
+        ' The bore is taken from the text boxes in display units rather than from _DTube. CSng
+        ' throws if either box is not numeric.
+        headerText = headerText.Replace(StringTable.GetString(-1645759257), CStr(CSng(TubeODTextBox.Text) - 2 * CSng(WallThicknessTextBox.Text)) & StringTable.GetString(-1645759219) & TubeODTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759225), StringTable.GetString(-1645759249) & TubeLengthUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645759196), TubeLengthTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759156), CStr(NumTubePassesBundle))
+        headerText = headerText.Replace(StringTable.GetString(-1645759117), CStr(TotalTubesBundle))
+        headerText = headerText.Replace(StringTable.GetString(-1645759087), FluidName)
+        headerText = headerText.Replace(StringTable.GetString(-1645759044), StringTable.GetString(-1645759249) & EventLabel52.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645759065), FlowRateTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759027), StringTable.GetString(-1645759249) & EventLabel34.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645758996), KeyTextBox39.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757943), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757910), PresDropHitranTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757880), StringTable.GetString(-1645759249) & EventLabel33.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757847), NozzlePresDropTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757803), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757769), CStr(_combinedPressureDrop))
+        headerText = headerText.Replace(StringTable.GetString(-1645757740), StringTable.GetString(-1645759249) & EventLabel36.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757712), KeyTextBox41.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757721), StringTable.GetString(-1645759249) & ExtraUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757692), KeyTextBox40.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757652), StringTable.GetString(-1645759249) & HtcUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757614), HtcHitranTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757573), ChoiceCombo15.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757544), KeyTextBox14.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757568), StringTable.GetString(-1645759249) & EventLabel9.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757523), ChangeTextBox13.Text)
+
+        detailText = detailText.Replace(StringTable.GetString(-1645757482), ReportValueTextBox1.Text & StringTable.GetString(-1645772729) & LabelI.Text & StringTable.GetString(-1645757445) & TextBoxA.Text & StringTable.GetString(-1645772729) & LabelE.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645757450), ReportValueTextBox2.Text & StringTable.GetString(-1645772729) & LabelH.Text & StringTable.GetString(-1645757445) & ReportValueTextBox3.Text & StringTable.GetString(-1645772729) & LabelD.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758448), TextBoxG.Text & StringTable.GetString(-1645772729) & LabelG.Text & StringTable.GetString(-1645757445) & TextBoxC.Text & StringTable.GetString(-1645772729) & LabelC.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758458), TextBoxH.Text & StringTable.GetString(-1645772729) & LabelF.Text & StringTable.GetString(-1645757445) & TextBoxD.Text & StringTable.GetString(-1645772729) & LabelB.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758432), TextBoxJ.Text & StringTable.GetString(-1645772729) & LabelK.Text & StringTable.GetString(-1645757445) & TextBoxI.Text & StringTable.GetString(-1645772729) & LabelJ.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758386), CStr(FinalInwardNozzleRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758359), CStr(FinalOutwardNozzleRounded))
+        ' This is the plain average of the inlet and outlet values. It is reported next to the
+        ' value worked out at the mean viscosity on the following line, so the two can differ.
+        detailText = detailText.Replace(StringTable.GetString(-1645758315), CStr((FinalInwardNozzleRounded + FinalOutwardNozzleRounded) / 2))
+        detailText = detailText.Replace(StringTable.GetString(-1645758285), CStr(FinalMeanNozzleRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758244), CStr(FinalInwardShellRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758266), CStr(FinalOutwardShellRounded))
+        ' This is the same plain inlet/outlet average, reported beside the mean-property value.
+        detailText = detailText.Replace(StringTable.GetString(-1645758239), CStr((FinalInwardShellRounded + FinalOutwardShellRounded) / 2))
+        detailText = detailText.Replace(StringTable.GetString(-1645758194), CStr(FinalMeanShellRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758154), CStr(_passCount))
+        detailText = detailText.Replace(StringTable.GetString(-1645758114), CStr(_reynoldsValue))
+        detailText = detailText.Replace(StringTable.GetString(-1645758137), CStr(_columnCount))
+        detailText = detailText.Replace(StringTable.GetString(-1645758099), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, _fouling, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758062), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, _outletPressure, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758024), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758037), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645757996), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), HtcUnitLabel.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)))
+        detailText = detailText.Replace(StringTable.GetString(-1645757958), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), HtcUnitLabel.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)))
+        detailText = detailText.Replace(StringTable.GetString(-1645757983), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)))
+        detailText = detailText.Replace(StringTable.GetString(-1645756907), StringTable.GetString(-1645759249) & HtcUnitLabel.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645756865), CStr(FinalInwardTube))
+        detailText = detailText.Replace(StringTable.GetString(-1645756892), CStr(FinalOutwardTube))
+        detailText = detailText.Replace(StringTable.GetString(-1645756854), CStr(FinalMeanTube))
+        detailText = detailText.Replace(StringTable.GetString(-1645756803), CStr(FinalInwardWall))
+        detailText = detailText.Replace(StringTable.GetString(-1645756830), CStr(FinalOutwardWall))
+        detailText = detailText.Replace(StringTable.GetString(-1645756792), CStr(FinalMeanWall))
+
+        footerText = footerText.Replace(StringTable.GetString(-1645756741), Utilities.RemoveSeparators(noteText))
+
+        ' Only authorisation level 1 sees the detail section. Every level still gets the chart
+        ' below.
+        If My.Forms.MainForm.My_DLLAuthorisationLevel = 1 Then
+            RichTextBoxA.Rtf = headerText & detailText & footerText
+        Else
+            RichTextBoxA.Rtf = headerText & footerText
+        End If
+        ShowTab(StringTable.GetString(-1645771552))
+
+        'Populate Maximum Pressure Drop Combobox 
+        Me.RefreshMaxPresDropCombobox()
+        UpdateStatusLabel(_entryCount)
+
+        GetChart.Visible = True
+
+        ' Text that is not numeric sends a limit of 0 to the chart.
+        Dim MaxPresDrop As Single = 0
+        If IsNumeric(ValueMaxPresDrop.Text) Then
+            MaxPresDrop = CSng(ValueMaxPresDrop.Text)
+        End If
+
+        GetImageListProvider.Calculate(GetChart, MaxPresDrop, HtcUnitLabel.Text, PressureUnitLabel.Text)
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows the error number and the message in one exclamation dialog.
+    ''' </summary>
+    Private Sub ShowError(ByVal errorNumber As Integer, ByVal message As String)
+
+        MessageBox.Show(StringTable.GetString(-1645756765) & errorNumber & StringTable.GetString(-1645761735) & message, StringTable.GetString(-1645762597), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+    End Sub
+
+    ''' <summary>
+    ''' Fills ValueMaxPresDrop with eight limits scaled from AllowTubesidePresDrop and selects
+    ''' either the previously used limit or the fourth entry. The entries are in the pressure unit
+    ''' named by EventLabel34.
+    ''' </summary>
+    Public Sub RefreshMaxPresDropCombobox()
+        'Load the max pres drop combobox with values wrt current allowable pres drop reading
+
+        Dim _step As Single = 2.3
+        Dim _converted As Single
+        Dim baseloop As Single = 0
+        Dim matchValue As Single = 0
+        Dim _maxComboStorage(7) As String
+
+        ' AllowTubesidePresDrop is taken to be in kPa and is converted to the unit that
+        ' EventLabel34 names before scaling.
+        _converted = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.KiloPascal, UnitConversion.ParseUnitCode(EventLabel34.Text), AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure)
+        Me.ValueMaxPresDrop.Items.Clear()
+
+        ' The list is built so that its first entry is 0.1 × the allowable drop and each later
+        ' entry is 2.3 times the one before. Dividing by 2.3 here cancels the multiply that
+        ' happens first in the loop. For example, an allowable drop of 50 gives 5, 11.5, 26.45,
+        ' 60.835, 139.92, 321.82, 740.18 and 1702.4 before rounding.
+        _converted = _converted * 0.1 / 2.3
+
+        For i As Integer = 0 To 7
+            ' The running value is multiplied without rounding, and only the stored text is
+            ' rounded, so rounding error does not build up across the eight steps.
+            _converted *= _step
+            _maxComboStorage(i) = CStr(Math.Round(_converted, Utilities.GetDecimalPlaceCode(_converted)))
+
+            ' The default limit is the fourth entry, which is about 1.22 × the allowable drop (0.1
+            ' × 2.3³ ≈ 1.2167).
+            If i = 3 Then
+                baseloop = CSng(Math.Round(_converted, Utilities.GetDecimalPlaceCode(_converted)))
+            End If
+            ' A new list keeps the last chosen limit if one of the rounded entries equals
+            ' _accumulator exactly. _accumulator was parsed from text this list produced, so the
+            ' same rounding makes the values match. If a unit or allowable-drop change shifts the
+            ' entries, the default is used instead.
+            If CSng(Math.Round(_converted, Utilities.GetDecimalPlaceCode(_converted))) = _accumulator Then
+                matchValue = _accumulator
+            End If
+        Next
+
+        Me.ValueMaxPresDrop.Items.AddRange(_maxComboStorage)
+
+        ' When _accumulator is 0 no match can count, because of the > 0 test, so a fresh form
+        ' always starts from the default entry.
+        If matchValue > 0 Then
+            Me.ValueMaxPresDrop.Text = CStr(matchValue)
+        Else
+            Me.ValueMaxPresDrop.Text = CStr(baseloop)
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Validates the inputs and, only when the main form enables calculation, runs the provider
+    ''' calculation and then redraws the chart with the chosen limit.
+    ''' </summary>
+    Private Sub RecalculatePressureDrop()
+
+        PerformValidation()
+
+        If My.Forms.MainForm.CalculationButtonsEnabled Then
+
+            Dim _DTube As Single = (TubeOD - 2 * WallThickness) / 1000
+
+            ' The pressure budget for the tube side is the allowable drop less the nozzle drop,
+            ' multiplied by 1000. For example, 70 − 10 = 60 becomes 60000. A nozzle drop larger
+            ' than the allowable drop gives a negative value, which is passed on unchecked.
+            Dim TubesidePresDrop As Single = (AllowTubesidePresDrop - NozzlePresDrop) * 1000
+
+            Dim FluidViscosityInletConv As Single = FluidViscosityInlet / 1000 ' Dynamic Viscosities (from mP to P)
+            Dim FluidViscosityOutletConv As Single = FluidViscosityOutlet / 1000
+            Dim FluidViscoWallInletConv As Single = FluidViscoWallInlet / 1000 ' Viscosity near tube - inletside 
+            Dim FluidViscoWallOutletConv As Single = FluidViscoWallOutlet / 1000 ' Viscosity near tube - outletside
+            Dim SpecificHeatInletConv As Single = SpecificHeatInlet * 1000 'Converted to j/kg/oC
+            Dim SpecificHeatOutletConv As Single = SpecificHeatOutlet * 1000
+
+            ' This call produces the results that the Get methods read in CalculateAndReport, so
+            ' it has to run before the report is built.
+            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, NassCheckbox.Checked, Utilities.PadToFiftyChars(PartNumberTextBox.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.MainForm.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
+
+            ' Text that is not numeric leaves the previous _accumulator in place, so the chart
+            ' keeps its last limit.
+            If IsNumeric(ValueMaxPresDrop.Text) Then
+                _accumulator = CSng(ValueMaxPresDrop.Text)
+            End If
+
+            GetImageListProvider.Calculate(GetChart, _accumulator, HtcUnitLabel.Text, PressureUnitLabel.Text)
+
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,174 @@
+Imports System.IO
+Imports System.Math
+Imports System.Object
+Imports System.Net.Mail
+Imports System.Management
+Imports Gigasoft.ProEssentials.Enums
+
+Partial Public Class mainform
+    Inherits System.Windows.Forms.Form
+
+    Public Sub FileOpen_HTRI_htri_file_import(ByVal CurrentCalcForm As calcform, ByVal SubmittedFilename As String)
+
+        Try  'Trap import errors
+
+            Dim Filename As String = SubmittedFilename
+
+            If Not My.Computer.FileSystem.FileExists(Filename) Then
+                MessageBox.Show("The HTRI file:  " & Trim(Filename) & " could not be found.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+
+            If _comObject.Open(Filename) Then
+
+                _comObject.Add(Filename)
+
+                _runtimeStateB = _comObject.Item(0)
+
+            Else
+
+                MessageBox.Show("Could not open the HTRI file.  Is Excel open?  You must open the HTRI export file and close Excel to perform inputs.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+
+            End If
+
+            read_htri_import_file(CurrentCalcForm)
+
+        Catch ex As Exception
+
+            MessageBox.Show("Error Importing HTRI Inputs.  If Excel is still open please close it and try again.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+        End Try
+
+    End Sub
+
+    Private Sub ImportHTRIDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim CurrentCalcForm As calcform
+
+        Try
+
+            _runtimeStateC = CreateObject("Excel.Application")
+            Dim ImportFileDialogBox As New OpenFileDialog()
+            ImportFileDialogBox.Filter = "d code output files (*.out)|*.out|Op TI file (*.txt)|*.txt|All files (*.*)|*.*"
+            ImportFileDialogBox.Title = "Open HTRI Export File"
+            ImportFileDialogBox.FileName = String.Empty
+            ImportFileDialogBox.DefaultExt = "txt"
+
+            If ImportFileDialogBox.ShowDialog() = Windows.Forms.DialogResult.OK Then
+
+                Me.Cursor = Cursors.WaitCursor
+
+                NewCalculationForm()
+
+                ' The active MDI child becomes the import target, so it must be the form just
+                ' created by NewCalculationForm.
+                CurrentCalcForm = ActiveMdiChild
+                ' The saved name is the uppercased path with every ".HTI" removed; for example,
+                ' "C:\Data\x.hti" becomes "C:\DATA\X".
+                CurrentCalcForm.SavedFilename = Replace(UCase(ImportFileDialogBox.FileName), ".HTI", String.Empty)
+
+                ' On failure the new calculation window is closed rather than left empty.
+                If Not ImportHtriExportFile(CurrentCalcForm, ImportFileDialogBox.FileName) Then
+                    CurrentCalcForm.Close()
+                    Me.Cursor = Cursors.Default
+                    Exit Sub
+                End If
+
+                CurrentCalcForm.InitializeDefaultUnits()
+
+                CurrentCalcForm.RetrieveAllFieldsandUnits()
+
+                ' Marking the window unsaved and changed makes the imported values count as
+                ' unsaved work.
+                CurrentCalcForm.SavedYet = False
+                CurrentCalcForm.ChangesMadeSinceSaved = True
+
+                Me.Cursor = Cursors.Default
+
+            End If
+
+            ImportFileDialogBox = Nothing
+
+        Catch ex As Exception
+
+            MessageBox.Show("Error calling HTRI." & vbCrLf &
+                            "Install 32-bit MS Office to perform automated HTRI import.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+
+        End Try
+
+        _runtimeStateC.Quit()
+        Utilities.DoNothing(_runtimeStateC)
+
+        _runtimeStateC = Nothing
+        _runtimeStateD = Nothing
+
+        CurrentCalcForm = Nothing
+
+        ' The collection runs after the COM references have been cleared.
+        GC.Collect()
+
+    End Sub
+
+    Private Function ImportHtriExportFile(ByVal CurrentCalcForm As calcform, ByVal SubmittedFilename As String) As Boolean
+
+        Try
+
+            Dim CalcType As String = String.Empty
+
+            Dim htriFile As FileStream
+            Dim htriReader As StreamReader
+
+            htriFile = New FileStream(SubmittedFilename, FileMode.Open, FileAccess.Read)
+
+            htriReader = New StreamReader(htriFile)
+
+            ' The first line is skipped; only the second line identifies the file type.
+            htriReader.ReadLine()
+
+            Dim strLine As String = htriReader.ReadLine()
+
+            ' The second line of the file must contain "tran" or "TRAN" after its first character,
+            ' since a match at position 0 returns 0 and is rejected. The matched text is used as
+            ' the worksheet name.
+            If strLine.IndexOf("tran") > 0 Then
+                CalcType = "tran"
+            ElseIf strLine.IndexOf("TRAN") > 0 Then
+                CalcType = "TRAN"
+            Else
+                MessageBox.Show("This file does not appear to be a valid HTRI Xchanger Suite Export File. ", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                htriReader.Close()
+                htriFile.Close()
+                htriReader = Nothing
+                htriFile = Nothing
+                Return False
+            End If
+
+            ' Both streams are closed before Excel opens the same file, so this process no longer
+            ' holds it.
+            htriReader.Close()
+            htriFile.Close()
+            htriReader = Nothing
+            htriFile = Nothing
+
+            _runtimeStateC.Open(SubmittedFilename, 1)
+
+            Me._runtimeStateD = _runtimeStateC.Worksheets.Item(CalcType)
+
+            read_htri_case_import_file(CurrentCalcForm, CalcType)
+
+            MessageBox.Show("Fixed Geometry Inputs have been imported from HTRI.", "HTRI",
+                            MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+            Return True
+
+        Catch ex As Exception
+
+            ' Reaching here returns False, the Boolean default, so the caller closes the new
+            ' window.
+            MessageBox.Show("Error reading the HTRI export file. " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+
+        End Try
+
+    End Function
+
+End Class
