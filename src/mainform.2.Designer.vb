@@ -2,8 +2,6 @@ Partial Class mainform
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents _imageListIcons As System.Windows.Forms.ImageList
-    Friend WithEvents _statusStrip As System.Windows.Forms.StatusStrip
-    Friend WithEvents _menuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents _fileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _openCaseMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _exitMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -11,34 +9,28 @@ Partial Class mainform
     Friend WithEvents _aboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _viewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _toolbarsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents _newCalculationMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _arrangeMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _cascadeMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tileVerticalMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _tileHorizontalMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _saveCalculationMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _saveFileDialog As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents _openFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents _newButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _openButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _saveButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _calcButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _printForm As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
     Friend WithEvents _separator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _toolStripTextLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents _printMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _runCalculationMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _windowsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _recentDocumentsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _editMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _cMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _copyMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _pasteMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _saveAsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _unitMainTextBox As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents _toolStripCaption As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents _unitMainCombo As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents _siMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _usMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _mkhMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -50,7 +42,6 @@ Partial Class mainform
     Friend WithEvents _separator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _separator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _separator4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _importFileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _htrixExchangerMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _aspentechFileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _checkForUpdatesMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -1,0 +1,38 @@
+' Stand-in for Microsoft.VisualBasic.PowerPacks.Printing.PrintForm, which is not to be had here.
+' It prints an image of a form: the form is drawn to a bitmap, which a PrintDocument sends to the
+' chosen printer, or which is written as a PNG file to PrintFileName with PrintAction.PrintToFile.
+Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
+
+    Public Class PrintForm
+        Inherits System.ComponentModel.Component
+
+        Public Property DocumentName As String = "document"
+        Public Property Form As Form
+        Public Property PrintAction As System.Drawing.Printing.PrintAction
+        Public Property PrinterSettings As System.Drawing.Printing.PrinterSettings
+        Public Property PrintFileName As String
+
+        Public Sub New(ByVal container As System.ComponentModel.IContainer)
+            container.Add(Me)
+        End Sub
+
+        Public Sub Print()
+            Using image As New Bitmap(Form.Width, Form.Height)
+                Form.DrawToBitmap(image, New Rectangle(Point.Empty, image.Size))
+                If PrintAction = System.Drawing.Printing.PrintAction.PrintToFile Then
+                    image.Save(PrintFileName, Imaging.ImageFormat.Png)
+                    Return
+                End If
+                Using document As New System.Drawing.Printing.PrintDocument()
+                    document.DocumentName = DocumentName
+                    If PrinterSettings IsNot Nothing Then document.PrinterSettings = PrinterSettings
+                    AddHandler document.PrintPage, Sub(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs)
+                                                       Dim scale = Math.Min(1.0, Math.Min(e.MarginBounds.Width / image.Width, e.MarginBounds.Height / image.Height))
+                                                       e.Graphics.DrawImage(image, e.MarginBounds.X, e.MarginBounds.Y, CSng(image.Width * scale), CSng(image.Height * scale))
+                                                   End Sub
+                    document.Print()
+                End Using
+            End Using
+        End Sub
+    End Class
+End Namespace
