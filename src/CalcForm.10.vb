@@ -16,13 +16,13 @@ Partial Public Class calcform
                 KeyTextBox39.Focus()
             Case StringTable.qa(-1645771444)
                 ShowTab(StringTable.qa(-1645770432))
-                Edit_JobNum.Focus()
+                TextBoxO.Focus()
             Case StringTable.qa(-1645769812)
                 ShowTab(StringTable.qa(-1645769332))
                 KeyTextBox39.Focus()
             Case StringTable.qa(-1645770147), StringTable.qa(-1645770216)
                 ShowTab(StringTable.qa(-1645769332))
-                ReportFieldC.Focus()
+                KeyTextBox38.Focus()
             Case StringTable.qa(-1645771307)
                 ShowTab(StringTable.qa(-1645769332))
                 KeyTextBox39.Focus()
@@ -287,25 +287,25 @@ Partial Public Class calcform
                         StringTable.qa(-1645755400) & StringTable.qa(-1645755464) & MaterialRequired & StringTable.qa(-1645761735) & _
                         StringTable.qa(-1645761735) & StringTable.qa(-1645755423) & StringTable.qa(-1645761735) & _
                         StringTable.qa(-1645769190) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & BundleType & StringTable.qa(-1645761735) & _
-                        StringTable.qa(-1645756399) & quickExtTubeLength.Text & StringTable.qa(-1645756409) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & _
-                        (CSng(quickExtTubeDia.Text) - 2 * CSng(quickExtWallThickness.Text)) & StringTable.qa(-1645759219) & quickExtTubeDia.Text & StringTable.qa(-1645761735) & _
-                        StringTable.qa(-1645756376) & quickExtNumTubeInBundle.Text & StringTable.qa(-1645756324) & _
-                        StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & quickIntMaterial.Text & StringTable.qa(-1645761735)
+                        StringTable.qa(-1645756399) & txtFactor7.Text & StringTable.qa(-1645756409) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & _
+                        (CSng(txtTemper7.Text) - 2 * CSng(txtPress7.Text)) & StringTable.qa(-1645759219) & txtTemper7.Text & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645756376) & txtStrCont7.Text & StringTable.qa(-1645756324) & _
+                        StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & ComboBoxA.Text & StringTable.qa(-1645761735)
 
 
         rptHeading = rptHeading & _
         StringTable.qa(-1645756331) & NumTubePassesBundle & StringTable.qa(-1645756299) & TotalTubesBundle & _
-        StringTable.qa(-1645756275) & FluidName & StringTable.qa(-1645756208) & EventLabel52.Text & StringTable.qa(-1645756161) & ReportFieldA.Text & _
+        StringTable.qa(-1645756275) & FluidName & StringTable.qa(-1645756208) & EventLabel52.Text & StringTable.qa(-1645756161) & KeyTextBox53.Text & _
         StringTable.qa(-1645756183) & EventLabel34.Text & StringTable.qa(-1645756161) & KeyTextBox39.Text & StringTable.qa(-1645756159) & PressureUnit.Text & _
-        StringTable.qa(-1645756161) & ReportFieldB.Text & StringTable.qa(-1645756072) & EventLabel33.Text & StringTable.qa(-1645756089) & ReportFieldC.Text & _
+        StringTable.qa(-1645756161) & ComboBoxIsoSpeciesStepOpt.Text & StringTable.qa(-1645756072) & EventLabel33.Text & StringTable.qa(-1645756089) & KeyTextBox38.Text & _
         StringTable.qa(-1645756046) & PressureUnit.Text & StringTable.qa(-1645756161) & _combinedPressureDrop & StringTable.qa(-1645756023) & EventLabel36.Text & _
-        StringTable.qa(-1645756161) & KeyTextBox41.Text & StringTable.qa(-1645755986) & ReportFieldD.Text & StringTable.qa(-1645756161) & KeyTextBox40.Text & _
-        StringTable.qa(-1645755964) & HtcUnit.Text & StringTable.qa(-1645756324) & ReportFieldE.Text & StringTable.qa(-1645754853) & ChoiceCombo15.Text & _
+        StringTable.qa(-1645756161) & KeyTextBox41.Text & StringTable.qa(-1645755986) & EventLabel35.Text & StringTable.qa(-1645756161) & KeyTextBox40.Text & _
+        StringTable.qa(-1645755964) & HtcUnit.Text & StringTable.qa(-1645756324) & PictureBox6.Text & StringTable.qa(-1645754853) & ChoiceCombo15.Text & _
         StringTable.qa(-1645754823) & EventLabel9.Text & StringTable.qa(-1645754842) & KeyTextBox14.Text & StringTable.qa(-1645754798) & ChangeTextBox13.Text & _
         StringTable.qa(-1645754755)
 
-        rptTextUnits = StringTable.qa(-1645754776) & ResultFieldA.Text & StringTable.qa(-1645759249) & LabelI.Text & StringTable.qa(-1645757445) & TextBoxA.Text & StringTable.qa(-1645772729) & LabelE.Text & _
-                        StringTable.qa(-1645754696) & ResultFieldB.Text & StringTable.qa(-1645759249) & LabelH.Text & StringTable.qa(-1645757445) & ResultFieldC.Text & StringTable.qa(-1645772729) & LabelD.Text & _
+        rptTextUnits = StringTable.qa(-1645754776) & TextBoxE.Text & StringTable.qa(-1645759249) & LabelI.Text & StringTable.qa(-1645757445) & TextBoxA.Text & StringTable.qa(-1645772729) & LabelE.Text & _
+                        StringTable.qa(-1645754696) & TextBoxF.Text & StringTable.qa(-1645759249) & LabelH.Text & StringTable.qa(-1645757445) & TextBoxB.Text & StringTable.qa(-1645772729) & LabelD.Text & _
                         StringTable.qa(-1645754662) & TextBoxG.Text & StringTable.qa(-1645759249) & LabelG.Text & StringTable.qa(-1645757445) & TextBoxC.Text & StringTable.qa(-1645772729) & LabelC.Text & _
                         StringTable.qa(-1645754627) & TextBoxH.Text & StringTable.qa(-1645759249) & LabelF.Text & StringTable.qa(-1645757445) & TextBoxD.Text & StringTable.qa(-1645772729) & LabelB.Text & _
                         StringTable.qa(-1645754608) & TextBoxJ.Text & StringTable.qa(-1645759249) & LabelK.Text & StringTable.qa(-1645757445) & TextBoxI.Text & StringTable.qa(-1645772729) & LabelJ.Text & _

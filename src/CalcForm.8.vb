@@ -33,10 +33,10 @@ Partial Public Class calcform
         If Utilities.ValidateAboveZero(Me.ChangeTextBox55, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.txbxTotalFlowrate, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.KeyTextBox53, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.txbxTotalFlowrate, Me.TotalFlowRate, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.KeyTextBox53, Me.TotalFlowRate, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
 
@@ -69,7 +69,7 @@ Partial Public Class calcform
                 flagGeometryWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.txbxFoulingResistTube, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.KeyTextBox14, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
 
@@ -142,7 +142,7 @@ Partial Public Class calcform
             ' earlier program-set pass are cleared.
             Me.ErrProvInputData.SetError(KeyTextBox18, String.Empty)
             Me.ErrProvInputData.SetError(KeyTextBox31, String.Empty)
-            Me.ErrProvInputData.SetError(txbxFoulingResistTube, String.Empty)
+            Me.ErrProvInputData.SetError(KeyTextBox14, String.Empty)
             Me.ErrProvInputData.SetError(KeyTextBox32, String.Empty)
             Me.ErrProvInputData.SetError(KeyTextBox30, String.Empty)
         End If
@@ -197,16 +197,16 @@ Partial Public Class calcform
     Private Function ValidateFluidProperties() As Boolean
         '---------------------------------------------------------------------
         Dim flagPhysicalWrongData As Boolean = False
-        If Utilities.ValidateAboveZero(Me.txbxPropOptDensityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.TextBoxE, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.txbxPropOptDensityInlet, Me.DensityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.TextBoxE, Me.DensityInlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.txbxPropOptConductivityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.TextBoxF, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.txbxPropOptConductivityInlet, Me.ConductivityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.TextBoxF, Me.ConductivityInlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
         If Utilities.ValidateAboveZero(Me.TextBoxG, Me.ErrProvInputData) = False Then
@@ -227,10 +227,10 @@ Partial Public Class calcform
         If Utilities.ValidatePositive(Me.TextBoxA, Me.DensityOutlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.txbxPropOptConductivityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.TextBoxB, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.txbxPropOptConductivityOutlet, Me.ConductivityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.TextBoxB, Me.ConductivityOutlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
         If Utilities.ValidateAboveZero(Me.TextBoxC, Me.ErrProvInputData) = False Then

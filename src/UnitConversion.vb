@@ -34,15 +34,24 @@ Module UnitConversion
         ENG_ft = 2
         ENG_in = 3
         SI_m = 4
+        ShortLength = SI_mm
+        Millimeter = SI_mm
+        LongLength = SI_m
+        Meter = SI_m
 
         SI_kgps = 5
         SI_kgph = 6
         ENG_lbps = 7
         ENG_klbph = 8
         SI_tph = 9
+        Flow = SI_kgps
+        KilogramPerSecond = SI_kgps
 
         SI_C = 10
         ENG_F = 11
+        Temp = SI_C
+        Temperature = SI_C
+        Celsius = SI_C
 
         SI_bar = 12
         SI_mbar = 13
@@ -50,30 +59,45 @@ Module UnitConversion
         SI_kPa = 15
         ENG_psi = 16
         SI_kgfpcm2 = 17
+        Pressure = SI_kPa
+        KiloPascal = SI_kPa
 
         SI_kgpm3 = 18
         ENG_lbpft3 = 19
+        Density = SI_kgpm3
+        KilogramPerCubicMeter = SI_kgpm3
 
         SI_WpmK = 20
         ENG_BtuphftF = 21
         SI_kcalphmC = 22
+        Conductivity = SI_WpmK
+        WattPerMeterKelvin = SI_WpmK
 
         SI_kJpkgK = 23
         ENG_BtuplbF = 24
         SI_kcalpkgC = 25
+        SpecificHeat = SI_kJpkgK
+        JoulePerKilogramKelvin = SI_kJpkgK
 
         SI_cP = 26
         SI_mPas = 27
         SI_Pas = 28
         SI_gpms = 29
+        DynamicViscosity = SI_mPas
+        Viscosity = SI_mPas
 
         SI_Wpm2K = 30
         ENG_Btuphft2F = 31
         SI_kcalphm2C = 32
+        HTC = SI_Wpm2K
+        WattPerSquareMetreKelvin = SI_Wpm2K
+        WattPerSquareMeterKelvin = SI_Wpm2K
 
         SI_m2KpW = 33
         SI_hm2Cpkcal = 34
         ENG_hft2FpBtu = 35
+        Fouling = SI_m2KpW
+        SquareMeterKelvinPerWatt = SI_m2KpW
     End Enum
 
     ''' <summary>

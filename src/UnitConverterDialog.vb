@@ -53,7 +53,7 @@ Public NotInheritable Class UnitConverterDialog
                 Case UnitConversion.UnitKind.Temperature
                     Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.Celsius, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.Temperature)
                 Case UnitConversion.UnitKind.Pressure
-                    Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.Bar, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.Pressure)
+                    Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.KiloPascal, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.Pressure)
                 Case UnitConversion.UnitKind.Density
                     Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.KilogramPerCubicMeter, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.Density)
                 Case UnitConversion.UnitKind.Conductivity
@@ -61,7 +61,7 @@ Public NotInheritable Class UnitConverterDialog
                 Case UnitConversion.UnitKind.SpecificHeat
                     Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.JoulePerKilogramKelvin, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.SpecificHeat)
                 Case UnitConversion.UnitKind.DynamicViscosity
-                    Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.PascalSecond, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.DynamicViscosity)
+                    Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.Viscosity, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.DynamicViscosity)
                 Case UnitConversion.UnitKind.HeatTransferCoefficient
                     Me.alternateValue = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.WattPerSquareMeterKelvin, fromUnitID, CSng(UnitConversion.ReadCalcFormValue(Me.unitName, Me.myCalcForm)), UnitConversion.UnitKind.HeatTransferCoefficient)
                 Case UnitConversion.UnitKind.Fouling

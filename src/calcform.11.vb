@@ -285,7 +285,7 @@ Partial Public Class calcform
     'Tasks: Able to handle LinkText to open web pages or email clients.
     '===================================================================
 
-    Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs)
+    Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles rtbVar.LinkClicked, RichTextBoxB.LinkClicked
         ' The link text goes to the shell, which opens it with the default handler for its scheme,
         ' such as a browser or a mail client.
         System.Diagnostics.Process.Start(e.LinkText)
@@ -298,7 +298,7 @@ Partial Public Class calcform
     'Tasks: This expands or collapses the panel that displays
     '       the background charts.
     '===================================================================
-    Private Sub ToggleLeftPanel(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToggleLeftPanel(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
 
         ' This is used as the second case label, so the two cases cover Panel1Collapsed being
         ' False and True, and exactly one runs.
@@ -335,7 +335,7 @@ Partial Public Class calcform
             ' The notice is hidden only when both an event condition is recorded and there is text
             ' to show. _displayText must be set before the first paint, because its Length is read
             ' whatever _errorCode is.
-            GetNoticePanel().Hide()
+            GetChart.Hide()
         End If
 
     End Sub
@@ -353,7 +353,7 @@ Partial Public Class calcform
         If Utilities.HasRun Then
             ' CStr formats the Single using the current culture's number format.
             MessageBox.Show("Total overtopping & Draining flow = " & CStr(TotalFlowRate) _
-         & "cu:m " & GetFlowUnitLabel().Text)
+         & "cu:m " & EventLabel52().Text)
         End If
     End Sub
 
@@ -364,10 +364,10 @@ Partial Public Class calcform
     'Tasks: Trnsverses the tabs by one tab and allows
     '   cycling of tabs by incrementing or decrementing the tab control
     '===================================================================
-    Private Sub OnNextTabClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnNextTabClick(ByVal sender As Object, ByVal e As EventArgs) Handles GetOpenButton.Click, GetPrintButton.Click, SetPasteButton.Click, SetImportButton.Click, GetUndoButton.Click, GetHelpButton.Click
         MoveNextTab()
     End Sub
-    Private Sub OnPreviousTabClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnPreviousTabClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetSaveButton.Click, SetCopyButton.Click, GetExportButton.Click, GetClearButton.Click, GetRedoButton.Click, GetCloseButton.Click
         MovePreviousTab()
     End Sub
 

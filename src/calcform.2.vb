@@ -8,6 +8,8 @@ Partial Public Class calcform
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
+        calc = ImageListProvider
+        mycalc = ImageListProvider
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _

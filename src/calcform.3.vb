@@ -102,14 +102,14 @@ Partial Public Class calcform
 
     Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PopulateTree()
-        FlowRateTextBox.Rtf = Resources2.GetStringTwo()
+        rtbVar.Rtf = Resources2.GetStringTwo()
         RichTextBoxB.Rtf = Resources2.GetStringThree()
         InitTabPages()
         ' ShowTab reads the node fields set by PopulateTree and the _tabPages array, so it
         ' must come after both calls.
         ShowTab(StringTable.GetString(-1645770796))
-        CT_ComboBox.Items.Add(StringTable.GetString(-1645764215))
-        CT_ComboBox.Items.Add(StringTable.GetString(-1645764168))
+        cmbLineShape7.Items.Add(StringTable.GetString(-1645764215))
+        cmbLineShape7.Items.Add(StringTable.GetString(-1645764168))
         With ComboBoxA.Items
             .Add(StringTable.GetString(-1645764171))
             .Add(StringTable.GetString(-1645764191))
@@ -118,7 +118,7 @@ Partial Public Class calcform
             .Add(StringTable.GetString(-1645764157))
             .Add(StringTable.GetString(-1645764110))
         End With
-        With AgingIndex_Combo.Items
+        With ChoiceCombo25.Items
             .Add(StringTable.GetString(-1645763045))
             .Add(StringTable.GetString(-1645763071))
             .Add(StringTable.GetString(-1645763022))
@@ -135,21 +135,21 @@ Partial Public Class calcform
 
         ' Lower levels grant more. Levels 1 to 3 get the test-run strip, and only level 1 also
         ' gets ButtonA, an editable TAN box and the calc tool strip.
-        If My.Forms.MDIParentMain.DLLAuthorisationLevel <= 3 Then
+        If My.Forms.MDIParentMain.My_DLLAuthorisationLevel <= 3 Then
             TESTRUN_ToolStrip.Visible = True
         Else
             TESTRUN_ToolStrip.Visible = False
         End If
 
 
-        If My.Forms.MDIParentMain.DLLAuthorisationLevel = 1 Then
+        If My.Forms.MDIParentMain.My_DLLAuthorisationLevel = 1 Then
             ButtonA.Visible = True
 
             ' Both branches remove the geometry node, so it never stays in the tree after
             ' load.
             _geometryNode.Remove()
 
-            TAN_TextBox.ReadOnly = False
+            txtImportASPI.ReadOnly = False
 
             My.Forms.MDIParentMain.CalcToolStrip.Visible = True
 
@@ -161,18 +161,18 @@ Partial Public Class calcform
 
             _geometryNode.Remove()
 
-            TAN_TextBox.ReadOnly = True
+            txtImportASPI.ReadOnly = True
 
             My.Forms.MDIParentMain.CalcToolStrip.Visible = False
 
         End If
 
         ' save the current width and height 
-        _normalWidth = Me.pego1.Width
+        _normalWidth = Me.GetChart.Width
         ' These are captured before the possible maximise below, so they hold the chart's size
         ' and position from before any maximise.
-        _normalHeight = Me.pego1.Height
-        _dragOrigin = Me.pego1.Location
+        _normalHeight = Me.GetChart.Height
+        _dragOrigin = Me.GetChart.Location
 
         If Utilities.IsDirty = True Then
             Me.WindowState = FormWindowState.Maximized
@@ -247,7 +247,7 @@ Partial Public Class calcform
         End Set
     End Property
 
-    Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As TreeViewEventArgs)
+    Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeViews.AfterSelect
         ShowTab(NewTreeView.SelectedNode.Name.ToString)
 
         _selectedNode = e.Node

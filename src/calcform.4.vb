@@ -6,29 +6,29 @@ Partial Public Class calcform
         ' read-only. With it off, the reverse holds.
         If Me.CheckRadio48.Checked = True Then
             Me.Group16.Enabled = True
-            Me.TxtCload.Enabled = True
+            Me.Group20.Enabled = True
             Me.KeyTextBox18.Focus()
             Me.KeyTextBox46.ReadOnly = True
-            Me.TxtCSload.ReadOnly = True
+            Me.KeyTextBox45.ReadOnly = True
         Else
             Me.Group16.Enabled = False
-            Me.TxtCload.Enabled = False
+            Me.Group20.Enabled = False
             Me.KeyTextBox46.ReadOnly = False
-            Me.TxtCSload.ReadOnly = False
+            Me.KeyTextBox45.ReadOnly = False
         End If
         _isDirty = True
     End Sub
     Private Sub InitTabPages()
         ' This gives slots 0 to 9, and slot 0 is left Nothing so pages are addressed from 1.
         ReDim _tabPages(9)
-        _tabPages(1) = tabstrip1
-        _tabPages(2) = Tabstrip2
-        _tabPages(3) = Tabstrip3
-        _tabPages(4) = Tabstrip4
-        _tabPages(5) = Tabstrip5
+        _tabPages(1) = TabPage1
+        _tabPages(2) = TabPageAdvFilters
+        _tabPages(3) = TabPageMolecularSpecies
+        _tabPages(4) = TabPageAbsCoef
+        _tabPages(5) = Tab6
         _tabPages(6) = TabPageA
         _tabPages(7) = TabPageB
-        _tabPages(8) = tabstrip8
+        _tabPages(8) = TabPageC
         _tabPages(9) = TabPageD
 
     End Sub
@@ -169,7 +169,7 @@ Partial Public Class calcform
 
     Private Sub OnControlAdded(ByVal e As Object, ByVal args As System.Windows.Forms.ControlEventArgs)
     End Sub
-    Private Sub OnBeforeNodeSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs)
+    Private Sub OnBeforeNodeSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TreeViews.BeforeSelect
         ' Validation runs before the selection changes, except when no node has been selected yet.
         If _selectedNode IsNot Nothing Then
             PerformValidation()
@@ -181,7 +181,7 @@ Partial Public Class calcform
         End Get
         Set(ByVal value As String)
             _unitSystem = value
-            formstep5.CbDonVi.Text = _unitSystem
+            My.Forms.mainform.ToolStripTextBox.Text = _unitSystem
         End Set
     End Property
     Public Property SavedFilename As String

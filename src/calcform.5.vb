@@ -51,7 +51,7 @@ Partial Public Class calcform
                         ' Tube length uses the long-length unit set, unlike tube diameter and
                         ' gauge, which use the short-length set.
                         If IsNumeric(e.Text) Then
-                            Me.TubeLength = UnitConversion.ConvertUnitValueFromName(Me.TubeLengthUnitLabel.Text, UnitConversion.UnitCode.LongLength, CSng(e.Text), UnitConversion.UnitKind.LongLength)
+                            Me.TubeLength = UnitConversion.ConvertUnitValueFromName(Me.Label75.Text, UnitConversion.UnitCode.LongLength, CSng(e.Text), UnitConversion.UnitKind.LongLength)
                         Else
                             Me.TubeLength = 0
                         End If
@@ -95,7 +95,7 @@ Partial Public Class calcform
                         End If
                     Case "OutletTempTubesideInput"
                         If IsNumeric(e.Text) Then
-                            Me.OutletTempTubeside = UnitConversion.ConvertUnitValueFromName(Me.OutletTempTubesideUnitLabel.Text, UnitConversion.UnitCode.Temp, CSng(e.Text), UnitConversion.UnitKind.Temperature)
+                            Me.OutletTempTubeside = UnitConversion.ConvertUnitValueFromName(Me.EventLabel35.Text, UnitConversion.UnitCode.Temp, CSng(e.Text), UnitConversion.UnitKind.Temperature)
                         Else
                             Me.OutletTempTubeside = 0
                         End If
@@ -185,13 +185,13 @@ Partial Public Class calcform
                         End If
                     Case "TubesideHTChiTRANInput"
                         If IsNumeric(e.Unit) Then
-                            Me.TubesideHTChiTRAN = UnitConversion.ConvertUnitValueFromName(Me.SetPasteButton.Text, UnitConversion.UnitCode.HTC, CSng(e.Unit), UnitConversion.UnitKind.HeatTransferCoefficient)
+                            Me.TubesideHTChiTRAN = UnitConversion.ConvertUnitValueFromName(Me.Label18.Text, UnitConversion.UnitCode.HTC, CSng(e.Unit), UnitConversion.UnitKind.HeatTransferCoefficient)
                         Else
                             Me.TubesideHTChiTRAN = 0
                         End If
                     Case "CrossFlowPresDropInput"
                         If IsNumeric(e.Unit) Then
-                            Me.TotalPresDrophiTRAN = UnitConversion.ConvertUnitValueFromName(Me.SetUndoButton.Text, UnitConversion.UnitCode.Pressure, CSng(e.Unit), UnitConversion.UnitKind.Pressure)
+                            Me.TotalPresDrophiTRAN = UnitConversion.ConvertUnitValueFromName(Me.Label15.Text, UnitConversion.UnitCode.Pressure, CSng(e.Unit), UnitConversion.UnitKind.Pressure)
                         Else
                             Me.TotalPresDrophiTRAN = 0
                         End If

@@ -46,7 +46,7 @@ Partial Public Class calcform
                 End If
                 ' This copies the raw combo text, not the parsed value. An entry such as "abc"
                 ' appears as typed in the nozzle-detail box while NumTubePassesBundle holds 0.
-                Me.TextBox_Hit_NzlDet_TubePasesBunele.Text = Me.NumberComboBox_TubePassBundle.Text
+                Me.TextBox1.Text = Me.NumberComboBox_TubePassBundle.Text
             Case "ComboBox_Normal_Total_Tubes_Bundle"
                 ' This follows the same rule as the tube passes: CInt for numeric text, 0
                 ' otherwise.
@@ -80,7 +80,7 @@ Partial Public Class calcform
     Private Sub OnAdvancedToggled(ByVal e As Object, ByVal [as] As EventArgs)
         'user selects to go to HiTRAN with wall tube program to get the tubw wall 
         '  temperature or not to go to the tube wall program
-        If MethodRadioButton_Go_TW_Prog.Checked Then
+        If CheckRadio48.Checked Then
             Me.ButtonInstr_Wall_Temp.BackColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Control)
             Me.Label_Inlet_Outlet_Tubeside.Visible = False
             Me.CheckBox_InOut_TubesideHTC.Visible = False
@@ -103,7 +103,7 @@ Partial Public Class calcform
             ' update all the fields
             ' labels and textboxes
 
-            Me.TextBox_HitranPartNum.Text = Utilities.RemoveSeparators(HitranPartNum)
+            Me.txtImportASPI.Text = Utilities.RemoveSeparators(HitranPartNum)
 
             Me.TextBoxN.Text = CaseDescription
 
@@ -120,7 +120,7 @@ Partial Public Class calcform
             Me.ComboBoxA.Text = MaterialRequired
 
             'unit changes
-            Me.TextBox_Normal_Total_Flowrate.Text = CStr(UnitConversion.ConvertUnitValueToName(5, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
+            Me.KeyTextBox53.Text = CStr(UnitConversion.ConvertUnitValueToName(5, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
 
             ' The unit label is replaced only when a unit name was stored. An empty or Nothing
             ' unit leaves the label the form already shows, while the value above is still
@@ -131,7 +131,7 @@ Partial Public Class calcform
 
             If Not String.IsNullOrEmpty(AllowTubesidePresDrop_Units) Then Me.EventLabel34.Text = AllowTubesidePresDrop_Units
             ' allowed presure drop
-            Me.TextBox_HitNum_Nzl_Det_AllowableNozzlePresDrop.Text = CStr(UnitConversion.ConvertUnitValueToName(15, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure))
+            Me.KeyTextBox38.Text = CStr(UnitConversion.ConvertUnitValueToName(15, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure))
 
             If Not String.IsNullOrEmpty(NozzlePresDrop_Units) Then Me.EventLabel33.Text = NozzlePresDrop_Units
             ' inlet shell temp
@@ -149,15 +149,15 @@ Partial Public Class calcform
             'outlet tubeside temp
             Me.KeyTextBox40.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempTubeside_Units, OutletTempTubeside, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(OutletTempTubeside_Units) Then Me.ComboBox_Hit_Nzl_Dtl_OutletTempTubesideUnits.Text = OutletTempTubeside_Units
+            If Not String.IsNullOrEmpty(OutletTempTubeside_Units) Then Me.EventLabel35.Text = OutletTempTubeside_Units
             ' inlet wall temp
             Me.KeyTextBox46.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletWallTemp_Units, InletWallTemp, UnitConversion.UnitKind.Temperature))
 
             If Not String.IsNullOrEmpty(InletWallTemp_Units) Then Me.EventLabel44.Text = InletWallTemp_Units
             'outlet wall temp
-            Me.TextBox_Hit_Nzl_Dtl_OutletTempWall.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
+            Me.KeyTextBox45.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.ComboBox_Hit_Nzl_Dtl_OutletTempTubesideUnits.Text = OutletTempWall_Units
+            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.EventLabel35.Text = OutletTempWall_Units
             'flow direction 
             Me.TextBox_Shellside_FlowDirection.Text = ShellsideFlowDirection
             ' shell side htc
@@ -171,21 +171,21 @@ Partial Public Class calcform
             ' tubepasses bundle
             Me.NumberComboBox_TubePassBundle.Text = CStr(NumTubePassesBundle)
             'tube od
-            Me.TextBox_Hit_Nzl_Det_Tube_OD.Text = CStr(UnitConversion.ConvertUnitValueToName(1, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength))
+            Me.txtTemper7.Text = CStr(UnitConversion.ConvertUnitValueToName(1, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength))
 
-            If Not String.IsNullOrEmpty(TubeOD_Units) Then Me.ComboBox_Hit_Nzl_Det_Tube_OD_Units.Text = TubeOD_Units
+            If Not String.IsNullOrEmpty(TubeOD_Units) Then Me.Label77.Text = TubeOD_Units
             'wall thickness
-            Me.TextBox_Hit_Nzl_Det_Tube_Wall_Thickness.Text = CStr(UnitConversion.ConvertUnitValueToName(1, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength))
+            Me.txtPress7.Text = CStr(UnitConversion.ConvertUnitValueToName(1, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength))
 
             If Not String.IsNullOrEmpty(WallThickness_Units) Then Me.EventLabel1.Text = WallThickness_Units
             'total tubes bundle
             Me.ComboBox_Normal_Total_Tubes_Bundle.Text = CStr(TotalTubesBundle)
             'tubes lengths
-            Me.TextBox_Hit_Nzl_Det_Tube_Length.Text = CStr(UnitConversion.ConvertUnitValueToName(4, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength))
+            Me.txtFactor7.Text = CStr(UnitConversion.ConvertUnitValueToName(4, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength))
 
-            If Not String.IsNullOrEmpty(TubeLength_Units) Then Me.ComboBox_Hit_Nzl_Det_Tube_Length_Units.Text = TubeLength_Units
+            If Not String.IsNullOrEmpty(TubeLength_Units) Then Me.Label75.Text = TubeLength_Units
             'tubeside density inlet
-            Me.TextBox_Hit_Nzl_Det_DensityInlet.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density))
+            Me.TextBoxE.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density))
 
             If Not String.IsNullOrEmpty(DensityInlet_Units) Then Me.LabelI.Text = DensityInlet_Units
             'tubeside specific heat inlet
@@ -197,7 +197,7 @@ Partial Public Class calcform
 
             If Not String.IsNullOrEmpty(FluidViscosityInlet_Units) Then Me.LabelF.Text = FluidViscosityInlet_Units
             ' tubeside conductivity inlet
-            Me.TextBox_Hit_Nzl_Det_ConductivityInlet.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
+            Me.TextBoxF.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
 
             If Not String.IsNullOrEmpty(ConductivityInlet_Units) Then Me.LabelH.Text = ConductivityInlet_Units
             'tubeside density outlet
@@ -215,7 +215,7 @@ Partial Public Class calcform
 
             If Not String.IsNullOrEmpty(FluidViscosityOutlet_Units) Then Me.LabelB.Text = FluidViscosityOutlet_Units
             'tubeside conductivity outlet
-            Me.TextBox_Hit_Nzl_Det_ConductivityOutlet.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity))
+            Me.TextBoxB.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity))
 
             If Not String.IsNullOrEmpty(ConductivityOutlet_Units) Then Me.LabelD.Text = ConductivityOutlet_Units
             'wall viscosity inlet
@@ -255,8 +255,8 @@ Partial Public Class calcform
             ' redo validation
             PerformValidation()
             ' set menu buttons
-            Me.SetPasteButton.Text = Me.EventLabel17.Text
-            Me.SetUndoButton.Text = Me.EventLabel34.Text
+            Me.Label18.Text = Me.EventLabel17.Text
+            Me.Label15.Text = Me.EventLabel34.Text
 
             ' The end-of-retrieval message appears only when Utilities.HasRun is True.
             If Utilities.HasRun Then MessageBox.Show("End Retrieval")

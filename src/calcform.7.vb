@@ -53,19 +53,19 @@ Partial Public Class calcform
             FluidViscoWallOutlet_Units = UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.DynamicViscosity, UnitsPerCalc)
 
             'populate the form fields and controls with the stored values
-            ptc_hitran_part_number.Text = Utilities.RemoveSeparators(HitranPartNum)
+            txtImportASPI.Text = Utilities.RemoveSeparators(HitranPartNum)
             ' These plain text fields are copied unconverted and get no parsing step.
             TextBoxN.Text = CaseDescription
             ChangeTextBox55.Text = FluidName
             TextBoxO.Text = JobRunNumber
             TextBoxP.Text = ItemNumber
             GetInputBox.Text = RemarksSpec
-            ptc_bundle_type.Text = BundleType
+            cmbLineShape7.Text = BundleType
             ComboBoxA.Text = MaterialRequired
 
             ' The source and target unit names are the same field, which was set to the default
             ' symbol just above.
-            ptc_tube_flow_rate.Text = CStr(UnitConversion.ConvertUnitValueByNames(TotalFlowRate_Units, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
+            KeyTextBox53.Text = CStr(UnitConversion.ConvertUnitValueByNames(TotalFlowRate_Units, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
             ' An empty symbol leaves the label's current text in place rather than blanking it.
             ' The same rule applies to every value/label pair below.
             If Not String.IsNullOrEmpty(TotalFlowRate_Units) Then
@@ -73,7 +73,7 @@ Partial Public Class calcform
             End If
             ' Each value box is followed by its own ParseInputValues call, so that step runs once
             ' per field after the text is set.
-            ParseInputValues(ptc_tube_flow_rate)
+            ParseInputValues(KeyTextBox53)
 
             KeyTextBox39.Text = CStr(UnitConversion.ConvertUnitValueByNames(AllowTubesidePresDrop_Units, AllowTubesidePresDrop_Units, AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure))
             If Not String.IsNullOrEmpty(AllowTubesidePresDrop_Units) Then
@@ -108,7 +108,7 @@ Partial Public Class calcform
 
             KeyTextBox40.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempTubeside_Units, OutletTempTubeside_Units, OutletTempTubeside, UnitConversion.UnitKind.Temperature))
             If Not String.IsNullOrEmpty(OutletTempTubeside_Units) Then
-                ptc_units_outlet_temp_tubeside.Text = OutletTempTubeside_Units
+                EventLabel35.Text = OutletTempTubeside_Units
             End If
             ParseInputValues(KeyTextBox40)
 
@@ -119,11 +119,11 @@ Partial Public Class calcform
             End If
             ParseInputValues(KeyTextBox46)
 
-            ptc_outlet_wall_temp.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempWall_Units, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
+            KeyTextBox45.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempWall_Units, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
             If Not String.IsNullOrEmpty(OutletTempWall_Units) Then
                 EventLabel43.Text = OutletTempWall_Units
             End If
-            ParseInputValues(ptc_outlet_wall_temp)
+            ParseInputValues(KeyTextBox45)
 
             KeyTextBox31.Text = CStr(UnitConversion.ConvertUnitValueByNames(ShellsideHTC_Units, ShellsideHTC_Units, ShellsideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
             If Not String.IsNullOrEmpty(ShellsideHTC_Units) Then
@@ -167,15 +167,15 @@ Partial Public Class calcform
 
             ptc_tube_length.Text = UnitConversion.ConvertUnitValueByNames(TubeLength_Units, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength)
             If Not String.IsNullOrEmpty(TubeLength_Units) Then
-                ptc_units_tube_length.Text = TubeLength_Units
+                Label75.Text = TubeLength_Units
             End If
             ParseInputValues(ptc_tube_length)
 
-            ptc_density_inlet.Text = UnitConversion.ConvertUnitValueByNames(DensityInlet_Units, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density)
+            TextBoxE.Text = UnitConversion.ConvertUnitValueByNames(DensityInlet_Units, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density)
             If Not String.IsNullOrEmpty(DensityInlet_Units) Then
                 LabelI.Text = DensityInlet_Units
             End If
-            ParseInputValues(ptc_density_inlet)
+            ParseInputValues(TextBoxE)
 
             TextBoxG.Text = UnitConversion.ConvertUnitValueByNames(SpecificHeatInlet_Units, SpecificHeatInlet_Units, SpecificHeatInlet, UnitConversion.UnitKind.SpecificHeat)
             If Not String.IsNullOrEmpty(SpecificHeatInlet_Units) Then
@@ -189,11 +189,11 @@ Partial Public Class calcform
             End If
             ParseInputValues(TextBoxH)
 
-            ptc_thermal_cond_inlet.Text = CStr(UnitConversion.ConvertUnitValueByNames(ConductivityInlet_Units, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
+            TextBoxF.Text = CStr(UnitConversion.ConvertUnitValueByNames(ConductivityInlet_Units, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
             If Not String.IsNullOrEmpty(ConductivityInlet_Units) Then
                 LabelH.Text = ConductivityInlet_Units
             End If
-            ParseInputValues(ptc_thermal_cond_inlet)
+            ParseInputValues(TextBoxF)
 
             TextBoxA.Text = UnitConversion.ConvertUnitValueByNames(DensityOutlet_Units, DensityOutlet_Units, DensityOutlet, UnitConversion.UnitKind.Density)
             If Not String.IsNullOrEmpty(DensityOutlet_Units) Then
@@ -213,11 +213,11 @@ Partial Public Class calcform
             End If
             ParseInputValues(TextBoxD)
 
-            ptc_thermal_cond_outlet.Text = UnitConversion.ConvertUnitValueByNames(ConductivityOutlet_Units, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity)
+            TextBoxB.Text = UnitConversion.ConvertUnitValueByNames(ConductivityOutlet_Units, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity)
             If Not String.IsNullOrEmpty(ConductivityOutlet_Units) Then
                 LabelD.Text = ConductivityOutlet_Units
             End If
-            ParseInputValues(ptc_thermal_cond_outlet)
+            ParseInputValues(TextBoxB)
 
 
             TextBoxJ.Text = UnitConversion.ConvertUnitValueByNames(FluidViscoWallInlet_Units, FluidViscoWallInlet_Units, FluidViscoWallInlet, UnitConversion.UnitKind.DynamicViscosity)
@@ -273,13 +273,13 @@ Partial Public Class calcform
     ''' content in those boxes is lost.
     ''' </summary>
     Private Sub SyncDisplayedUnits()
-        ptc_shellsideid_textbox.Text = EventLabel34.Text
-        ptc_tubessideID_textbox.Text = KeyTextBox39.Text
-        ptc_numpasses_textbox.Text = ptc_num_passes.Text
-        ptc_baffle_spacing_textbox.Text = EventLabel34.Text
-        ptc_inlet_nozzle_dia_textbox.Text = ptc_nozzle_pressure_drop.Text
-        ptc_inside_nozzle_def_textbox.Text = EventLabel33.Text
-        ptc_outlet_nozzle_dia_textbox.Text = EventLabel34.Text
+        lblMaxPercent.Text = EventLabel34.Text
+        txtMaxP2.Text = KeyTextBox39.Text
+        TextBox1.Text = ptc_num_passes.Text
+        Label15.Text = EventLabel34.Text
+        txtQ3.Text = ptc_nozzle_pressure_drop.Text
+        Label27.Text = EventLabel33.Text
+        Label36.Text = EventLabel34.Text
     End Sub
 
     ''' <summary>
@@ -295,14 +295,14 @@ Partial Public Class calcform
             ' including its designer text, becomes the stored unit.
             TubeOD_Units = ptc_units_tube_od.Text
             WallThickness_Units = EventLabel1.Text
-            TubeLength_Units = ptc_units_tube_length.Text
+            TubeLength_Units = Label75.Text
             TotalFlowRate_Units = EventLabel52.Text
             TubesideHTC_Units = EventLabel17.Text
             ShellsideHTC_Units = EventLabel27.Text
             InletTempShellside_Units = EventLabel28.Text
             OutletTempShellside_Units = EventLabel26.Text
             InletTempTubeside_Units = EventLabel36.Text
-            OutletTempTubeside_Units = ptc_units_outlet_temp_tubeside.Text
+            OutletTempTubeside_Units = EventLabel35.Text
             InletWallTemp_Units = EventLabel44.Text
             OutletTempWall_Units = EventLabel43.Text
             AllowTubesidePresDrop_Units = EventLabel34.Text
@@ -335,7 +335,7 @@ Partial Public Class calcform
     ''' including keys that do not change the text.
     ''' </summary>
     Private Sub MarkChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        valueChangedFlag = True
+        _changesMade = True
         _isDirty = True
     End Sub
 
@@ -362,7 +362,7 @@ Partial Public Class calcform
 
         ' A failed check only sets the flag and the remaining checks still run, so every invalid
         ' control on this page gets its error provider mark at once instead of only the first one.
-        If Not Utilities.ValidateAboveZero(ptc_bundle_type, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(cmbLineShape7, ptc_error_provider) Then failure = True
 
         ' These are the 6 mm and 42 mm tube OD limits, converted into whatever unit the tube OD
         ' label shows. With millimetres selected they stay 6 and 42.

@@ -15,7 +15,7 @@ Partial Public Class calcform
     ''' and 8 stop the run with a message-only report. Any other nonzero code still produces the
     ''' full report, with its status text placed in the footer.
     ''' </summary>
-    Private Sub CalculateAndReport(ByVal noteText As String)
+    Private Sub CalculateAndReport(ByVal noteText As String) Handles ImageListProvider.CalculationDone
 
         'Checking for missing viscosities. If missing then this is fatal to calculations so exit.
         _errorCode = GetImageListProvider.HiPerfCheckMissingViscosities()
@@ -118,20 +118,20 @@ Partial Public Class calcform
 
         ' The text box holds the part number with separators removed, while HitranPartNum keeps it
         ' as returned. RecalculatePressureDrop pads the text box form and passes that on.
-        PartNumberTextBox.Text = Utilities.RemoveSeparators(GetImageListProvider.GetPartNumber())
+        txtImportASPI.Text = Utilities.RemoveSeparators(GetImageListProvider.GetPartNumber())
         HitranPartNum = GetImageListProvider.GetPartNumber()
 
         TubesideHTChiTRAN = GetImageListProvider.GetTubesideHTC()
-        HtcHitranTextBox.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
+        PictureBox6.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
 
         TotalPresDrophiTRAN = GetImageListProvider.GetTotalPresDrop()
-        PresDropHitranTextBox.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+        ComboBoxIsoSpeciesStepOpt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
         SyncDisplayedUnits()
 
         ' Both drops are treated as kPa and added before conversion. For example, a 12 kPa nozzle
         ' drop plus a 48 kPa bundle drop shows as 60 kPa.
-        TotalPresDropTextBox.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+        txtE3.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
         ' These provider results are passed in fixed pairs as the first arguments below. _fouling,
         ' _outletPressure and _totalPressureDrop feed the inlet, outlet and mean calls to
@@ -215,38 +215,38 @@ Partial Public Class calcform
         headerText = headerText.Replace(StringTable.GetString(-1645759351), RemarksSpec)
         headerText = headerText.Replace(StringTable.GetString(-1645759298), MaterialRequired)
         headerText = headerText.Replace(StringTable.GetString(-1645759268), BundleType)
-        headerText = headerText.Replace(StringTable.GetString(-1645759292), StringTable.GetString(-1645759249) & TubeOdUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645759292), StringTable.GetString(-1645759249) & Label77.Text & StringTable.GetString(-1645772688))
         ' The bore is taken from the text boxes in display units rather than from _DTube. CSng
         ' throws if either box is not numeric.
-        headerText = headerText.Replace(StringTable.GetString(-1645759257), CStr(CSng(TubeODTextBox.Text) - 2 * CSng(WallThicknessTextBox.Text)) & StringTable.GetString(-1645759219) & TubeODTextBox.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645759225), StringTable.GetString(-1645759249) & TubeLengthUnitLabel.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645759196), TubeLengthTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759257), CStr(CSng(txtTemper7.Text) - 2 * CSng(txtPress7.Text)) & StringTable.GetString(-1645759219) & txtTemper7.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759225), StringTable.GetString(-1645759249) & Label75.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645759196), txtFactor7.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645759156), CStr(NumTubePassesBundle))
         headerText = headerText.Replace(StringTable.GetString(-1645759117), CStr(TotalTubesBundle))
         headerText = headerText.Replace(StringTable.GetString(-1645759087), FluidName)
         headerText = headerText.Replace(StringTable.GetString(-1645759044), StringTable.GetString(-1645759249) & EventLabel52.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645759065), FlowRateTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759065), KeyTextBox53.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645759027), StringTable.GetString(-1645759249) & EventLabel34.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645758996), KeyTextBox39.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757943), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757910), PresDropHitranTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757910), ComboBoxIsoSpeciesStepOpt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757880), StringTable.GetString(-1645759249) & EventLabel33.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757847), NozzlePresDropTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757847), KeyTextBox38.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757803), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757769), CStr(_combinedPressureDrop))
         headerText = headerText.Replace(StringTable.GetString(-1645757740), StringTable.GetString(-1645759249) & EventLabel36.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757712), KeyTextBox41.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757721), StringTable.GetString(-1645759249) & ExtraUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757721), StringTable.GetString(-1645759249) & EventLabel35.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757692), KeyTextBox40.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757652), StringTable.GetString(-1645759249) & HtcUnitLabel.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757614), HtcHitranTextBox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757614), PictureBox6.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757573), ChoiceCombo15.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757544), KeyTextBox14.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757568), StringTable.GetString(-1645759249) & EventLabel9.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757523), ChangeTextBox13.Text)
 
-        detailText = detailText.Replace(StringTable.GetString(-1645757482), ReportValueTextBox1.Text & StringTable.GetString(-1645772729) & LabelI.Text & StringTable.GetString(-1645757445) & TextBoxA.Text & StringTable.GetString(-1645772729) & LabelE.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645757450), ReportValueTextBox2.Text & StringTable.GetString(-1645772729) & LabelH.Text & StringTable.GetString(-1645757445) & ReportValueTextBox3.Text & StringTable.GetString(-1645772729) & LabelD.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645757482), TextBoxE.Text & StringTable.GetString(-1645772729) & LabelI.Text & StringTable.GetString(-1645757445) & TextBoxA.Text & StringTable.GetString(-1645772729) & LabelE.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645757450), TextBoxF.Text & StringTable.GetString(-1645772729) & LabelH.Text & StringTable.GetString(-1645757445) & TextBoxB.Text & StringTable.GetString(-1645772729) & LabelD.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645758448), TextBoxG.Text & StringTable.GetString(-1645772729) & LabelG.Text & StringTable.GetString(-1645757445) & TextBoxC.Text & StringTable.GetString(-1645772729) & LabelC.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645758458), TextBoxH.Text & StringTable.GetString(-1645772729) & LabelF.Text & StringTable.GetString(-1645757445) & TextBoxD.Text & StringTable.GetString(-1645772729) & LabelB.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645758432), TextBoxJ.Text & StringTable.GetString(-1645772729) & LabelK.Text & StringTable.GetString(-1645757445) & TextBoxI.Text & StringTable.GetString(-1645772729) & LabelJ.Text & StringTable.GetString(-1645772688))
@@ -309,7 +309,7 @@ Partial Public Class calcform
     ''' <summary>
     ''' Shows the error number and the message in one exclamation dialog.
     ''' </summary>
-    Private Sub ShowError(ByVal errorNumber As Integer, ByVal message As String)
+    Private Sub ShowError(ByVal errorNumber As Integer, ByVal message As String) Handles ImageListProvider.CalculationFailed
 
         MessageBox.Show(StringTable.GetString(-1645756765) & errorNumber & StringTable.GetString(-1645761735) & message, StringTable.GetString(-1645762597), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
@@ -398,7 +398,7 @@ Partial Public Class calcform
 
             ' This call produces the results that the Get methods read in CalculateAndReport, so
             ' it has to run before the report is built.
-            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, NassCheckbox.Checked, Utilities.PadToFiftyChars(PartNumberTextBox.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.MainForm.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
+            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, chkASPI.Checked, Utilities.PadToFiftyChars(txtImportASPI.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.MainForm.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
 
             ' Text that is not numeric leaves the previous _accumulator in place, so the chart
             ' keeps its last limit.

@@ -1,6 +1,179 @@
 Partial Class calcform
     Inherits System.Windows.Forms.Form
 
+    Friend WithEvents TabPageImportLibASPI As System.Windows.Forms.TabPage
+    Friend WithEvents txtImportASPI As System.Windows.Forms.TextBox
+    Friend WithEvents lblASPI As System.Windows.Forms.Label
+    Friend WithEvents chkASPI As System.Windows.Forms.CheckBox
+    Friend WithEvents TreeViews As System.Windows.Forms.TreeView
+    Friend WithEvents cmdSearch As System.Windows.Forms.Button
+    Friend WithEvents salesweb As System.Windows.Forms.PictureBox
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GetOpenButton As System.Windows.Forms.Button
+    Friend WithEvents rtbVar As System.Windows.Forms.RichTextBox
+    Friend WithEvents TabPageAdvFilters As System.Windows.Forms.TabPage
+    Friend WithEvents lblXunits As System.Windows.Forms.Label
+    Friend WithEvents HelpPic4 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblLabels As System.Windows.Forms.Label
+    Friend WithEvents TabPageMolecularSpecies As System.Windows.Forms.TabPage
+    Friend WithEvents SetSaveButton As System.Windows.Forms.Button
+    Friend WithEvents GetPrintButton As System.Windows.Forms.Button
+    Friend WithEvents GetChart As Gigasoft.ProEssentials.Pesgo
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMaxP2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtQ3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtE3 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxIsoSpeciesStepOpt As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxPercent As System.Windows.Forms.Label
+    Friend WithEvents lblMolecInfo1 As System.Windows.Forms.Label
+    Friend WithEvents lblMolecInfo2 As System.Windows.Forms.Label
+    Friend WithEvents lblMolecInfo3 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxs7 As System.Windows.Forms.ComboBox
+    Friend WithEvents PictureBox21 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents TabPageAbsCoef As System.Windows.Forms.TabPage
+    Friend WithEvents SetCopyButton As System.Windows.Forms.Button
+    Friend WithEvents SetPasteButton As System.Windows.Forms.Button
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents cmbLineShape7 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents txtStrCont7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents txtPress7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFactor7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label69 As System.Windows.Forms.TextBox
+    Friend WithEvents txtTemper7 As System.Windows.Forms.TextBox
+    Friend WithEvents EventLabel1 As System.Windows.Forms.Label
+    Friend WithEvents Group3 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelAB As System.Windows.Forms.Label
+    Friend WithEvents TextBoxN As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxO As System.Windows.Forms.TextBox
+    Friend WithEvents LabelAC As System.Windows.Forms.Label
+    Friend WithEvents TextBoxP As System.Windows.Forms.TextBox
+    Friend WithEvents LabelAD As System.Windows.Forms.Label
+    Friend WithEvents GetInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents GetStatusLabel As System.Windows.Forms.Label
+    Friend WithEvents LabelAA As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxA As System.Windows.Forms.ComboBox
+    Friend WithEvents Picture4 As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab6 As System.Windows.Forms.TabPage
+    Friend WithEvents GetExportButton As System.Windows.Forms.Button
+    Friend WithEvents SetImportButton As System.Windows.Forms.Button
+    Friend WithEvents Group8 As System.Windows.Forms.GroupBox
+    Friend WithEvents EventLabel9 As System.Windows.Forms.Label
+    Friend WithEvents ChangeTextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents KeyTextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents ChoiceCombo15 As System.Windows.Forms.ComboBox
+    Friend WithEvents Group16 As System.Windows.Forms.GroupBox
+    Friend WithEvents EventLabel17 As System.Windows.Forms.Label
+    Friend WithEvents KeyTextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents lblUnits As System.Windows.Forms.Label
+    Friend WithEvents Group20 As System.Windows.Forms.GroupBox
+    Friend WithEvents ChoiceCombo25 As System.Windows.Forms.ComboBox
+    Friend WithEvents EventLabel26 As System.Windows.Forms.Label
+    Friend WithEvents EventLabel27 As System.Windows.Forms.Label
+    Friend WithEvents EventLabel28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents KeyTextBox30 As System.Windows.Forms.TextBox
+    Friend WithEvents KeyTextBox31 As System.Windows.Forms.TextBox
+    Friend WithEvents KeyTextBox32 As System.Windows.Forms.TextBox
+    Friend WithEvents EventLabel33 As System.Windows.Forms.Label
+    Friend WithEvents EventLabel34 As System.Windows.Forms.Label
+    Friend WithEvents EventLabel35 As System.Windows.Forms.Label
+    Friend WithEvents EventLabel36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents KeyTextBox38 As System.Windows.Forms.TextBox
+    Friend WithEvents KeyTextBox39 As System.Windows.Forms.TextBox
+    Friend WithEvents KeyTextBox40 As System.Windows.Forms.TextBox
+    Friend WithEvents KeyTextBox41 As System.Windows.Forms.TextBox
+    Friend WithEvents Group42 As System.Windows.Forms.GroupBox
+    Friend WithEvents EventLabel43 As System.Windows.Forms.Label
+    Friend WithEvents EventLabel44 As System.Windows.Forms.Label
+    Friend WithEvents KeyTextBox45 As System.Windows.Forms.TextBox
+    Friend WithEvents KeyTextBox46 As System.Windows.Forms.TextBox
+    Friend WithEvents OptionRadio47 As System.Windows.Forms.RadioButton
+    Friend WithEvents CheckRadio48 As System.Windows.Forms.RadioButton
+    Friend WithEvents Picture49 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Group51 As System.Windows.Forms.GroupBox
+    Friend WithEvents EventLabel52 As System.Windows.Forms.Label
+    Friend WithEvents KeyTextBox53 As System.Windows.Forms.TextBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents ChangeTextBox55 As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents TabPageA As System.Windows.Forms.TabPage
+    Friend WithEvents GetClearButton As System.Windows.Forms.Button
+    Friend WithEvents GetUndoButton As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxA As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelB As System.Windows.Forms.Label
+    Friend WithEvents TextBoxA As System.Windows.Forms.TextBox
+    Friend WithEvents LabelC As System.Windows.Forms.Label
+    Friend WithEvents TextBoxB As System.Windows.Forms.TextBox
+    Friend WithEvents LabelD As System.Windows.Forms.Label
+    Friend WithEvents TextBoxC As System.Windows.Forms.TextBox
+    Friend WithEvents LabelE As System.Windows.Forms.Label
+    Friend WithEvents TextBoxD As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxB As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelF As System.Windows.Forms.Label
+    Friend WithEvents TextBoxE As System.Windows.Forms.TextBox
+    Friend WithEvents LabelG As System.Windows.Forms.Label
+    Friend WithEvents TextBoxF As System.Windows.Forms.TextBox
+    Friend WithEvents LabelH As System.Windows.Forms.Label
+    Friend WithEvents TextBoxG As System.Windows.Forms.TextBox
+    Friend WithEvents LabelI As System.Windows.Forms.Label
+    Friend WithEvents TextBoxH As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxC As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelJ As System.Windows.Forms.Label
+    Friend WithEvents LabelK As System.Windows.Forms.Label
+    Friend WithEvents TextBoxI As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxJ As System.Windows.Forms.TextBox
+    Friend WithEvents LabelL As System.Windows.Forms.Label
+    Friend WithEvents RadioButtonA As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButtonB As System.Windows.Forms.RadioButton
+    Friend WithEvents LabelM As System.Windows.Forms.Label
+    Friend WithEvents LabelN As System.Windows.Forms.Label
+    Friend WithEvents LabelO As System.Windows.Forms.Label
+    Friend WithEvents LabelP As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxA As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelQ As System.Windows.Forms.Label
+    Friend WithEvents TabPageB As System.Windows.Forms.TabPage
+    Friend WithEvents GetRedoButton As System.Windows.Forms.Button
+    Friend WithEvents GetHelpButton As System.Windows.Forms.Button
+    Friend WithEvents ButtonA As System.Windows.Forms.Button
+    Friend WithEvents RichTextBoxA As System.Windows.Forms.RichTextBox
+    Friend WithEvents PictureBoxB As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelR As System.Windows.Forms.Label
+    Friend WithEvents TabPageC As System.Windows.Forms.TabPage
+    Friend WithEvents GetCloseButton As System.Windows.Forms.Button
+    Friend WithEvents LabelS As System.Windows.Forms.Label
+    Friend WithEvents LabelT As System.Windows.Forms.Label
+    Friend WithEvents LabelU As System.Windows.Forms.Label
+    Friend WithEvents LabelV As System.Windows.Forms.Label
+    Friend WithEvents LabelW As System.Windows.Forms.Label
+    Friend WithEvents TextBoxK As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxL As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxM As System.Windows.Forms.TextBox
+    Friend WithEvents LabelX As System.Windows.Forms.Label
+    Friend WithEvents ButtonB As System.Windows.Forms.Button
+    Friend WithEvents LabelY As System.Windows.Forms.Label
+    Friend WithEvents LabelZ As System.Windows.Forms.Label
+    Friend WithEvents PictureBoxC As System.Windows.Forms.PictureBox
+    Friend WithEvents TabPageD As System.Windows.Forms.TabPage
+    Friend WithEvents RichTextBoxB As System.Windows.Forms.RichTextBox
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -420,7 +593,7 @@ Partial Class calcform
         Me.TabPage1.Controls.Add(Me.GetOpenButton)
         Me.TabPage1.Controls.Add(Me.rtbVar)
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
-        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Name = StringTable.GetString(-1645770796)
         Me.TabPage1.Size = New System.Drawing.Size(593, 571)
         Me.TabPage1.TabIndex = 6
         Me.TabPage1.Text = "Pre-Def Vars"
@@ -461,7 +634,7 @@ Partial Class calcform
         Me.TabPageAdvFilters.Controls.Add(Me.lblLabels)
         Me.TabPageAdvFilters.ImageIndex = 1
         Me.TabPageAdvFilters.Location = New System.Drawing.Point(4, 22)
-        Me.TabPageAdvFilters.Name = "TabPageAdvFilters"
+        Me.TabPageAdvFilters.Name = StringTable.GetString(-1645771704)
         Me.TabPageAdvFilters.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageAdvFilters.Size = New System.Drawing.Size(593, 571)
         Me.TabPageAdvFilters.TabIndex = 0
@@ -516,7 +689,7 @@ Partial Class calcform
         Me.TabPageMolecularSpecies.Controls.Add(Me.Label71)
         Me.TabPageMolecularSpecies.ImageIndex = 2
         Me.TabPageMolecularSpecies.Location = New System.Drawing.Point(4, 22)
-        Me.TabPageMolecularSpecies.Name = "TabPageMolecularSpecies"
+        Me.TabPageMolecularSpecies.Name = StringTable.GetString(-1645771552)
         Me.TabPageMolecularSpecies.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageMolecularSpecies.Size = New System.Drawing.Size(593, 571)
         Me.TabPageMolecularSpecies.TabIndex = 1
@@ -723,7 +896,7 @@ Partial Class calcform
         '
         Me.ComboBoxIsoSpeciesStepOpt.BackColor = System.Drawing.SystemColors.Control
         Me.ComboBoxIsoSpeciesStepOpt.Location = New System.Drawing.Point(224, 46)
-        Me.ComboBoxIsoSpeciesStepOpt.Name = "ComboBoxIsoSpeciesStepOpt"
+        Me.ComboBoxIsoSpeciesStepOpt.Name = "CrossFlowPresDropInput"
         Me.ComboBoxIsoSpeciesStepOpt.ReadOnly = True
         Me.ComboBoxIsoSpeciesStepOpt.Size = New System.Drawing.Size(69, 20)
         Me.ComboBoxIsoSpeciesStepOpt.TabIndex = 4
@@ -733,7 +906,7 @@ Partial Class calcform
         Me.PictureBox6.BackColor = System.Drawing.SystemColors.Control
         Me.PictureBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PictureBox6.Location = New System.Drawing.Point(224, 18)
-        Me.PictureBox6.Name = "PictureBox6"
+        Me.PictureBox6.Name = "TubesideHTChiTRANInput"
         Me.PictureBox6.ReadOnly = True
         Me.PictureBox6.Size = New System.Drawing.Size(69, 20)
         Me.PictureBox6.TabIndex = 1
@@ -843,7 +1016,7 @@ Partial Class calcform
         Me.TabPageAbsCoef.Controls.Add(Me.Label5)
         Me.TabPageAbsCoef.ImageIndex = 4
         Me.TabPageAbsCoef.Location = New System.Drawing.Point(4, 22)
-        Me.TabPageAbsCoef.Name = "TabPageAbsCoef"
+        Me.TabPageAbsCoef.Name = StringTable.GetString(-1645770432)
         Me.TabPageAbsCoef.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageAbsCoef.Size = New System.Drawing.Size(593, 571)
         Me.TabPageAbsCoef.TabIndex = 2
@@ -903,7 +1076,7 @@ Partial Class calcform
         Me.cmbLineShape7.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.cmbLineShape7.FormattingEnabled = True
         Me.cmbLineShape7.Location = New System.Drawing.Point(31, 42)
-        Me.cmbLineShape7.Name = "cmbLineShape7"
+        Me.cmbLineShape7.Name = "TextBox_BundleType"
         Me.cmbLineShape7.Size = New System.Drawing.Size(137, 21)
         Me.cmbLineShape7.TabIndex = 1
         '
@@ -919,7 +1092,7 @@ Partial Class calcform
         'txtStrCont7
         '
         Me.txtStrCont7.Location = New System.Drawing.Point(369, 99)
-        Me.txtStrCont7.Name = "txtStrCont7"
+        Me.txtStrCont7.Name = "ComboBox_Normal_Total_Tubes_Bundle"
         Me.txtStrCont7.Size = New System.Drawing.Size(79, 20)
         Me.txtStrCont7.TabIndex = 14
         '
@@ -957,14 +1130,14 @@ Partial Class calcform
         'txtPress7
         '
         Me.txtPress7.Location = New System.Drawing.Point(368, 42)
-        Me.txtPress7.Name = "txtPress7"
+        Me.txtPress7.Name = "MaterialsGaugeInput"
         Me.txtPress7.Size = New System.Drawing.Size(51, 20)
         Me.txtPress7.TabIndex = 6
         '
         'txtFactor7
         '
         Me.txtFactor7.Location = New System.Drawing.Point(31, 99)
-        Me.txtFactor7.Name = "txtFactor7"
+        Me.txtFactor7.Name = "MaterialsTubelengthInput"
         Me.txtFactor7.Size = New System.Drawing.Size(50, 20)
         Me.txtFactor7.TabIndex = 9
         '
@@ -1002,14 +1175,14 @@ Partial Class calcform
         'Label69
         '
         Me.Label69.Location = New System.Drawing.Point(202, 99)
-        Me.Label69.Name = "Label69"
+        Me.Label69.Name = "NumberComboBox_TubePassBundle"
         Me.Label69.Size = New System.Drawing.Size(79, 20)
         Me.Label69.TabIndex = 12
         '
         'txtTemper7
         '
         Me.txtTemper7.Location = New System.Drawing.Point(202, 42)
-        Me.txtTemper7.Name = "txtTemper7"
+        Me.txtTemper7.Name = "MaterialsTubeodInput"
         Me.txtTemper7.Size = New System.Drawing.Size(58, 20)
         Me.txtTemper7.TabIndex = 3
         '
@@ -1068,14 +1241,14 @@ Partial Class calcform
         'TextBoxN
         '
         Me.TextBoxN.Location = New System.Drawing.Point(158, 28)
-        Me.TextBoxN.Name = "TextBoxN"
+        Me.TextBoxN.Name = "TextBox_HitNum_CaseDes"
         Me.TextBoxN.Size = New System.Drawing.Size(290, 20)
         Me.TextBoxN.TabIndex = 19
         '
         'TextBoxO
         '
         Me.TextBoxO.Location = New System.Drawing.Point(158, 54)
-        Me.TextBoxO.Name = "TextBoxO"
+        Me.TextBoxO.Name = "TextBox_Job_Run_Num"
         Me.TextBoxO.Size = New System.Drawing.Size(159, 20)
         Me.TextBoxO.TabIndex = 17
         '
@@ -1091,7 +1264,7 @@ Partial Class calcform
         'TextBoxP
         '
         Me.TextBoxP.Location = New System.Drawing.Point(158, 80)
-        Me.TextBoxP.Name = "TextBoxP"
+        Me.TextBoxP.Name = "TextBox_Item_Num"
         Me.TextBoxP.Size = New System.Drawing.Size(159, 20)
         Me.TextBoxP.TabIndex = 15
         '
@@ -1108,7 +1281,7 @@ Partial Class calcform
         '
         Me.GetInputBox.Location = New System.Drawing.Point(158, 109)
         Me.GetInputBox.Multiline = True
-        Me.GetInputBox.Name = "GetInputBox"
+        Me.GetInputBox.Name = "TextBox_HitNum_RemarksSpec"
         Me.GetInputBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.GetInputBox.Size = New System.Drawing.Size(288, 44)
         Me.GetInputBox.TabIndex = 13
@@ -1136,7 +1309,7 @@ Partial Class calcform
         Me.ComboBoxA.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.ComboBoxA.FormattingEnabled = True
         Me.ComboBoxA.Location = New System.Drawing.Point(158, 169)
-        Me.ComboBoxA.Name = "ComboBoxA"
+        Me.ComboBoxA.Name = "TextBox_MaterialRequired"
         Me.ComboBoxA.Size = New System.Drawing.Size(159, 21)
         Me.ComboBoxA.TabIndex = 11
         '
@@ -1185,7 +1358,7 @@ Partial Class calcform
         Me.Tab6.Controls.Add(Me.Group51)
         Me.Tab6.ImageIndex = 5
         Me.Tab6.Location = New System.Drawing.Point(4, 22)
-        Me.Tab6.Name = "TabPage3"
+        Me.Tab6.Name = StringTable.GetString(-1645769332)
         Me.Tab6.Padding = New System.Windows.Forms.Padding(3)
         Me.Tab6.Size = New System.Drawing.Size(593, 571)
         Me.Tab6.TabIndex = 3
@@ -1285,14 +1458,14 @@ Partial Class calcform
         'ChangeTextBox13
         '
         Me.ChangeTextBox13.Location = New System.Drawing.Point(140, 75)
-        Me.ChangeTextBox13.Name = "txtTemper6"
+        Me.ChangeTextBox13.Name = "TextBox_FoulingType"
         Me.ChangeTextBox13.Size = New System.Drawing.Size(96, 20)
         Me.ChangeTextBox13.TabIndex = 6
         '
         'KeyTextBox14
         '
         Me.KeyTextBox14.Location = New System.Drawing.Point(140, 49)
-        Me.KeyTextBox14.Name = "txtPress6"
+        Me.KeyTextBox14.Name = "FoulingResistanceTubeInput"
         Me.KeyTextBox14.Size = New System.Drawing.Size(96, 20)
         Me.KeyTextBox14.TabIndex = 3
         '
@@ -1302,7 +1475,7 @@ Partial Class calcform
         Me.ChoiceCombo15.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.ChoiceCombo15.FormattingEnabled = True
         Me.ChoiceCombo15.Location = New System.Drawing.Point(140, 22)
-        Me.ChoiceCombo15.Name = "ChoiceCombo15"
+        Me.ChoiceCombo15.Name = "TextBox_Fouling_Tendency"
         Me.ChoiceCombo15.Size = New System.Drawing.Size(96, 21)
         Me.ChoiceCombo15.TabIndex = 1
         '
@@ -1337,7 +1510,7 @@ Partial Class calcform
         'KeyTextBox18
         '
         Me.KeyTextBox18.Location = New System.Drawing.Point(161, 41)
-        Me.KeyTextBox18.Name = "KeyTextBox18"
+        Me.KeyTextBox18.Name = "TubesideHTCInput"
         Me.KeyTextBox18.Size = New System.Drawing.Size(82, 20)
         Me.KeyTextBox18.TabIndex = 1
         '
@@ -1417,7 +1590,7 @@ Partial Class calcform
         Me.ChoiceCombo25.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.ChoiceCombo25.FormattingEnabled = True
         Me.ChoiceCombo25.Location = New System.Drawing.Point(24, 70)
-        Me.ChoiceCombo25.Name = "ChoiceCombo25"
+        Me.ChoiceCombo25.Name = "TextBox_Shellside_FlowDirection"
         Me.ChoiceCombo25.Size = New System.Drawing.Size(156, 21)
         Me.ChoiceCombo25.TabIndex = 2
         '
@@ -1475,21 +1648,21 @@ Partial Class calcform
         'KeyTextBox30
         '
         Me.KeyTextBox30.Location = New System.Drawing.Point(62, 244)
-        Me.KeyTextBox30.Name = "txtStrongLineFreqStart"
+        Me.KeyTextBox30.Name = "OutletTempShellsideInput"
         Me.KeyTextBox30.Size = New System.Drawing.Size(84, 20)
         Me.KeyTextBox30.TabIndex = 10
         '
         'KeyTextBox31
         '
         Me.KeyTextBox31.Location = New System.Drawing.Point(24, 127)
-        Me.KeyTextBox31.Name = "txtStrongLineFreqEnd"
+        Me.KeyTextBox31.Name = "ShellsideHTCInput"
         Me.KeyTextBox31.Size = New System.Drawing.Size(84, 20)
         Me.KeyTextBox31.TabIndex = 4
         '
         'KeyTextBox32
         '
         Me.KeyTextBox32.Location = New System.Drawing.Point(62, 218)
-        Me.KeyTextBox32.Name = "KeyTextBox32"
+        Me.KeyTextBox32.Name = "InletTempShellsideInput"
         Me.KeyTextBox32.Size = New System.Drawing.Size(84, 20)
         Me.KeyTextBox32.TabIndex = 7
         '
@@ -1561,28 +1734,28 @@ Partial Class calcform
         'KeyTextBox38
         '
         Me.KeyTextBox38.Location = New System.Drawing.Point(164, 372)
-        Me.KeyTextBox38.Name = "KeyTextBox38"
+        Me.KeyTextBox38.Name = "NozzlePresDropInput"
         Me.KeyTextBox38.Size = New System.Drawing.Size(84, 20)
         Me.KeyTextBox38.TabIndex = 12
         '
         'KeyTextBox39
         '
         Me.KeyTextBox39.Location = New System.Drawing.Point(164, 343)
-        Me.KeyTextBox39.Name = "KeyTextBox39"
+        Me.KeyTextBox39.Name = "TubesidePresDropInput"
         Me.KeyTextBox39.Size = New System.Drawing.Size(84, 20)
         Me.KeyTextBox39.TabIndex = 9
         '
         'KeyTextBox40
         '
         Me.KeyTextBox40.Location = New System.Drawing.Point(75, 293)
-        Me.KeyTextBox40.Name = "KeyTextBox40"
+        Me.KeyTextBox40.Name = "OutletTempTubesideInput"
         Me.KeyTextBox40.Size = New System.Drawing.Size(57, 20)
         Me.KeyTextBox40.TabIndex = 5
         '
         'KeyTextBox41
         '
         Me.KeyTextBox41.Location = New System.Drawing.Point(75, 267)
-        Me.KeyTextBox41.Name = "KeyTextBox41"
+        Me.KeyTextBox41.Name = "MaterialsFoulingfactorInput"
         Me.KeyTextBox41.Size = New System.Drawing.Size(57, 20)
         Me.KeyTextBox41.TabIndex = 4
         '
@@ -1632,14 +1805,14 @@ Partial Class calcform
         'KeyTextBox45
         '
         Me.KeyTextBox45.Location = New System.Drawing.Point(24, 68)
-        Me.KeyTextBox45.Name = "KeyTextBox45"
+        Me.KeyTextBox45.Name = "OutletTempWallInput"
         Me.KeyTextBox45.Size = New System.Drawing.Size(70, 20)
         Me.KeyTextBox45.TabIndex = 4
         '
         'KeyTextBox46
         '
         Me.KeyTextBox46.Location = New System.Drawing.Point(24, 42)
-        Me.KeyTextBox46.Name = "KeyTextBox46"
+        Me.KeyTextBox46.Name = "InletWallTempInput"
         Me.KeyTextBox46.Size = New System.Drawing.Size(70, 20)
         Me.KeyTextBox46.TabIndex = 2
         '
@@ -1719,7 +1892,7 @@ Partial Class calcform
         'KeyTextBox53
         '
         Me.KeyTextBox53.Location = New System.Drawing.Point(157, 49)
-        Me.KeyTextBox53.Name = "txtStrongLineMinPercent"
+        Me.KeyTextBox53.Name = "VolumeMassInput"
         Me.KeyTextBox53.Size = New System.Drawing.Size(87, 20)
         Me.KeyTextBox53.TabIndex = 4
         '
@@ -1736,7 +1909,7 @@ Partial Class calcform
         'ChangeTextBox55
         '
         Me.ChangeTextBox55.Location = New System.Drawing.Point(157, 19)
-        Me.ChangeTextBox55.Name = "ChangeTextBox55"
+        Me.ChangeTextBox55.Name = "TextBox_HitNum_FluidName"
         Me.ChangeTextBox55.Size = New System.Drawing.Size(135, 20)
         Me.ChangeTextBox55.TabIndex = 2
         '
@@ -1794,7 +1967,7 @@ Partial Class calcform
         Me.TabPageA.Controls.Add(Me.LabelQ)
         Me.TabPageA.ImageIndex = 6
         Me.TabPageA.Location = New System.Drawing.Point(4, 22)
-        Me.TabPageA.Name = "TabPageAllSpAbsCoef"
+        Me.TabPageA.Name = StringTable.GetString(-1645767291)
         Me.TabPageA.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageA.Size = New System.Drawing.Size(593, 571)
         Me.TabPageA.TabIndex = 4
@@ -1858,7 +2031,7 @@ Partial Class calcform
         'TextBoxA
         '
         Me.TextBoxA.Location = New System.Drawing.Point(29, 39)
-        Me.TextBoxA.Name = "TextBoxA"
+        Me.TextBoxA.Name = "DensityOutletInput"
         Me.TextBoxA.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxA.TabIndex = 0
         '
@@ -1879,7 +2052,7 @@ Partial Class calcform
         'TextBoxB
         '
         Me.TextBoxB.Location = New System.Drawing.Point(29, 71)
-        Me.TextBoxB.Name = "TextBoxB"
+        Me.TextBoxB.Name = "ConductivityOutletInput"
         Me.TextBoxB.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxB.TabIndex = 2
         '
@@ -1900,7 +2073,7 @@ Partial Class calcform
         'TextBoxC
         '
         Me.TextBoxC.Location = New System.Drawing.Point(29, 103)
-        Me.TextBoxC.Name = "TextBoxC"
+        Me.TextBoxC.Name = "SpecificHeatOutletInput"
         Me.TextBoxC.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxC.TabIndex = 4
         '
@@ -1921,7 +2094,7 @@ Partial Class calcform
         'TextBoxD
         '
         Me.TextBoxD.Location = New System.Drawing.Point(29, 131)
-        Me.TextBoxD.Name = "TextBoxD"
+        Me.TextBoxD.Name = "FluidViscosityOutletInput"
         Me.TextBoxD.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxD.TabIndex = 6
         '
@@ -1959,7 +2132,7 @@ Partial Class calcform
         'TextBoxE
         '
         Me.TextBoxE.Location = New System.Drawing.Point(32, 39)
-        Me.TextBoxE.Name = "TextBoxE"
+        Me.TextBoxE.Name = "DensityInletInput"
         Me.TextBoxE.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxE.TabIndex = 0
         '
@@ -1980,7 +2153,7 @@ Partial Class calcform
         'TextBoxF
         '
         Me.TextBoxF.Location = New System.Drawing.Point(32, 71)
-        Me.TextBoxF.Name = "TextBoxF"
+        Me.TextBoxF.Name = "ConductivityInletInput"
         Me.TextBoxF.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxF.TabIndex = 2
         '
@@ -2001,7 +2174,7 @@ Partial Class calcform
         'TextBoxG
         '
         Me.TextBoxG.Location = New System.Drawing.Point(32, 103)
-        Me.TextBoxG.Name = "TextBoxG"
+        Me.TextBoxG.Name = "SpecificHeatInletInput"
         Me.TextBoxG.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxG.TabIndex = 4
         '
@@ -2022,7 +2195,7 @@ Partial Class calcform
         'TextBoxH
         '
         Me.TextBoxH.Location = New System.Drawing.Point(32, 131)
-        Me.TextBoxH.Name = "TextBoxH"
+        Me.TextBoxH.Name = "FluidViscosityInletInput"
         Me.TextBoxH.Size = New System.Drawing.Size(72, 20)
         Me.TextBoxH.TabIndex = 6
         '
@@ -2073,14 +2246,14 @@ Partial Class calcform
         'TextBoxI
         '
         Me.TextBoxI.Location = New System.Drawing.Point(331, 45)
-        Me.TextBoxI.Name = "TextBoxI"
+        Me.TextBoxI.Name = "FluidViscoWallOutletInput"
         Me.TextBoxI.Size = New System.Drawing.Size(86, 20)
         Me.TextBoxI.TabIndex = 5
         '
         'TextBoxJ
         '
         Me.TextBoxJ.Location = New System.Drawing.Point(122, 45)
-        Me.TextBoxJ.Name = "TextBoxJ"
+        Me.TextBoxJ.Name = "FluidViscoWallInletInput"
         Me.TextBoxJ.Size = New System.Drawing.Size(86, 20)
         Me.TextBoxJ.TabIndex = 3
         '
@@ -2183,7 +2356,7 @@ Partial Class calcform
         Me.TabPageB.Controls.Add(Me.LabelR)
         Me.TabPageB.ImageIndex = 8
         Me.TabPageB.Location = New System.Drawing.Point(4, 22)
-        Me.TabPageB.Name = "TabPageB"
+        Me.TabPageB.Name = StringTable.GetString(-1645764911)
         Me.TabPageB.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageB.Size = New System.Drawing.Size(593, 571)
         Me.TabPageB.TabIndex = 5
@@ -2276,7 +2449,7 @@ Partial Class calcform
         Me.TabPageC.Controls.Add(Me.LabelZ)
         Me.TabPageC.Controls.Add(Me.PictureBoxC)
         Me.TabPageC.Location = New System.Drawing.Point(4, 22)
-        Me.TabPageC.Name = "TabPage8"
+        Me.TabPageC.Name = StringTable.GetString(-1645764647)
         Me.TabPageC.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageC.Size = New System.Drawing.Size(593, 571)
         Me.TabPageC.TabIndex = 7
@@ -2419,7 +2592,7 @@ Partial Class calcform
         Me.TabPageD.BackColor = System.Drawing.SystemColors.Window
         Me.TabPageD.Controls.Add(Me.RichTextBoxB)
         Me.TabPageD.Location = New System.Drawing.Point(4, 22)
-        Me.TabPageD.Name = "TabPageVersion"
+        Me.TabPageD.Name = StringTable.GetString(-1645765271)
         Me.TabPageD.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageD.Size = New System.Drawing.Size(593, 571)
         Me.TabPageD.TabIndex = 8

@@ -213,10 +213,10 @@ Partial Public Class mainform
                             ' always unticks it. Non-integer text throws.
                             If CInt(reader.ReadString) = 1 Then
                                 If My_DLLAuthorisationLevel > 0 And My_DLLAuthorisationLevel <= 3 Then
-                                    calcform.ProcessOptimisationItem.Checked = True
+                                    calcform.chkASPI.Checked = True
                                 End If
                             Else
-                                calcform.ProcessOptimisationItem.Checked = False
+                                calcform.chkASPI.Checked = False
                             End If
 
 

@@ -29,7 +29,7 @@ Public Class preferencesform
         EnableValuesGraphChk.Checked = SettingsAccess.GetSettings().DataValuesInGraphDisplay
         EnableDebuggingChk.Checked = SettingsAccess.GetSettings().DebuggingMode
         'Checks to see if the hidden features should be visible
-        If CurrentDLL.My_DLLAuthorisationLevel = 1 Then
+        If My.Forms.mainform.My_DLLAuthorisationLevel = 1 Then
 
             HiddenFeaturesBox.Visible = True
         Else

@@ -1,0 +1,127 @@
+Partial Public Class mainform
+
+    ''' <summary>
+    ''' The attribute of a case-file element that holds the value's units (see ReadUnitsAttribute).
+    ''' </summary>
+    Private Const TextAttribute As String = "Units"
+
+    ''' <summary>
+    ''' Opens a new, empty calculation window in this window. It becomes the active MDI child, which
+    ''' is how the callers find it.
+    ''' </summary>
+    Public Sub NewCalculationForm()
+        Dim NewCalc As New calcform()
+        NewCalc.MdiParent = Me
+        NewCalc.Show()
+    End Sub
+
+    Private Sub NewCalculationClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem08.Click, ToolStripButton01.Click
+        NewCalculationForm()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the active calculation. The file name is asked for when ShowSaveDialog is set or when
+    ''' the case has never been saved; otherwise the case goes back to its own file.
+    ''' </summary>
+    Public Sub SaveCalc(ByVal ShowSaveDialog As Boolean)
+        Dim ActiveCalc = DirectCast(ActiveMdiChild, calcform)
+        If ActiveCalc Is Nothing Then Exit Sub
+
+        Dim Filename As String = ActiveCalc.SavedFilename
+        If ShowSaveDialog OrElse Not ActiveCalc.SavedYet OrElse String.IsNullOrEmpty(Filename) Then
+            SaveFileDialog.Filter = "HiT calculation files (*.hvd)|*.hvd|All files (*.*)|*.*"
+            SaveFileDialog.Title = "Save the Calculation"
+            SaveFileDialog.DefaultExt = "hvd"
+            SaveFileDialog.FileName = ActiveCalc.Text
+            If Not String.IsNullOrEmpty(SettingsAccess.GetSettings().HITFileDirectory) Then
+                SaveFileDialog.InitialDirectory = SettingsAccess.GetSettings().HITFileDirectory
+            End If
+            If SaveFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
+            Filename = SaveFileDialog.FileName
+        End If
+
+        SaveCalcReport(Filename, ActiveCalc)
+        ActiveCalc.SavedFilename = Filename
+        ActiveCalc.SavedYet = True
+        ActiveCalc.ChangesMadeSinceSaved = False
+        SettingsAccess.GetSettings().HITFileDirectory = System.IO.Path.GetDirectoryName(Filename)
+        RecentFilesList.AddFile(Filename)
+    End Sub
+
+    ''' <summary>
+    ''' Writes one case-file element holding the value, with its units in the TextAttribute
+    ''' attribute (spaces as underscores, as ReadUnitsAttribute reads them back).
+    ''' </summary>
+    Private Sub writeelement(ByVal writer As System.Xml.XmlWriter, ByVal ElementName As String, ByVal Value As String, ByVal Units As String)
+        writer.WriteStartElement(ElementName)
+        If Not String.IsNullOrEmpty(Units) Then writer.WriteAttributeString(TextAttribute, Replace(Units, " ", "_"))
+        writer.WriteString(Value)
+        writer.WriteEndElement()
+    End Sub
+
+    Private Function GetToolStripLabel03() As ToolStripLabel
+        Return ToolStripLabel03
+    End Function
+
+    Private Function GetToolStripLabel04() As ToolStripLabel
+        Return ToolStripLabel04
+    End Function
+
+    ' Other names the code uses for this window's parts.
+    Private ReadOnly Property RecentFilesList As RecentFilesMenu
+        Get
+            Return MyMrulist
+        End Get
+    End Property
+
+    Private ReadOnly Property FormPrintDocument As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+        Get
+            Return PrintForm
+        End Get
+    End Property
+
+    Private ReadOnly Property ContinueCalcInHTPButton As ToolStripDropDownButton
+        Get
+            Return ToolStripDropDownButton
+        End Get
+    End Property
+
+    Private ReadOnly Property frmTOC As SplashScreen1
+        Get
+            Return mySplashScreen
+        End Get
+    End Property
+
+    Friend ReadOnly Property CalcToolStrip As ToolStrip
+        Get
+            Return ToolStrip
+        End Get
+    End Property
+
+    Friend ReadOnly Property CalculationToolBar As ToolStrip
+        Get
+            Return ToolStrip
+        End Get
+    End Property
+
+    Friend ReadOnly Property CalculationButtonsToolBar As ToolStrip
+        Get
+            Return ToolStrip
+        End Get
+    End Property
+
+    Friend ReadOnly Property ViewStandardCalcsToolStripMenuItem As ToolStripMenuItem
+        Get
+            Return ToolStripMenuItem07
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Reads a case file of the exchanger-design program into the new window through the COM
+    ''' reader that OpenHitFile created.
+    ''' </summary>
+    Private Sub FileOpen_HTRI_htri_file_import(ByVal CurrentCalcForm As calcform, ByVal FileName As String)
+        _runtimeStateB = _comObject
+        read_htri_import_file(CurrentCalcForm)
+    End Sub
+End Class
