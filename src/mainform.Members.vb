@@ -15,6 +15,29 @@ Partial Public Class mainform
         NewCalc.Show()
     End Sub
 
+    ''' <summary>
+    ''' Shows the splash, builds the recent-files list under File, Recent and fills the status bar.
+    ''' </summary>
+    Private Sub MainformLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        mySplashScreen.Show()
+        MyMrulist = New RecentFilesMenu(Application.ProductName, ToolStripMenuItem17, 8)
+        MyMrulist.AddListener(AddressOf OpenCalcFile)
+        GetToolStripLabel03().Text = T1_0reference_data.StandardSpecNumText
+        GetToolStripLabel04().Text = T1_0reference_data.StandardTubeSpecText
+    End Sub
+
+    Private Sub CloseSplash() Handles mySplashScreen.TimerExpired
+        mySplashScreen.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The calculation windows close first, each asking to save its changes; the settings are
+    ''' saved as the program ends.
+    ''' </summary>
+    Private Sub MainformClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        SettingsAccess.GetSettings().Save()
+    End Sub
+
     Private Sub NewCalculationClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem08.Click, ToolStripButton01.Click
         NewCalculationForm()
     End Sub
