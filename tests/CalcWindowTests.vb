@@ -1,14 +1,39 @@
 Public Class CalcWindowTests
 
-    <Fact>
-    Public Sub FileNewOpensACalculationWindowOnItsIntroductionPage()
+    Private Shared Function NewCalculation(ByVal closer As DialogCloser) As hitransp.calcform
         Dim main = hitransp.My.MyProject.Forms.mainform
         main.Show()
+        main.ToolStripMenuItem08.PerformClick()
+        Return DirectCast(main.ActiveMdiChild, hitransp.calcform)
+    End Function
+
+    <Fact>
+    Public Sub FileNewOpensACalculationWindowOnItsIntroductionPage()
         Using closer As New DialogCloser()
-            main.ToolStripMenuItem08.PerformClick()
-            Dim calc = DirectCast(main.ActiveMdiChild, hitransp.calcform)
-            Assert.NotNull(calc)
+            Dim calc = NewCalculation(closer)
             Assert.Equal("-1645770796", calc.TabControl2.SelectedTab.Name)
+            Assert.Single(calc.TabControl2.TabPages)
+            calc.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NextAndPreviousWalkThePagesInOrder()
+        Using closer As New DialogCloser()
+            Dim calc = NewCalculation(closer)
+            Dim nextButtons = {calc.GetOpenButton, calc.SetPasteButton, calc.SetImportButton, calc.GetUndoButton, calc.GetPrintButton, calc.GetHelpButton}
+            Dim previousButtons = {calc.SetCopyButton, calc.GetExportButton, calc.GetClearButton, calc.SetSaveButton, calc.GetRedoButton, calc.GetCloseButton}
+            Dim pages = {calc.TabPage1, calc.TabPageAbsCoef, calc.Tab6, calc.TabPageA, calc.TabPageMolecularSpecies, calc.TabPageB, calc.TabPageC}
+            For i = 0 To nextButtons.Length - 1
+                Assert.Same(pages(i), calc.TabControl2.SelectedTab)
+                nextButtons(i).PerformClick()
+            Next
+            Assert.Same(pages(6), calc.TabControl2.SelectedTab)
+            For i = previousButtons.Length - 1 To 0 Step -1
+                previousButtons(i).PerformClick()
+                Assert.Same(pages(i), calc.TabControl2.SelectedTab)
+            Next
+            calc.Close()
         End Using
     End Sub
 End Class
