@@ -163,7 +163,7 @@ Partial Public Class mainform
 
 #Region "Table of Contents"
 
-    Private Sub NewCalcMenuClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NewCalcMenuClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem02.Click, ToolStripButton02.Click
         ' Passing an empty name makes OpenCalc show the file dialog.
         OpenCalc(String.Empty)
     End Sub
@@ -355,7 +355,7 @@ Partial Public Class mainform
         System.Windows.Forms.SendKeys.Send("{F3}")
     End Sub
 
-    Private Sub SaveCalcClick(sender As Object, e As EventArgs)
+    Private Sub SaveCalcClick(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click, ToolStripButton03.Click, ToolStripMenuItem22.Click
         SaveCalc(True)
     End Sub
 
