@@ -122,7 +122,7 @@ Partial Public Class mainform
             writeelement(writer, "Conductivity", Utilities.NormalizeDecimalSeparator(CStr(cf.ConductivityInlet)), cf.ConductivityInlet_Units)
             writeelement(writer, "Outlet_Density", Utilities.NormalizeDecimalSeparator(CStr(cf.DensityOutlet)), cf.DensityOutlet_Units)
             writeelement(writer, "Outlet_Specific_Heat", Utilities.NormalizeDecimalSeparator(CStr(cf.SpecificHeatOutlet)), cf.SpecificHeatOutlet_Units)
-            writeelement(writer, "Outlet_Fluid_Viscosity", Utilities.NormalizeDecimalSeparator(CStr(cf.FluidViscosityOutlet)), cf.FluidViscoWallOutlet_Units)
+            writeelement(writer, "Outlet_Fluid_Viscosity", Utilities.NormalizeDecimalSeparator(CStr(cf.FluidViscosityOutlet)), cf.FluidViscosityOutlet_Units)
             writeelement(writer, "Outlet_Conductivity", Utilities.NormalizeDecimalSeparator(CStr(cf.ConductivityOutlet)), cf.ConductivityOutlet_Units)
             writer.WriteEndElement()    'end inlet
 

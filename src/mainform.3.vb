@@ -28,17 +28,17 @@ Partial Public Class mainform
                 reader.Read()
                 If reader.NodeType = XmlNodeType.Element Then
                     Select Case reader.Name
-                        Case "CaseDescription" : calcform.CaseDescription = reader.ReadString()
-                        Case "FluidName" : calcform.FluidName = reader.ReadString()
-                        Case "JobRunNumber" : calcform.JobRunNumber = reader.ReadString()
-                        Case "JobRunNumber" : calcform.JobRunNumber = reader.ReadString()
-                        Case "ItemNumber" : calcform.ItemNumber = reader.ReadString()
-                        Case "RemarksSpec" : calcform.RemarksSpec = reader.ReadString()
-                        Case "BundleType" : calcform.BundleType = reader.ReadString()
-                        Case "HitranPartNum" : calcform.HitranPartNum = reader.ReadString()
-                        Case "MaterialRequired" : calcform.MaterialRequired = reader.ReadString()
+                        Case "Case_Description" : calcform.CaseDescription = reader.ReadString()
+                        Case "Fluid_Name" : calcform.FluidName = reader.ReadString()
+                        Case "Job_Run_No" : calcform.JobRunNumber = reader.ReadString()
+                        Case "Job_Plan_No" : calcform.JobRunNumber = reader.ReadString()
+                        Case "Item_No" : calcform.ItemNumber = reader.ReadString()
+                        Case "Remarks" : calcform.RemarksSpec = reader.ReadString()
+                        Case "Bundle_Type" : calcform.BundleType = reader.ReadString()
+                        Case "Part_Number" : calcform.HitranPartNum = reader.ReadString()
+                        Case "Material_Required" : calcform.MaterialRequired = reader.ReadString()
 
-                        Case "TotalFlowRate"
+                        Case "Total_Flow_Rate"
                             ' The units must be read before ReadString, because ReadString moves
                             ' the reader off the start tag and its attributes. AttributeText is
                             ' rewritten on every call, so an element without attributes keeps the
@@ -50,12 +50,12 @@ Partial Public Class mainform
                             ' number throws and ends the import.
                             calcform.TotalFlowRate = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadString()))
 
-                        Case "AllowTubesidePresDrop"
+                        Case "Allowable_Tubeside_Press_Drop"
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.AllowTubesidePresDrop_Units = AttributeText
                             calcform.AllowTubesidePresDrop = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadString()))
 
-                        Case "NozzlePresDrop"
+                        Case "Nozzle_Press_Drop"
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.NozzlePresDrop_Units = AttributeText
                             calcform.NozzlePresDrop = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadString()))
@@ -64,144 +64,144 @@ Partial Public Class mainform
                         ' ReadElementString checks the name, returns the text and leaves the
                         ' reader on the next sibling. The children must therefore appear in
                         ' exactly this order, or an XmlException ends the whole import.
-                        Case "TemperaturesShellTube"
+                        Case "Temperatures"
                             reader.Read()
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.InletTempShellside_Units = AttributeText
-                            calcform.InletTempShellside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("InletTempShellside")))
+                            calcform.InletTempShellside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Inlet_Temp_Shellside")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.OutletTempShellside_Units = AttributeText
-                            calcform.OutletTempShellside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("OutletTempShellside")))
+                            calcform.OutletTempShellside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Outlet_Temp_Shellside")))
 
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.InletTempTubeside_Units = AttributeText
-                            calcform.InletTempTubeside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("InletTempTubeside")))
+                            calcform.InletTempTubeside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Inlet_Temp_Tubeside")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.OutletTempTubeside_Units = AttributeText
-                            calcform.OutletTempTubeside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("OutletTempTubeside")))
+                            calcform.OutletTempTubeside = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Outlet_Temp_Tubeside")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.InletWallTemp_Units = AttributeText
-                            ' The file element is InletTempWall while the property is
+                            ' The file element is Inlet_Tube_Wall_Temp while the property is
                             ' InletWallTemp. Both names must stay as they are.
-                            calcform.InletWallTemp = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("InletTempWall")))
+                            calcform.InletWallTemp = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Inlet_Tube_Wall_Temp")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.OutletTempWall_Units = AttributeText
-                            calcform.OutletTempWall = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("OutletTempWall")))
+                            calcform.OutletTempWall = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Outlet_Tube_Wall_Temp")))
 
-                        Case "ShellsideFlowDirection" : calcform.ShellsideFlowDirection = reader.ReadString()
+                        Case "Shellside_Flow_Direction" : calcform.ShellsideFlowDirection = reader.ReadString()
 
-                        Case "HeatTranferCoefficients"
+                        Case "Calulated_HTC_Coefficients"
                             reader.Read()
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.ShellsideHTC_Units = AttributeText
-                            calcform.ShellsideHTC = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("ShellsideHTC")))
+                            calcform.ShellsideHTC = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Shellside_HTC")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.TubesideHTC_Units = AttributeText
-                            calcform.TubesideHTC = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("TubesideHTC")))
+                            calcform.TubesideHTC = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Tubeside_HTC")))
 
-                        Case "FoulingResistances"
+                        Case "Fouling_Factors"
                             reader.Read()
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
-                            calcform.FoulingResistShell = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("FoulingResistShell")))
+                            calcform.FoulingResistShell = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Fouling_Resist_shell")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.FoulingResistTube_Units = AttributeText
-                            calcform.FoulingResistTube = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("FoulingResistTube")))
+                            calcform.FoulingResistTube = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Fouling_Resist_tube")))
 
-                        Case "FoulingTendency" : calcform.FoulingTendency = reader.ReadString()
+                        Case "Fouling_Tendency" : calcform.FoulingTendency = reader.ReadString()
 
-                        Case "FoulingType" : calcform.FoulingType = reader.ReadString()
+                        Case "Fouling_Type" : calcform.FoulingType = reader.ReadString()
 
                         ' The text is handed over unconverted, so any conversion falls to the
                         ' property's own type.
-                        Case "NumTubePassesBundle" : calcform.NumTubePassesBundle = Utilities.LocalizeDecimalSeparator(reader.ReadString())
+                        Case "No_of_tube_passes_in_bundle" : calcform.NumTubePassesBundle = Utilities.LocalizeDecimalSeparator(reader.ReadString())
 
-                        Case "TubeOD"
+                        Case "Tube_Tolerance"
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.TubeOD_Units = AttributeText
                             calcform.TubeOD = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadString()))
 
-                        Case "WallThickness"
+                        Case "Tube_Wall_Thick"
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.WallThickness_Units = AttributeText
                             calcform.WallThickness = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadString()))
 
-                        Case "TotalTubesBundle" : calcform.TotalTubesBundle = Utilities.LocalizeDecimalSeparator(reader.ReadString())
+                        Case "Total_Tubes_in_bundle" : calcform.TotalTubesBundle = Utilities.LocalizeDecimalSeparator(reader.ReadString())
 
-                        Case "TubeLength"
+                        Case "Tube_OA_Length"
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.TubeLength_Units = AttributeText
                             calcform.TubeLength = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadString()))
 
-                        Case "DensitySpecificVisco"
+                        Case "Inlet_Properties"
                             reader.Read()
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.DensityInlet_Units = AttributeText
-                            calcform.DensityInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("DensityInlet")))
+                            calcform.DensityInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Density")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.SpecificHeatInlet_Units = AttributeText
-                            calcform.SpecificHeatInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("SpecificHeatInlet")))
+                            calcform.SpecificHeatInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Specific_Heat")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.FluidViscosityInlet_Units = AttributeText
-                            calcform.FluidViscosityInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("FluidViscosityInlet")))
+                            calcform.FluidViscosityInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Fluid_Viscosity")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.ConductivityInlet_Units = AttributeText
-                            calcform.ConductivityInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("ConductivityInlet")))
+                            calcform.ConductivityInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Conductivity")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.DensityOutlet_Units = AttributeText
-                            calcform.DensityOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("DensityOutlet")))
+                            calcform.DensityOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Outlet_Density")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.SpecificHeatOutlet_Units = AttributeText
-                            calcform.SpecificHeatOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("SpecificHeatOutlet")))
+                            calcform.SpecificHeatOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Outlet_Specific_Heat")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.FluidViscosityOutlet_Units = AttributeText
-                            calcform.FluidViscosityOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("FluidViscosityOutlet")))
+                            calcform.FluidViscosityOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Outlet_Fluid_Viscosity")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.ConductivityOutlet_Units = AttributeText
-                            calcform.ConductivityOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("ConductivityOutlet")))
+                            calcform.ConductivityOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("Outlet_Conductivity")))
 
 
-                        Case "TubesideDetails"
+                        Case "Temp_at_Wall"
                             reader.Read()
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.FluidViscoWallInlet_Units = AttributeText
-                            calcform.FluidViscoWallInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("FluidViscoWallInlet")))
+                            calcform.FluidViscoWallInlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("MTD_Tubeside_inlet_terms")))
 
                             ReadUnitsAttribute(reader, reader.Name, AttributeText)
                             If AttributeText <> String.Empty Then calcform.FluidViscoWallOutlet_Units = AttributeText
-                            calcform.FluidViscoWallOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("FluidViscoWallOutlet")))
+                            calcform.FluidViscoWallOutlet = CSng(Utilities.LocalizeDecimalSeparator(reader.ReadElementString("MTD_Tubeside_Outlet_terms")))
 
-                        Case "UnitsPerCalc" : calcform.UnitsPerCalc = reader.ReadString()
+                        Case "Process_Option_Selection" : calcform.UnitsPerCalc = reader.ReadString()
 
-                        Case "ProcessOptWalltempProgramSet"
+                        Case "Process_Option_Combinations"
                             reader.Read()
-                            ' Only a Value of 1 sets the flag. Any other integer clears it, and
-                            ' non-integer text throws.
-                            If CInt(reader.ReadElementString("Value")) = 1 Then
+                            ' Only Inlet_Wall_Temp_programed as the calculated option sets the
+                            ' flag. Any other text clears it.
+                            If reader.ReadElementString("Cal_Option_Type_1_Calculated") = "Inlet_Wall_Temp_programed" Then
                                 calcform.ProcessOptWalltempProgramSet = True
                             Else
                                 calcform.ProcessOptWalltempProgramSet = False
                             End If
 
-                        Case "PropOptWallViscoProgramset"
+                        Case "Process_Option_Combinations_2"
                             reader.Read()
-                            If CInt(reader.ReadElementString("Value")) = 1 Then
+                            If reader.ReadElementString("Cal_Option_Type_1_Calculated") = "Inlet_Wall_Temp_programed" Then
                                 calcform.PropOptWallViscoProgramset = True
                             Else
                                 calcform.PropOptWallViscoProgramset = False
