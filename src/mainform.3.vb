@@ -270,7 +270,7 @@ Partial Public Class mainform
             Return False
         End Try
 
-        reader = New XmlTextReader(Application.StartupPath & "hiTRANSPv51slim.xsd")
+        reader = New XmlTextReader(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "hiTRANSPv51slim.xsd"))
 
         doc.Schemas.Add(Nothing, reader)
         ' The result starts as True so that only an exception from Validate can turn it to False.
