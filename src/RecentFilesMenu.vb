@@ -128,7 +128,6 @@ Public NotInheritable Class RecentFilesMenu
 
     Public Sub AddFile(ByVal item As String)
         Try
-            item = UCase(item)
             Dim tmp As Integer = Me.InList(item)
             If tmp > 0 Then _recentList.Remove(tmp)
 
@@ -150,14 +149,13 @@ Public NotInheritable Class RecentFilesMenu
     Private Function InList(ByVal Item As String) As Integer
         Item = UCase(Item)
         For iCnt As Integer = 1 To _recentList.Count
-            If _recentList(iCnt).ToString = Item Then Return iCnt
+            If UCase(_recentList(iCnt).ToString) = Item Then Return iCnt
         Next
         Return 0
     End Function
 
     Public Sub RemoveFile(ByVal item As String)
         Try
-            item = UCase(item)
             Dim tmp As Integer = Me.InList(item)
             If tmp > 0 Then
                 _recentList.Remove(tmp)
