@@ -255,7 +255,7 @@ Partial Public Class mainform
         End Try
     End Sub
 
-    Private Sub ShowPreferences(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowPreferences(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem26.Click
         Dim preferencesForm_a As New preferencesform
         preferencesForm_a.ShowDialog()
     End Sub

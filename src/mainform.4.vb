@@ -326,7 +326,7 @@ Partial Public Class mainform
 
     End Sub
 
-    Private Sub ToggleWindowPanel(sender As Object, e As EventArgs)
+    Private Sub ToggleWindowPanel(sender As Object, e As EventArgs) Handles ToolStripMenuItem07.Click
         'turn the visibility of the panel on or off via the menu option.
         If ToolStripMenuItem07.Checked Then
             ToolStrip.Show()
@@ -341,17 +341,17 @@ Partial Public Class mainform
 
     End Sub
 
-    Private Sub SendShortcutA(sender As Object, e As EventArgs)
+    Private Sub SendShortcutA(sender As Object, e As EventArgs) Handles ToolStripMenuItem33.Click, ToolStripButton07.Click
         ' The key goes to whichever control has focus, as if the user had pressed F1. F2 and F3
         ' below work the same way.
         System.Windows.Forms.SendKeys.Send("{F1}")
     End Sub
 
-    Private Sub SendShortcutB(sender As Object, e As EventArgs)
+    Private Sub SendShortcutB(sender As Object, e As EventArgs) Handles ToolStripButton05.Click
         System.Windows.Forms.SendKeys.Send("{F2}")
     End Sub
 
-    Private Sub SendShortcutC(sender As Object, e As EventArgs)
+    Private Sub SendShortcutC(sender As Object, e As EventArgs) Handles ToolStripButton06.Click
         System.Windows.Forms.SendKeys.Send("{F3}")
     End Sub
 

@@ -42,6 +42,65 @@ Partial Public Class mainform
         NewCalculationForm()
     End Sub
 
+    Private Sub ExitClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem03.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ToggleStatusBar(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem35.Click
+        If ToolStripMenuItem35.Checked Then
+            StatusStrip.Show()
+        Else
+            StatusStrip.Hide()
+        End If
+    End Sub
+
+    Private Sub ArrangeClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem10.Click, ToolStripMenuItem11.Click, ToolStripMenuItem12.Click
+        If sender Is ToolStripMenuItem10 Then
+            LayoutMdi(MdiLayout.Cascade)
+        ElseIf sender Is ToolStripMenuItem11 Then
+            LayoutMdi(MdiLayout.TileVertical)
+        Else
+            LayoutMdi(MdiLayout.TileHorizontal)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The text box that has the focus in the active calculation window, or Nothing.
+    ''' </summary>
+    Private Function FocusedTextBox() As TextBoxBase
+        Dim ActiveCalc = DirectCast(ActiveMdiChild, calcform)
+        If ActiveCalc Is Nothing Then Return Nothing
+        Dim Focused As Control = ActiveCalc.ActiveControl
+        Do While TypeOf Focused Is ContainerControl
+            Focused = DirectCast(Focused, ContainerControl).ActiveControl
+        Loop
+        Return TryCast(Focused, TextBoxBase)
+    End Function
+
+    Private Sub CutClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem19.Click
+        Dim Target As TextBoxBase = FocusedTextBox()
+        If Target IsNot Nothing Then Target.Cut()
+    End Sub
+
+    Private Sub CopyClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem20.Click
+        Dim Target As TextBoxBase = FocusedTextBox()
+        If Target IsNot Nothing Then Target.Copy()
+    End Sub
+
+    Private Sub PasteClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem21.Click
+        Dim Target As TextBoxBase = FocusedTextBox()
+        If Target IsNot Nothing Then Target.Paste()
+    End Sub
+
+    Private Sub AboutClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem05.Click
+        Dim AboutForm As New AboutBox1
+        AboutForm.ShowDialog()
+    End Sub
+
+    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs) Handles HelpHeadsMenuItem.Click
+        Utilities.CheckForUpdates(True)
+    End Sub
+
     ''' <summary>
     ''' Saves the active calculation. The file name is asked for when ShowSaveDialog is set or when
     ''' the case has never been saved; otherwise the case goes back to its own file.
