@@ -174,11 +174,10 @@ Partial Public Class mainform
         End Get
     End Property
 
-    Friend ReadOnly Property CalcToolStrip As ToolStrip
-        Get
-            Return ToolStrip
-        End Get
-    End Property
+    ' The level-1 calculation tool strip. This window has none of its own (its one tool strip holds
+    ' New, Open, Save, Help and the steps, which every level uses), so the strip a calculation
+    ' window shows or hides is not placed on it.
+    Friend ReadOnly CalcToolStrip As New ToolStrip
 
     Friend ReadOnly Property CalculationToolBar As ToolStrip
         Get
