@@ -40,7 +40,7 @@ Partial Public Class mainform
 
     End Sub
 
-    Private Sub ImportHTRIDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ImportHTRIDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConvertMenuItem.Click
 
         Dim CurrentCalcForm As calcform
 
@@ -69,6 +69,7 @@ Partial Public Class mainform
                 ' On failure the new calculation window is closed rather than left empty.
                 If Not ImportHtriExportFile(CurrentCalcForm, ImportFileDialogBox.FileName) Then
                     CurrentCalcForm.Close()
+                    _runtimeStateC.Quit()
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
@@ -92,6 +93,7 @@ Partial Public Class mainform
 
             MessageBox.Show("Error calling HTRI." & vbCrLf &
                             "Install 32-bit MS Office to perform automated HTRI import.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            If _runtimeStateC IsNot Nothing Then _runtimeStateC.Quit()
             Exit Sub
 
         End Try
@@ -150,7 +152,7 @@ Partial Public Class mainform
             htriReader = Nothing
             htriFile = Nothing
 
-            _runtimeStateC.Open(SubmittedFilename, 1)
+            _runtimeStateC.Workbooks.Open(SubmittedFilename, 1)
 
             Me._runtimeStateD = _runtimeStateC.Worksheets.Item(CalcType)
 
@@ -170,5 +172,37 @@ Partial Public Class mainform
         End Try
 
     End Function
+
+    ''' <summary>
+    ''' Reads the fixed geometry and the case data from the export file's worksheet, which
+    ''' ImportHtriExportFile opened as _runtimeStateD under the name CalcType. Column 2 of rows 1 to
+    ''' 10 holds in turn: tube OD (mm), wall thickness (mm), tube length (m), tubes per bundle, tube
+    ''' passes per bundle, head type, case description, job/run number, item number and remarks.
+    ''' Text where a number is read throws, and the caller then closes the new window.
+    ''' </summary>
+    Private Sub read_htri_case_import_file(ByVal CurrentCalcForm As calcform, ByVal CalcType As String)
+
+        Dim Cfundef_EndHeadType As Integer = CInt(_runtimeStateD.Cells(6, 2).Value)
+
+        With CurrentCalcForm
+            .TubeOD = CSng(_runtimeStateD.Cells(1, 2).Value)
+            .WallThickness = CSng(_runtimeStateD.Cells(2, 2).Value)
+            .TubeLength = CSng(_runtimeStateD.Cells(3, 2).Value)
+            .TotalTubesBundle = CInt(_runtimeStateD.Cells(4, 2).Value)
+            .NumTubePassesBundle = CInt(_runtimeStateD.Cells(5, 2).Value)
+            .CaseDescription = CStr(_runtimeStateD.Cells(7, 2).Value)
+            .JobRunNumber = CStr(_runtimeStateD.Cells(8, 2).Value)
+            .ItemNumber = CStr(_runtimeStateD.Cells(9, 2).Value)
+            .RemarksSpec = CStr(_runtimeStateD.Cells(10, 2).Value)
+            .AppNameOutput = StringTable.qa(-1645742354)
+        End With
+        ' Head type 17 picks the bundle type as read_htri_import_file does.
+        If Cfundef_EndHeadType = 17 Then
+            CurrentCalcForm.BundleType = StringTable.qa(-1645764168)
+        Else
+            CurrentCalcForm.BundleType = StringTable.qa(-1645764215)
+        End If
+
+    End Sub
 
 End Class

@@ -138,13 +138,4 @@ Partial Public Class mainform
             Return ToolStripMenuItem07
         End Get
     End Property
-
-    ''' <summary>
-    ''' Reads a case file of the exchanger-design program into the new window through the COM
-    ''' reader that OpenHitFile created.
-    ''' </summary>
-    Private Sub FileOpen_HTRI_htri_file_import(ByVal CurrentCalcForm As calcform, ByVal FileName As String)
-        _runtimeStateB = _comObject
-        read_htri_import_file(CurrentCalcForm)
-    End Sub
 End Class
