@@ -277,7 +277,7 @@ Partial Public Class mainform
         End If
     End Sub
 
-    Private Sub OpenHitFile(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenHitFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileHistoryMenuItem.Click
         Dim calcform_a As calcform
         Try
             ' An empty server name creates the object on the local machine. If creation fails, the

@@ -16,6 +16,7 @@ Partial Public Class mainform
 
             If Not My.Computer.FileSystem.FileExists(Filename) Then
                 MessageBox.Show("The HTRI file:  " & Trim(Filename) & " could not be found.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
             End If
 
             If _comObject.Open(Filename) Then
@@ -27,6 +28,7 @@ Partial Public Class mainform
             Else
 
                 MessageBox.Show("Could not open the HTRI file.  Is Excel open?  You must open the HTRI export file and close Excel to perform inputs.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
 
             End If
 
