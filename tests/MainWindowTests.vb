@@ -23,6 +23,10 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ExitClosesTheMainWindow()
         Dim main = ShownMainWindow()
+        ' Windows that other tests left with changes would ask to save, which the closer cancels.
+        For Each calc In main.MdiChildren.OfType(Of hitransp.calcform)()
+            calc.ChangesMadeSinceSaved = False
+        Next
         Using closer As New DialogCloser()
             main.ToolStripMenuItem03.PerformClick()
         End Using
