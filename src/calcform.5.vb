@@ -15,7 +15,7 @@ Partial Public Class calcform
 #Region "Input Data Validation"
 
     ''' <summary>
-    ''' Handles a change in any input box. The argument is late-bound, so Name, Text and Unit are
+    ''' Handles a change in any input box. The argument is late-bound, so Name and Text are
     ''' looked up at run time, and a control without them raises an exception that the Catch below
     ''' reports.
     ''' </summary>
@@ -31,7 +31,7 @@ Partial Public Class calcform
                         ' Empty or non-numeric text fails IsNumeric and stores 0, so clearing a
                         ' box resets its property rather than keeping the old value.
                         If IsNumeric(e.Text) Then
-                            Me.TubeOD = UnitConversion.ConvertUnitValueFromName(Me.KeyTextBox41.Text, UnitConversion.UnitCode.ShortLength, CSng(e.Unit), UnitConversion.UnitKind.ShortLength)
+                            Me.TubeOD = UnitConversion.ConvertUnitValueFromName(Me.Label77.Text, UnitConversion.UnitCode.ShortLength, CSng(e.Text), UnitConversion.UnitKind.ShortLength)
                         Else
                             Me.TubeOD = 0
                         End If
@@ -184,20 +184,20 @@ Partial Public Class calcform
                             Me.FluidViscoWallOutlet = 0
                         End If
                     Case "TubesideHTChiTRANInput"
-                        If IsNumeric(e.Unit) Then
-                            Me.TubesideHTChiTRAN = UnitConversion.ConvertUnitValueFromName(Me.Label18.Text, UnitConversion.UnitCode.HTC, CSng(e.Unit), UnitConversion.UnitKind.HeatTransferCoefficient)
+                        If IsNumeric(e.Text) Then
+                            Me.TubesideHTChiTRAN = UnitConversion.ConvertUnitValueFromName(Me.Label18.Text, UnitConversion.UnitCode.HTC, CSng(e.Text), UnitConversion.UnitKind.HeatTransferCoefficient)
                         Else
                             Me.TubesideHTChiTRAN = 0
                         End If
                     Case "CrossFlowPresDropInput"
-                        If IsNumeric(e.Unit) Then
-                            Me.TotalPresDrophiTRAN = UnitConversion.ConvertUnitValueFromName(Me.Label15.Text, UnitConversion.UnitCode.Pressure, CSng(e.Unit), UnitConversion.UnitKind.Pressure)
+                        If IsNumeric(e.Text) Then
+                            Me.TotalPresDrophiTRAN = UnitConversion.ConvertUnitValueFromName(Me.Label15.Text, UnitConversion.UnitCode.Pressure, CSng(e.Text), UnitConversion.UnitKind.Pressure)
                         Else
                             Me.TotalPresDrophiTRAN = 0
                         End If
                     Case "FoulingResistanceTubeInput"
-                        If IsNumeric(e.Unit) Then
-                            Me.FoulingResistTube = UnitConversion.ConvertUnitValueFromName(Me.EventLabel9.Text, UnitConversion.UnitCode.Fouling, CSng(e.Unit), UnitConversion.UnitKind.Fouling)
+                        If IsNumeric(e.Text) Then
+                            Me.FoulingResistTube = UnitConversion.ConvertUnitValueFromName(Me.EventLabel9.Text, UnitConversion.UnitCode.Fouling, CSng(e.Text), UnitConversion.UnitKind.Fouling)
                         Else
                             Me.FoulingResistTube = 0
                         End If

@@ -157,7 +157,7 @@ Partial Public Class calcform
             'outlet wall temp
             Me.KeyTextBox45.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.EventLabel35.Text = OutletTempWall_Units
+            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.EventLabel43.Text = OutletTempWall_Units
             'flow direction 
             Me.TextBox_Shellside_FlowDirection.Text = ShellsideFlowDirection
             ' shell side htc
