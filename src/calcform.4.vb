@@ -195,7 +195,7 @@ Partial Public Class calcform
             Me.Text = System.IO.Path.GetFileNameWithoutExtension(_attachmentPath)
         End Set
     End Property
-    Private Sub OnValueKeyUp(ByVal e As Object, ByVal args As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnValueKeyUp(ByVal e As Object, ByVal args As System.Windows.Forms.KeyEventArgs) Handles txtTemper7.KeyUp, txtPress7.KeyUp, txtFactor7.KeyUp, KeyTextBox53.KeyUp, KeyTextBox18.KeyUp, KeyTextBox31.KeyUp, KeyTextBox41.KeyUp, KeyTextBox46.KeyUp, KeyTextBox32.KeyUp, KeyTextBox40.KeyUp, KeyTextBox45.KeyUp, KeyTextBox30.KeyUp, KeyTextBox39.KeyUp, KeyTextBox38.KeyUp, TextBoxE.KeyUp, TextBoxA.KeyUp, TextBoxF.KeyUp, TextBoxB.KeyUp, TextBoxG.KeyUp, TextBoxC.KeyUp, TextBoxH.KeyUp, TextBoxD.KeyUp, TextBoxJ.KeyUp, TextBoxI.KeyUp, KeyTextBox14.KeyUp
         ' Clearing the flag lets the next field leave re-parse its value. Parsing comes before the
         ' unit sync and validation so both see the new value.
         _awaitingOperand = False
@@ -203,7 +203,7 @@ Partial Public Class calcform
         SyncDisplayedUnits()
         PerformValidation()
     End Sub
-    Private Sub OnFieldLeave(ByVal e As Object, ByVal args As System.EventArgs)
+    Private Sub OnFieldLeave(ByVal e As Object, ByVal args As System.EventArgs) Handles txtTemper7.Leave, txtPress7.Leave, txtFactor7.Leave, KeyTextBox53.Leave, KeyTextBox18.Leave, KeyTextBox31.Leave, KeyTextBox41.Leave, KeyTextBox46.Leave, KeyTextBox32.Leave, KeyTextBox40.Leave, KeyTextBox45.Leave, KeyTextBox30.Leave, KeyTextBox39.Leave, KeyTextBox38.Leave, TextBoxE.Leave, TextBoxA.Leave, TextBoxF.Leave, TextBoxB.Leave, TextBoxG.Leave, TextBoxC.Leave, TextBoxH.Leave, TextBoxD.Leave, TextBoxJ.Leave, TextBoxI.Leave, KeyTextBox14.Leave
         If Not _awaitingOperand Then
             Dim namefindform As String = e.Name.Replace(Prefix, String.Empty) & "_"
             Dim constant_ As Control = FindControlByName(namefindform, Me)

@@ -17,7 +17,7 @@ Partial Public Class calcform
     ''' and a sender without a Name property throws here. A control name matching no Case still
     ''' reaches validation and sets the dirty flag.
     ''' </summary>
-    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs) Handles TextBoxN.TextChanged, TextBoxO.TextChanged, TextBoxP.TextChanged, GetInputBox.TextChanged, cmbLineShape7.SelectedIndexChanged, Label69.TextChanged, txtStrCont7.TextChanged, ChangeTextBox55.TextChanged, ComboBoxA.TextChanged, ChoiceCombo25.SelectedIndexChanged, ChoiceCombo15.SelectedIndexChanged, ChangeTextBox13.TextChanged
         Dim tso As Object
         tso = e.Name
 

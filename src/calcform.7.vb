@@ -334,7 +334,7 @@ Partial Public Class calcform
     ''' The signature matches a KeyPress handler. Both flags are set together on every key press,
     ''' including keys that do not change the text.
     ''' </summary>
-    Private Sub MarkChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub MarkChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTemper7.KeyPress, txtPress7.KeyPress, txtFactor7.KeyPress, KeyTextBox53.KeyPress, KeyTextBox18.KeyPress, KeyTextBox31.KeyPress, KeyTextBox41.KeyPress, KeyTextBox46.KeyPress, KeyTextBox32.KeyPress, KeyTextBox40.KeyPress, KeyTextBox45.KeyPress, KeyTextBox30.KeyPress, KeyTextBox39.KeyPress, KeyTextBox38.KeyPress, TextBoxE.KeyPress, TextBoxA.KeyPress, TextBoxF.KeyPress, TextBoxB.KeyPress, TextBoxG.KeyPress, TextBoxC.KeyPress, TextBoxH.KeyPress, TextBoxD.KeyPress, TextBoxJ.KeyPress, TextBoxI.KeyPress, KeyTextBox14.KeyPress, TextBoxN.KeyPress, TextBoxO.KeyPress, TextBoxP.KeyPress, GetInputBox.KeyPress, Label69.KeyPress, txtStrCont7.KeyPress, ChangeTextBox55.KeyPress, ComboBoxA.KeyPress, ChangeTextBox13.KeyPress
         _changesMade = True
         _isDirty = True
     End Sub

@@ -781,7 +781,7 @@ Partial Class calcform
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(29, 13)
         Me.Label36.TabIndex = 11
-        Me.Label36.Tag = "readonly_true"
+        Me.Label36.Tag = String.Empty
         Me.Label36.Text = "unlock"
         '
         'Label27
@@ -795,7 +795,7 @@ Partial Class calcform
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(29, 13)
         Me.Label27.TabIndex = 8
-        Me.Label27.Tag = "readonly_true"
+        Me.Label27.Tag = String.Empty
         Me.Label27.Text = "unlock"
         '
         'Label25
@@ -846,7 +846,7 @@ Partial Class calcform
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(66, 13)
         Me.Label18.TabIndex = 2
-        Me.Label18.Tag = "Multiplier"
+        Me.Label18.Tag = StringTable.GetString(-1645770024)
         Me.Label18.Text = "Multiplier E1: "
         '
         'Label17
@@ -922,7 +922,7 @@ Partial Class calcform
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(29, 13)
         Me.Label15.TabIndex = 5
-        Me.Label15.Tag = "readonly_true"
+        Me.Label15.Tag = StringTable.GetString(-1645771265)
         Me.Label15.Text = "unlock"
         '
         'lblMaxPercent
@@ -936,7 +936,7 @@ Partial Class calcform
         Me.lblMaxPercent.Name = "lblMaxPercent"
         Me.lblMaxPercent.Size = New System.Drawing.Size(29, 13)
         Me.lblMaxPercent.TabIndex = 7
-        Me.lblMaxPercent.Tag = "readonly_true"
+        Me.lblMaxPercent.Tag = StringTable.GetString(-1645771265)
         Me.lblMaxPercent.Text = "unlock"
         '
         'lblMolecInfo1
@@ -1124,7 +1124,7 @@ Partial Class calcform
         Me.Label75.Name = "Label75"
         Me.Label75.Size = New System.Drawing.Size(16, 13)
         Me.Label75.TabIndex = 10
-        Me.Label75.Tag = "arrow_05"
+        Me.Label75.Tag = StringTable.GetString(-1645769043)
         Me.Label75.Text = "---"
         '
         'txtPress7
@@ -1152,7 +1152,7 @@ Partial Class calcform
         Me.Label77.Name = "Label77"
         Me.Label77.Size = New System.Drawing.Size(25, 13)
         Me.Label77.TabIndex = 4
-        Me.Label77.Tag = "Multiplier"
+        Me.Label77.Tag = StringTable.GetString(-1645768938)
         Me.Label77.Text = "torr"
         '
         'Label74
@@ -1197,7 +1197,7 @@ Partial Class calcform
         Me.EventLabel1.Name = "EventLabel1"
         Me.EventLabel1.Size = New System.Drawing.Size(25, 13)
         Me.EventLabel1.TabIndex = 7
-        Me.EventLabel1.Tag = "Multiplier"
+        Me.EventLabel1.Tag = StringTable.GetString(-1645768938)
         Me.EventLabel1.Text = "torr"
         '
         'Label2
@@ -1425,7 +1425,7 @@ Partial Class calcform
         Me.EventLabel9.Name = "LblAbsCoef"
         Me.EventLabel9.Size = New System.Drawing.Size(53, 13)
         Me.EventLabel9.TabIndex = 4
-        Me.EventLabel9.Tag = "Fixed Lab. Cond. - Will auto-fill when you click on an Abs-Coef"
+        Me.EventLabel9.Tag = StringTable.GetString(-1645768192)
         Me.EventLabel9.Text = "-Abs Coef"
         '
         'Label10
@@ -1504,7 +1504,7 @@ Partial Class calcform
         Me.EventLabel17.Name = "Label28"
         Me.EventLabel17.Size = New System.Drawing.Size(66, 13)
         Me.EventLabel17.TabIndex = 2
-        Me.EventLabel17.Tag = "Multiplier"
+        Me.EventLabel17.Tag = StringTable.GetString(-1645770024)
         Me.EventLabel17.Text = "Multiplier E1: "
         '
         'KeyTextBox18
@@ -1605,7 +1605,7 @@ Partial Class calcform
         Me.EventLabel26.Name = "EventLabel26"
         Me.EventLabel26.Size = New System.Drawing.Size(20, 13)
         Me.EventLabel26.TabIndex = 11
-        Me.EventLabel26.Tag = ""
+        Me.EventLabel26.Tag = StringTable.GetString(-1645768394)
         Me.EventLabel26.Text = ""
         '
         'EventLabel27
@@ -1619,7 +1619,7 @@ Partial Class calcform
         Me.EventLabel27.Name = "EventLabel27"
         Me.EventLabel27.Size = New System.Drawing.Size(66, 13)
         Me.EventLabel27.TabIndex = 5
-        Me.EventLabel27.Tag = "Multiplier"
+        Me.EventLabel27.Tag = StringTable.GetString(-1645770024)
         Me.EventLabel27.Text = "Multiplier E1: "
         '
         'EventLabel28
@@ -1633,7 +1633,7 @@ Partial Class calcform
         Me.EventLabel28.Name = "EventLabel28"
         Me.EventLabel28.Size = New System.Drawing.Size(20, 13)
         Me.EventLabel28.TabIndex = 8
-        Me.EventLabel28.Tag = ""
+        Me.EventLabel28.Tag = StringTable.GetString(-1645768394)
         Me.EventLabel28.Text = ""
         '
         'Label29
@@ -1677,7 +1677,7 @@ Partial Class calcform
         Me.EventLabel33.Name = "EventLabel33"
         Me.EventLabel33.Size = New System.Drawing.Size(29, 13)
         Me.EventLabel33.TabIndex = 13
-        Me.EventLabel33.Tag = "readonly_true"
+        Me.EventLabel33.Tag = StringTable.GetString(-1645771265)
         Me.EventLabel33.Text = "unlock"
         '
         'EventLabel34
@@ -1691,7 +1691,7 @@ Partial Class calcform
         Me.EventLabel34.Name = "EventLabel34"
         Me.EventLabel34.Size = New System.Drawing.Size(29, 13)
         Me.EventLabel34.TabIndex = 10
-        Me.EventLabel34.Tag = "readonly_true"
+        Me.EventLabel34.Tag = StringTable.GetString(-1645771265)
         Me.EventLabel34.Text = "unlock"
         '
         'EventLabel35
@@ -1705,7 +1705,7 @@ Partial Class calcform
         Me.EventLabel35.Name = "EventLabel35"
         Me.EventLabel35.Size = New System.Drawing.Size(20, 13)
         Me.EventLabel35.TabIndex = 7
-        Me.EventLabel35.Tag = ""
+        Me.EventLabel35.Tag = StringTable.GetString(-1645768394)
         Me.EventLabel35.Text = ""
         '
         'EventLabel36
@@ -1719,7 +1719,7 @@ Partial Class calcform
         Me.EventLabel36.Name = "EventLabel36"
         Me.EventLabel36.Size = New System.Drawing.Size(20, 13)
         Me.EventLabel36.TabIndex = 6
-        Me.EventLabel36.Tag = ""
+        Me.EventLabel36.Tag = StringTable.GetString(-1645768394)
         Me.EventLabel36.Text = ""
         '
         'Label37
@@ -1785,7 +1785,7 @@ Partial Class calcform
         Me.EventLabel43.Name = "EventLabel43"
         Me.EventLabel43.Size = New System.Drawing.Size(20, 13)
         Me.EventLabel43.TabIndex = 5
-        Me.EventLabel43.Tag = ""
+        Me.EventLabel43.Tag = StringTable.GetString(-1645768394)
         Me.EventLabel43.Text = ""
         '
         'EventLabel44
@@ -1799,7 +1799,7 @@ Partial Class calcform
         Me.EventLabel44.Name = "EventLabel44"
         Me.EventLabel44.Size = New System.Drawing.Size(20, 13)
         Me.EventLabel44.TabIndex = 3
-        Me.EventLabel44.Tag = ""
+        Me.EventLabel44.Tag = StringTable.GetString(-1645768394)
         Me.EventLabel44.Text = ""
         '
         'KeyTextBox45
@@ -1886,7 +1886,7 @@ Partial Class calcform
         Me.EventLabel52.Name = "lblStrongLineMinPercent"
         Me.EventLabel52.Size = New System.Drawing.Size(47, 13)
         Me.EventLabel52.TabIndex = 5
-        Me.EventLabel52.Tag = "readonly_false"
+        Me.EventLabel52.Tag = StringTable.GetString(-1645767541)
         Me.EventLabel52.Text = "lock/edit"
         '
         'KeyTextBox53
@@ -2025,7 +2025,7 @@ Partial Class calcform
         Me.LabelB.Name = "LabelB"
         Me.LabelB.Size = New System.Drawing.Size(37, 13)
         Me.LabelB.TabIndex = 7
-        Me.LabelB.Tag = "arrows_changes_data"
+        Me.LabelB.Tag = StringTable.GetString(-1645766106)
         Me.LabelB.Text = "View>"
         '
         'TextBoxA
@@ -2046,7 +2046,7 @@ Partial Class calcform
         Me.LabelC.Name = "LabelC"
         Me.LabelC.Size = New System.Drawing.Size(65, 13)
         Me.LabelC.TabIndex = 5
-        Me.LabelC.Tag = "readonly_true"
+        Me.LabelC.Tag = StringTable.GetString(-1645766015)
         Me.LabelC.Text = "Reset (Open)"
         '
         'TextBoxB
@@ -2067,7 +2067,7 @@ Partial Class calcform
         Me.LabelD.Name = "LabelD"
         Me.LabelD.Size = New System.Drawing.Size(59, 13)
         Me.LabelD.TabIndex = 3
-        Me.LabelD.Tag = "readonly_false"
+        Me.LabelD.Tag = StringTable.GetString(-1645765916)
         Me.LabelD.Text = "Create-New"
         '
         'TextBoxC
@@ -2088,7 +2088,7 @@ Partial Class calcform
         Me.LabelE.Name = "LabelE"
         Me.LabelE.Size = New System.Drawing.Size(43, 13)
         Me.LabelE.TabIndex = 1
-        Me.LabelE.Tag = "readonly_false"
+        Me.LabelE.Tag = StringTable.GetString(-1645765819)
         Me.LabelE.Text = "Lock/edit"
         '
         'TextBoxD
@@ -2126,7 +2126,7 @@ Partial Class calcform
         Me.LabelF.Name = "ViewCustomConvFuncbutn"
         Me.LabelF.Size = New System.Drawing.Size(37, 13)
         Me.LabelF.TabIndex = 7
-        Me.LabelF.Tag = "arrows_changes_data"
+        Me.LabelF.Tag = StringTable.GetString(-1645766106)
         Me.LabelF.Text = "View>"
         '
         'TextBoxE
@@ -2147,7 +2147,7 @@ Partial Class calcform
         Me.LabelG.Name = "ImportCustomConvFuncbutn"
         Me.LabelG.Size = New System.Drawing.Size(65, 13)
         Me.LabelG.TabIndex = 5
-        Me.LabelG.Tag = "readonly_true"
+        Me.LabelG.Tag = StringTable.GetString(-1645766015)
         Me.LabelG.Text = "Reset (Open)"
         '
         'TextBoxF
@@ -2168,7 +2168,7 @@ Partial Class calcform
         Me.LabelH.Name = "cmdCreateCustomSlit"
         Me.LabelH.Size = New System.Drawing.Size(59, 13)
         Me.LabelH.TabIndex = 3
-        Me.LabelH.Tag = "readonly_false"
+        Me.LabelH.Tag = StringTable.GetString(-1645765916)
         Me.LabelH.Text = "Create-New"
         '
         'TextBoxG
@@ -2189,7 +2189,7 @@ Partial Class calcform
         Me.LabelI.Name = "LabelI"
         Me.LabelI.Size = New System.Drawing.Size(43, 13)
         Me.LabelI.TabIndex = 1
-        Me.LabelI.Tag = "readonly_false"
+        Me.LabelI.Tag = StringTable.GetString(-1645765819)
         Me.LabelI.Text = "Lock/edit"
         '
         'TextBoxH
@@ -2226,7 +2226,7 @@ Partial Class calcform
         Me.LabelJ.Name = "LabelJ"
         Me.LabelJ.Size = New System.Drawing.Size(37, 13)
         Me.LabelJ.TabIndex = 6
-        Me.LabelJ.Tag = "arrows_changes_data"
+        Me.LabelJ.Tag = StringTable.GetString(-1645766106)
         Me.LabelJ.Text = "View>"
         '
         'LabelK
@@ -2240,7 +2240,7 @@ Partial Class calcform
         Me.LabelK.Name = "LabelK"
         Me.LabelK.Size = New System.Drawing.Size(37, 13)
         Me.LabelK.TabIndex = 4
-        Me.LabelK.Tag = "arrows_changes_data"
+        Me.LabelK.Tag = StringTable.GetString(-1645766106)
         Me.LabelK.Text = "View>"
         '
         'TextBoxI

@@ -7,12 +7,19 @@ Partial Public Class mainform
 
     ''' <summary>
     ''' Opens a new, empty calculation window in this window. It becomes the active MDI child, which
-    ''' is how the callers find it.
+    ''' is how the callers find it. It starts in the unit system chosen in the preferences, or in the
+    ''' first one (the units the window stores its values in) when none is chosen.
     ''' </summary>
     Public Sub NewCalculationForm()
         Dim NewCalc As New calcform()
         NewCalc.MdiParent = Me
+        If SettingsAccess.GetSettings().DefaultUnitMeasure.Length > 0 Then
+            NewCalc.UnitsPerCalc = SettingsAccess.GetSettings().DefaultUnitMeasure
+        Else
+            NewCalc.UnitsPerCalc = UnitConversion.UnitSystemNames(0)
+        End If
         NewCalc.Show()
+        NewCalc.InitializeDefaultUnits()
     End Sub
 
     ''' <summary>
