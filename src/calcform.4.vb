@@ -32,7 +32,7 @@ Partial Public Class calcform
         _tabPages(9) = TabPageD
 
     End Sub
-    Private Sub EditLabelValue(ByVal e As Object, ByVal args As System.EventArgs)
+    Private Sub EditLabelValue(ByVal e As Object, ByVal args As System.EventArgs) Handles Label77.Click, EventLabel1.Click, Label75.Click, EventLabel52.Click, EventLabel17.Click, EventLabel27.Click, EventLabel36.Click, EventLabel44.Click, EventLabel28.Click, EventLabel35.Click, EventLabel43.Click, EventLabel26.Click, EventLabel34.Click, EventLabel33.Click, LabelI.Click, LabelE.Click, LabelH.Click, LabelD.Click, LabelG.Click, LabelC.Click, LabelF.Click, LabelB.Click, LabelK.Click, LabelJ.Click, EventLabel9.Click, Label18.Click, Label15.Click, lblMaxPercent.Click
         Dim sender As Label = CType(e, Label)
         Dim ClickedOneName As String
         Dim clickedOne As Control

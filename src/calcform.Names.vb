@@ -6,7 +6,9 @@ Partial Public Class calcform
     Private _changesMade As Boolean
 
     ''' <summary>
-    ''' A unit label is named as its value box with this text in front; see FindControlByName.
+    ''' EditLabelValue, FormatTaggedControls and OnFieldLeave take this text out of a control's name
+    ''' and add "_" to find the paired value box. No box is named so: the value boxes carry the names
+    ''' ParseInputValues compares, and none of those ends in "_", so these pairings find nothing.
     ''' </summary>
     Private Const Prefix As String = "Units"
 
