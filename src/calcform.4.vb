@@ -143,10 +143,10 @@ Partial Public Class calcform
             For Each control_ In e.Controls
                 If (control_.Tag <> String.Empty) Then
                     _labelcontrol = FindControlByName((control_.Name.Replace(Prefix, String.Empty) + "_"), Me)
-                    ' The field value is converted from this quantity's unit in the "mm" system to
-                    ' its unit in _unitSystem. The Tag holds the quantity name used in both
-                    ' lookups.
-                    _labelcontrol.Text = CStr(UnitConversion.ConvertUnitValueByName(UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), "mm"), UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem), CSng(UnitConversion.ReadCalcFormValue(_labelcontrol.Name, Me)), CStr(control_.Tag)))
+                    ' The field value is converted from this quantity's unit in the system the form
+                    ' stores its values in (the first of UnitSystemNames) to its unit in
+                    ' _unitSystem. The Tag holds the quantity name used in both lookups.
+                    _labelcontrol.Text = CStr(UnitConversion.ConvertUnitValueByName(UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), UnitConversion.UnitSystemNames(0)), UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem), CSng(UnitConversion.ReadCalcFormValue(_labelcontrol.Name, Me)), CStr(control_.Tag)))
                     ' The label switches to the new unit symbol only after its field has been
                     ' converted.
                     control_.Text = UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem)

@@ -359,7 +359,7 @@ Partial Public Class mainform
         SaveCalc(True)
     End Sub
 
-    Private Sub ChangeUnitsClick(sender As Object, e As EventArgs)
+    Private Sub ChangeUnitsClick(sender As Object, e As EventArgs) Handles NewUiMenuItem.Click, FullTtMenuItem.Click, NoTtMenuItem.Click, ToolStripMenuItem23.Click, ToolStripMenuItem24.Click, ToolStripMenuItem25.Click
         'The link on the main form is tied to whatever calculation is currently displayed 
         'we can therefore get the target and manage the calculation units there.
 
@@ -372,11 +372,11 @@ Partial Public Class mainform
             ' keep these exact names.
             Select Case sender.name
                 Case "SIunitsMenu", "SIunitsButton"
-                    SelectedTypeToShift = "(SI)"
+                    SelectedTypeToShift = UnitConversion.UnitSystemNames(0)
                 Case "SI_DDunitsMenu", "SI_DDunitsButton"
-                    SelectedTypeToShift = "(SI-DD)"
+                    SelectedTypeToShift = UnitConversion.UnitSystemNames(2)
                 Case "ImperialunitsMenu", "ImperialunitsButton"
-                    SelectedTypeToShift = "(Imperial)"
+                    SelectedTypeToShift = UnitConversion.UnitSystemNames(1)
                 ' An unrecognised sender passes an empty unit system to the selector dialog.
                 Case Else
                     SelectedTypeToShift = String.Empty

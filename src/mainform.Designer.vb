@@ -349,19 +349,19 @@ Partial Class mainform
         '
         'newUIToolStripMenuItem
         '
-        Me.NewUiMenuItem.Name = "newUIToolStripMenuItem"
+        Me.NewUiMenuItem.Name = "SIunitsMenu"
         Me.NewUiMenuItem.Size = New System.Drawing.Size(101, 22)
         Me.NewUiMenuItem.Text = "New UI"
         '
         'fullswitchstaticview
         '
-        Me.FullTtMenuItem.Name = "fullswitchstaticview"
+        Me.FullTtMenuItem.Name = "ImperialunitsMenu"
         Me.FullTtMenuItem.Size = New System.Drawing.Size(101, 22)
         Me.FullTtMenuItem.Text = "Full TT"
         '
         'tabbedmdiMenuItem
         '
-        Me.NoTtMenuItem.Name = "tabbedmdiMenuItem"
+        Me.NoTtMenuItem.Name = "SI_DDunitsMenu"
         Me.NoTtMenuItem.Size = New System.Drawing.Size(101, 22)
         Me.NoTtMenuItem.Text = "No TT"
         '
@@ -524,19 +524,19 @@ Partial Class mainform
         '
         'hvsedufreq
         '
-        Me.ToolStripMenuItem23.Name = "hvsedufreq"
+        Me.ToolStripMenuItem23.Name = "SIunitsButton"
         Me.ToolStripMenuItem23.Size = New System.Drawing.Size(101, 22)
         Me.ToolStripMenuItem23.Text = "New UI"
         '
         'hvsddtk
         '
-        Me.ToolStripMenuItem24.Name = "hvsddtk"
+        Me.ToolStripMenuItem24.Name = "ImperialunitsButton"
         Me.ToolStripMenuItem24.Size = New System.Drawing.Size(101, 22)
         Me.ToolStripMenuItem24.Text = "Full TT"
         '
         'hvseddpk
         '
-        Me.ToolStripMenuItem25.Name = "hvseddpk"
+        Me.ToolStripMenuItem25.Name = "SI_DDunitsButton"
         Me.ToolStripMenuItem25.Size = New System.Drawing.Size(101, 22)
         Me.ToolStripMenuItem25.Text = "No TT"
         '
