@@ -1,7 +1,7 @@
 Partial Public Class calcform
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToggleInputFields(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToggleInputFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckRadio48.CheckedChanged
         ' With the option on, the Group16 fields become editable and the two load fields
         ' read-only. With it off, the reverse holds.
         If Me.CheckRadio48.Checked = True Then

@@ -216,7 +216,7 @@ Partial Public Class calcform
     ''' handler can serve every option button. A switch within a radio group raises CheckedChanged
     ''' on both buttons. The handler then runs twice, but it gives the same result each time.
     ''' </summary>
-    Private Sub OnOptionCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OnOptionCheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckRadio48.CheckedChanged, RadioButtonA.CheckedChanged
         ' When this is True, the wall temperature is marked as set by the program.
         Me.ProcessOptWalltempProgramSet = CheckRadio48.Checked
         ' When this is True, the wall viscosity is marked as set by the program.
