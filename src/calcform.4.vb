@@ -1,7 +1,7 @@
 Partial Public Class calcform
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToggleInputFields(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToggleInputFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckRadio48.CheckedChanged
         ' With the option on, the Group16 fields become editable and the two load fields
         ' read-only. With it off, the reverse holds.
         If Me.CheckRadio48.Checked = True Then
@@ -32,7 +32,7 @@ Partial Public Class calcform
         _tabPages(9) = TabPageD
 
     End Sub
-    Private Sub EditLabelValue(ByVal e As Object, ByVal args As System.EventArgs)
+    Private Sub EditLabelValue(ByVal e As Object, ByVal args As System.EventArgs) Handles Label77.Click, EventLabel1.Click, Label75.Click, EventLabel52.Click, EventLabel17.Click, EventLabel27.Click, EventLabel36.Click, EventLabel44.Click, EventLabel28.Click, EventLabel35.Click, EventLabel43.Click, EventLabel26.Click, EventLabel34.Click, EventLabel33.Click, LabelI.Click, LabelE.Click, LabelH.Click, LabelD.Click, LabelG.Click, LabelC.Click, LabelF.Click, LabelB.Click, LabelK.Click, LabelJ.Click, EventLabel9.Click, Label18.Click, Label15.Click, lblMaxPercent.Click
         Dim sender As Label = CType(e, Label)
         Dim ClickedOneName As String
         Dim clickedOne As Control
@@ -143,10 +143,10 @@ Partial Public Class calcform
             For Each control_ In e.Controls
                 If (control_.Tag <> String.Empty) Then
                     _labelcontrol = FindControlByName((control_.Name.Replace(Prefix, String.Empty) + "_"), Me)
-                    ' The field value is converted from this quantity's unit in the "mm" system to
-                    ' its unit in _unitSystem. The Tag holds the quantity name used in both
-                    ' lookups.
-                    _labelcontrol.Text = CStr(UnitConversion.ConvertUnitValueByName(UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), "mm"), UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem), CSng(UnitConversion.ReadCalcFormValue(_labelcontrol.Name, Me)), CStr(control_.Tag)))
+                    ' The field value is converted from this quantity's unit in the system the form
+                    ' stores its values in (the first of UnitSystemNames) to its unit in
+                    ' _unitSystem. The Tag holds the quantity name used in both lookups.
+                    _labelcontrol.Text = CStr(UnitConversion.ConvertUnitValueByName(UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), UnitConversion.UnitSystemNames(0)), UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem), CSng(UnitConversion.ReadCalcFormValue(_labelcontrol.Name, Me)), CStr(control_.Tag)))
                     ' The label switches to the new unit symbol only after its field has been
                     ' converted.
                     control_.Text = UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem)
@@ -195,7 +195,7 @@ Partial Public Class calcform
             Me.Text = System.IO.Path.GetFileNameWithoutExtension(_attachmentPath)
         End Set
     End Property
-    Private Sub OnValueKeyUp(ByVal e As Object, ByVal args As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnValueKeyUp(ByVal e As Object, ByVal args As System.Windows.Forms.KeyEventArgs) Handles txtTemper7.KeyUp, txtPress7.KeyUp, txtFactor7.KeyUp, KeyTextBox53.KeyUp, KeyTextBox18.KeyUp, KeyTextBox31.KeyUp, KeyTextBox41.KeyUp, KeyTextBox46.KeyUp, KeyTextBox32.KeyUp, KeyTextBox40.KeyUp, KeyTextBox45.KeyUp, KeyTextBox30.KeyUp, KeyTextBox39.KeyUp, KeyTextBox38.KeyUp, TextBoxE.KeyUp, TextBoxA.KeyUp, TextBoxF.KeyUp, TextBoxB.KeyUp, TextBoxG.KeyUp, TextBoxC.KeyUp, TextBoxH.KeyUp, TextBoxD.KeyUp, TextBoxJ.KeyUp, TextBoxI.KeyUp, KeyTextBox14.KeyUp
         ' Clearing the flag lets the next field leave re-parse its value. Parsing comes before the
         ' unit sync and validation so both see the new value.
         _awaitingOperand = False
@@ -203,7 +203,7 @@ Partial Public Class calcform
         SyncDisplayedUnits()
         PerformValidation()
     End Sub
-    Private Sub OnFieldLeave(ByVal e As Object, ByVal args As System.EventArgs)
+    Private Sub OnFieldLeave(ByVal e As Object, ByVal args As System.EventArgs) Handles txtTemper7.Leave, txtPress7.Leave, txtFactor7.Leave, KeyTextBox53.Leave, KeyTextBox18.Leave, KeyTextBox31.Leave, KeyTextBox41.Leave, KeyTextBox46.Leave, KeyTextBox32.Leave, KeyTextBox40.Leave, KeyTextBox45.Leave, KeyTextBox30.Leave, KeyTextBox39.Leave, KeyTextBox38.Leave, TextBoxE.Leave, TextBoxA.Leave, TextBoxF.Leave, TextBoxB.Leave, TextBoxG.Leave, TextBoxC.Leave, TextBoxH.Leave, TextBoxD.Leave, TextBoxJ.Leave, TextBoxI.Leave, KeyTextBox14.Leave
         If Not _awaitingOperand Then
             Dim namefindform As String = e.Name.Replace(Prefix, String.Empty) & "_"
             Dim constant_ As Control = FindControlByName(namefindform, Me)

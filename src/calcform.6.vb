@@ -17,7 +17,7 @@ Partial Public Class calcform
     ''' and a sender without a Name property throws here. A control name matching no Case still
     ''' reaches validation and sets the dirty flag.
     ''' </summary>
-    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs) Handles TextBoxN.TextChanged, TextBoxO.TextChanged, TextBoxP.TextChanged, GetInputBox.TextChanged, cmbLineShape7.SelectedIndexChanged, Label69.TextChanged, txtStrCont7.TextChanged, ChangeTextBox55.TextChanged, ComboBoxA.TextChanged, ChoiceCombo25.SelectedIndexChanged, ChoiceCombo15.SelectedIndexChanged, ChangeTextBox13.TextChanged
         Dim tso As Object
         tso = e.Name
 
@@ -157,7 +157,7 @@ Partial Public Class calcform
             'outlet wall temp
             Me.KeyTextBox45.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.EventLabel35.Text = OutletTempWall_Units
+            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.EventLabel43.Text = OutletTempWall_Units
             'flow direction 
             Me.TextBox_Shellside_FlowDirection.Text = ShellsideFlowDirection
             ' shell side htc
