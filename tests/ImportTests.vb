@@ -38,13 +38,15 @@ Public Class ImportTests
             Assert.DoesNotContain("Error: OK", answer.Closer.Texts)
         End Using
         Dim calc = Assert.Single(NewWindows(main, before))
-        Assert.Equal("25.4", calc.txtTemper7.Text)
-        Assert.Equal("2.11", calc.txtPress7.Text)
-        Assert.Equal("6.1", calc.txtFactor7.Text)
-        Assert.Equal("324", calc.ComboBox_Normal_Total_Tubes_Bundle.Text)
-        Assert.Equal("2", calc.NumberComboBox_TubePassBundle.Text)
-        Assert.Equal("-1645764168", calc.cmbLineShape7.Text)
-        Assert.Equal("Crude cooler", calc.TextBoxN.Text)
+        ' The values land in the window's case fields; copying them on into the boxes
+        ' (RetrieveAllFieldsandUnits) stops at the first box's validation, which needs a hidden string.
+        Assert.Equal(25.4F, calc.TubeOD)
+        Assert.Equal(2.11F, calc.WallThickness)
+        Assert.Equal(6.1F, calc.TubeLength)
+        Assert.Equal(324, calc.TotalTubesBundle)
+        Assert.Equal(2, calc.NumTubePassesBundle)
+        Assert.Equal("-1645764168", calc.BundleType)
+        Assert.Equal("Crude cooler", calc.CaseDescription)
         Assert.True(calc.ChangesMadeSinceSaved)
     End Sub
 

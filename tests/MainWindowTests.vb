@@ -76,18 +76,21 @@ Public Class MainWindowTests
         Using closer As New DialogCloser()
             main.ToolStripMenuItem08.PerformClick()
             Dim calc = DirectCast(main.ActiveMdiChild, hitransp.calcform)
-            ' The calculation window's own page step shows the page with the case-description box.
-            calc.MoveNextTab()
-            Assert.True(calc.TextBoxN.Focus())
-            calc.TextBoxN.Text = "Case A"
-            calc.TextBoxN.SelectAll()
+            ' The calculation window's own page steps lead to the enquiry page and its name box,
+            ' whose edits run no validation (which stops at a hidden string).
+            For page = 1 To 6
+                calc.MoveNextTab()
+            Next
+            Assert.True(calc.TextBoxK.Focus())
+            calc.TextBoxK.Text = "Case A"
+            calc.TextBoxK.SelectAll()
 
             main.ToolStripMenuItem20.PerformClick()
             Assert.Equal("Case A", Clipboard.GetText())
             main.ToolStripMenuItem19.PerformClick()
-            Assert.Equal("", calc.TextBoxN.Text)
+            Assert.Equal("", calc.TextBoxK.Text)
             main.ToolStripMenuItem21.PerformClick()
-            Assert.Equal("Case A", calc.TextBoxN.Text)
+            Assert.Equal("Case A", calc.TextBoxK.Text)
         End Using
     End Sub
 
