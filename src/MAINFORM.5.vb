@@ -259,7 +259,7 @@ Partial Public Class mainform
         Dim preferencesForm_a As New preferencesform
         preferencesForm_a.ShowDialog()
     End Sub
-    Private Sub ExportActiveReport(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ExportActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportLayoutMenuItem.Click
         ' ActiveMdiChild is Nothing when no child window is open, and then nothing is exported.
         Dim calcForm_a As calcform = CType(Me.ActiveMdiChild, calcform)
         If calcForm_a IsNot Nothing Then
@@ -268,7 +268,7 @@ Partial Public Class mainform
         End If
     End Sub
 
-    Private Sub PrintActiveReport(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PrintActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem27.Click
         ' With no active child window, the print request does nothing.
         Dim calcform_a As calcform = CType(Me.ActiveMdiChild, calcform)
         If calcform_a IsNot Nothing Then

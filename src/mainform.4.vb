@@ -228,7 +228,7 @@ Partial Public Class mainform
 
 #End Region
 
-    Private Sub RunCalculationClick(sender As Object, e As EventArgs)
+    Private Sub RunCalculationClick(sender As Object, e As EventArgs) Handles ToolStripMenuItem15.Click, ToolStripButton04.Click
 
         Dim ActiveCalc = DirectCast(ActiveMdiChild, calcform)
 
@@ -287,7 +287,7 @@ Partial Public Class mainform
         End Set
     End Property
 
-    Private Sub PrintCalc(sender As Object, e As EventArgs)
+    Private Sub PrintCalc(sender As Object, e As EventArgs) Handles ToolStripMenuItem14.Click
         'Load in the page setup dialog and allow their choice to be saved in preparation for a printout
         Try
             Dim ActiveCalc = DirectCast(ActiveMdiChild, calcform)
