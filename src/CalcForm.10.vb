@@ -30,7 +30,7 @@ Partial Public Class calcform
 
     End Sub
 
-    Private Sub SendReportByEmail(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SendReportByEmail(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonB.Click
 
         'sends the calc results by email as text in the body
         'must be validated for  incompleteness before this can be completed.
@@ -264,7 +264,7 @@ Partial Public Class calcform
 
     End Sub
 
-    Private Sub OnPrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub OnPrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Dim printFont As New Drawing.Font(StringTable.qa(-1645764830), 10, Drawing.GraphicsUnit.Point)
         Dim printFontBold As New Drawing.Font(StringTable.qa(-1645764830), 10, Drawing.FontStyle.Bold, Drawing.GraphicsUnit.Point)

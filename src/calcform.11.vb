@@ -80,7 +80,7 @@ Partial Public Class calcform
     'calls: SetLayoutMode
     'Tasks: Toggles the graph between its normal and maximized size
     '===================================================================
-    Private Sub OnToggleMaximizeClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleMaximizeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetChart.DoubleClick
         SetLayoutMode(0)
     End Sub
 
@@ -92,7 +92,7 @@ Partial Public Class calcform
     'called by: the graph
     'Tasks: Shows hotspot information of the point under the mouse.
     '===================================================================
-    Private Sub OnChartMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnChartMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GetChart.MouseMove
 
         'Getting hotspot type information
         Try
@@ -163,7 +163,7 @@ Partial Public Class calcform
     'called by: the graph's CustomMenu event
     'Tasks: Do any custom behavior to a custom menus
     '===================================================================
-    Private Sub OnCustomMenuClicked(ByVal sender As Object, ByVal e As Gigasoft.ProEssentials.EventArg.CustomMenuEventArgs)
+    Private Sub OnCustomMenuClicked(ByVal sender As Object, ByVal e As Gigasoft.ProEssentials.EventArg.CustomMenuEventArgs) Handles GetChart.PeCustomMenu
         Dim menuState As Integer
         Select Case e.MenuIndex
             Case 0
@@ -328,7 +328,7 @@ Partial Public Class calcform
     'outputs:  nothing
     'Tasks: hides the notice when there is an error and text to show
     '===================================================================
-    Private Sub OnPaintHideNotice(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub OnPaintHideNotice(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles GetChart.Paint
 
         'allows the collapse of the graph when text in populated.
         If _errorCode > 0 And _displayText.Length > 0 Then

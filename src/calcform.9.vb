@@ -376,7 +376,7 @@ Partial Public Class calcform
     ''' Validates the inputs and, only when the main form enables calculation, runs the provider
     ''' calculation and then redraws the chart with the chosen limit.
     ''' </summary>
-    Private Sub RecalculatePressureDrop()
+    Private Sub RecalculatePressureDrop() Handles ComboBoxs7.SelectionChangeCommitted
 
         PerformValidation()
 
