@@ -2,7 +2,6 @@ Partial Public Class calcform
     Inherits System.Windows.Forms.Form
 
     Private AppNameChanged As Boolean
-    Private _inletHeatTransfer As Single
 
 
     Private Sub ValidateInputs(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -362,7 +361,7 @@ Partial Public Class calcform
 
         ' The HTC columns follow the same inlet, outlet and mean pattern, and the heating or
         ' cooling case selects the variant.
-        CH1 = Utilities.CalculateFactorByType(_inletHeatTransfer, U2, ConductivityInlet, CUH10, U10, U14, HeatingOrCoolingCase)
+        CH1 = Utilities.CalculateFactorByType(_inletCoefficient, U2, ConductivityInlet, CUH10, U10, U14, HeatingOrCoolingCase)
         CH1 = CDbl(Math.Round(CH1, Utilities.GetDecimalPlaceCode(CH1)))
         CH2 = Utilities.CalculateFactorByType(_conductDelta, U2, ConductivityOutlet, CUH11, U11, UH15, HeatingOrCoolingCase)
         CH2 = CDbl(Math.Round(CH2, Utilities.GetDecimalPlaceCode(CH2)))
@@ -382,7 +381,7 @@ Partial Public Class calcform
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _outletPressure, UnitConversion.UnitKind.Pressure)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & PressureUnit.Text & StringTable.qa(-1645755370)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645755392) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, _inletHeatTransfer, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755392) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & HtcUnit.Text & StringTable.qa(-1645755370)
