@@ -91,7 +91,7 @@ Partial Public Class calcform
             ' stops the wall-temperature calculation, not just a bad HTC.
             If flagGeometryWrongData = False Then
                 Select Case Me.ShellsideFlowDirection
-                    Case "Counter-Current Flow"
+                    Case "Parallel Flow"
                         Dim walltempinlet As Single
                         walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
                         Dim walltempoutlet As Single
@@ -102,7 +102,7 @@ Partial Public Class calcform
                         Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
                         ParseInputValues(Me.KeyTextBox46)
                         ParseInputValues(Me.txbxProcessOptOutletWallTemp)
-                    Case "Parallel Flow"
+                    Case "Counter-Current Flow"
                         Dim walltempinlet As Single
                         walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
                         Dim walltempoutlet As Single
