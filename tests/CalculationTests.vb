@@ -1,0 +1,222 @@
+Public Class CalculationTests
+
+    ' A water-like case: 100 tubes of 25.4 mm OD and 2.11 mm wall, 2 passes, 4 m long, 20 kg/s,
+    ' 40 °C in and 60 °C out, walls at 70 and 80 °C, 50 kPa allowed of which 5 kPa in the nozzles.
+    Private Const TubeOD As Single = 25.4F, Wall As Single = 2.11F, TubeLength As Single = 4.0F
+    Private Const Tubes As Integer = 100, Passes As Integer = 2, Flow As Single = 20.0F
+    Private Const InletTemp As Single = 40.0F, OutletTemp As Single = 60.0F, InletWallTemp As Single = 70.0F, OutletWallTemp As Single = 80.0F
+    Private Const DensityIn As Single = 990.0F, DensityOut As Single = 980.0F
+    Private Const CpIn As Single = 4.18F, CpOut As Single = 4.19F, KIn As Single = 0.63F, KOut As Single = 0.65F
+    Private Const MuIn As Single = 0.6F, MuOut As Single = 0.45F, MuWallIn As Single = 0.5F, MuWallOut As Single = 0.4F
+    Private Const Allowed As Single = 50.0F, Nozzle As Single = 5.0F
+
+    ''' <summary>
+    ''' File New, then the case typed into its boxes (the report and the printout read them) and
+    ''' stored in the form's fields in the units ParseInputValues stores (mm, m, kg/s, °C, kPa,
+    ''' kg/m³, W/m·K, kJ/kg·K, mPa·s). Validation can't complete (it reads a member named by a
+    ''' hidden string), so the program never enables Recompute itself: setting
+    ''' CalculationButtonsEnabled stands for "the inputs are valid".
+    ''' </summary>
+    Private Shared Function NewCase(ByVal main As hitransp.mainform, ByVal inletViscosity As Single) As hitransp.calcform
+        main.ToolStripMenuItem08.PerformClick()
+        Dim calc = DirectCast(main.ActiveMdiChild, hitransp.calcform)
+        With calc
+            .txtTemper7.Text = CStr(TubeOD) : .txtPress7.Text = CStr(Wall) : .txtFactor7.Text = CStr(TubeLength)
+            .Label69.Text = CStr(Passes) : .txtStrCont7.Text = CStr(Tubes) : .KeyTextBox53.Text = CStr(Flow)
+            .KeyTextBox39.Text = CStr(Allowed) : .KeyTextBox38.Text = CStr(Nozzle)
+            .KeyTextBox41.Text = CStr(InletTemp) : .KeyTextBox40.Text = CStr(OutletTemp)
+            .KeyTextBox46.Text = CStr(InletWallTemp) : .KeyTextBox45.Text = CStr(OutletWallTemp)
+            .TextBoxE.Text = CStr(DensityIn) : .TextBoxA.Text = CStr(DensityOut) : .TextBoxG.Text = CStr(CpIn) : .TextBoxC.Text = CStr(CpOut)
+            .TextBoxF.Text = CStr(KIn) : .TextBoxB.Text = CStr(KOut) : .TextBoxH.Text = CStr(inletViscosity) : .TextBoxD.Text = CStr(MuOut)
+            .TextBoxJ.Text = CStr(MuWallIn) : .TextBoxI.Text = CStr(MuWallOut)
+            .TubeOD = TubeOD : .WallThickness = Wall : .TubeLength = TubeLength
+            .NumTubePassesBundle = Passes : .TotalTubesBundle = Tubes : .TotalFlowRate = Flow
+            .AllowTubesidePresDrop = Allowed : .NozzlePresDrop = Nozzle
+            .InletTempTubeside = InletTemp : .OutletTempTubeside = OutletTemp : .InletWallTemp = InletWallTemp : .OutletTempWall = OutletWallTemp
+            .DensityInlet = DensityIn : .DensityOutlet = DensityOut : .SpecificHeatInlet = CpIn : .SpecificHeatOutlet = CpOut
+            .ConductivityInlet = KIn : .ConductivityOutlet = KOut : .FluidViscosityInlet = inletViscosity : .FluidViscosityOutlet = MuOut
+            .FluidViscoWallInlet = MuWallIn : .FluidViscoWallOutlet = MuWallOut
+        End With
+        main.CalculationButtonsEnabled = True
+        Return calc
+    End Function
+
+    ''' <summary>
+    ''' Viscosity at a temperature, with ln μ linear in 1/T (K) through two points.
+    ''' </summary>
+    Private Shared Function ViscosityAt(ByVal mu1 As Double, ByVal mu2 As Double, ByVal t1 As Double, ByVal t2 As Double, ByVal t As Double) As Double
+        Dim share = (1 / (t + 273.15) - 1 / (t1 + 273.15)) / (1 / (t2 + 273.15) - 1 / (t1 + 273.15))
+        Return Math.Exp(Math.Log(mu1) + share * (Math.Log(mu2) - Math.Log(mu1)))
+    End Function
+
+    Private Shared Sub AssertClose(ByVal expected As Double, ByVal actual As String)
+        Assert.InRange(CDbl(actual) / expected, 0.99999, 1.00001)
+    End Sub
+
+    <Fact>
+    Public Sub RecomputeShowsTheHandCalculatedHtcAndPressureDropOnTheResultsPage()
+        Dim main = hitransp.My.MyProject.Forms.mainform
+        main.Show()
+        Using closer As New DialogCloser()
+            Dim calc = NewCase(main, MuIn)
+            main.ToolStripMenuItem15.PerformClick()
+
+            ' Hand calculation at mean conditions (mean of the two temperatures, mean properties),
+            ' turbulent: Petukhov f = (0.790 ln Re - 1.64)^-2, Gnielinski
+            ' Nu = (f/8)(Re - 1000)Pr / (1 + 12.7 (f/8)^0.5 (Pr^(2/3) - 1)) times (μ/μw)^0.14,
+            ' ΔP = f (L n / D) ρ v² / 2 over (μ/μw)^0.14.
+            Dim bore As Double = CSng((TubeOD - 2 * Wall) / 1000)
+            Dim mu = ViscosityAt(CSng(MuIn / 1000), CSng(MuOut / 1000), InletTemp, OutletTemp, (InletTemp + OutletTemp) / 2)
+            Dim muWall = ViscosityAt(CSng(MuWallIn / 1000), CSng(MuWallOut / 1000), InletWallTemp, OutletWallTemp, (InletWallTemp + OutletWallTemp) / 2)
+            Dim rho As Double = (DensityIn + DensityOut) / 2, k As Double = (KIn + KOut) / 2
+            Dim cp As Double = (CSng(CpIn * 1000) + CSng(CpOut * 1000)) / 2
+            Dim velocity = Flow / (rho * Math.PI * bore ^ 2 / 4 * Tubes / Passes)
+            Dim re = rho * velocity * bore / mu, pr = mu * cp / k
+            Dim f = (0.79 * Math.Log(re) - 1.64) ^ -2, phi = (mu / muWall) ^ 0.14
+            Dim htc = f / 8 * (re - 1000) * pr / (1 + 12.7 * Math.Sqrt(f / 8) * (pr ^ (2 / 3) - 1)) * phi * k / bore
+            Dim presDrop = f * TubeLength * Passes / bore * rho * velocity ^ 2 / 2 / phi / 1000
+            Assert.InRange(re, 10000, 100000)
+
+            Assert.Same(calc.TabPageMolecularSpecies, calc.TabControl2.SelectedTab)
+            AssertClose(htc, calc.PictureBox6.Text)
+            AssertClose(htc, calc.KeyTextBox18.Text)
+            AssertClose(presDrop, calc.ComboBoxIsoSpeciesStepOpt.Text)
+            AssertClose(presDrop + Nozzle, calc.txtE3.Text)
+            ' The status text of a complete run, and eight ΔP limits from 0.1 of the allowed drop
+            ' up by 2.3 each, the fourth chosen.
+            Assert.Equal(Drawing.Color.Green, calc.Label17.ForeColor)
+            Assert.NotEmpty(calc.Label17.Text)
+            Assert.Equal(8, calc.ComboBoxs7.Items.Count)
+            Assert.Equal("5", calc.ComboBoxs7.Items(0))
+            Assert.Equal(calc.ComboBoxs7.Items(3), calc.ComboBoxs7.Text)
+            ' The report is written, from the template whose placeholders are hidden strings, so
+            ' with the stand-in string table it holds the template's key texts and none of the values.
+            Assert.StartsWith(hitransp.StringTable.GetString(-1645762434), calc.RichTextBoxA.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PointingAtTheGraphNamesThePointAndItsMenuSwitchesTheDataCursor()
+        Dim main = hitransp.My.MyProject.Forms.mainform
+        main.Show()
+        Using closer As New DialogCloser()
+            Dim calc = NewCase(main, MuIn)
+            main.ToolStripMenuItem15.PerformClick()
+            Dim chart = calc.GetChart
+            Assert.True(chart.Visible)
+            Assert.Equal(20, chart.PeData.Points)
+
+            Dim spot = chart.ToScreen(chart.PeData.X(0, 4), chart.PeData.Y(0, 4))
+            Dim raiseMouseMove = GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            raiseMouseMove.Invoke(chart, {New MouseEventArgs(MouseButtons.None, 0, CInt(spot.X), CInt(spot.Y), 0)})
+            Assert.Equal("5 Points", calc.ToolTip1.GetToolTip(chart))
+
+            chart.ContextMenuStrip.Items(0).PerformClick()
+            Assert.Equal(Gigasoft.ProEssentials.Enums.CursorMode.DataCross, chart.PeUserInterface.Cursor.Mode)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AMissingInletViscosityEndsTheRunWithItsStatusOnTheReportPage()
+        Dim main = hitransp.My.MyProject.Forms.mainform
+        main.Show()
+        Using closer As New DialogCloser()
+            Dim calc = NewCase(main, 0)
+            main.ToolStripMenuItem15.PerformClick()
+
+            Assert.Equal(4, calc.GetImageListProvider.HiPerfCheckMissingViscosities())
+            Assert.Same(calc.TabPageB, calc.TabControl2.SelectedTab)
+            Assert.Contains("Inlet Height", calc.RichTextBoxA.Text)
+            Assert.Equal(String.Empty, calc.PictureBox6.Text)
+            Assert.Equal(0, calc.ComboBoxs7.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintingTheReportAndTheWindowToFilesWritesAPageAndAnImage()
+        Dim main = hitransp.My.MyProject.Forms.mainform
+        main.Show()
+        Dim calc As hitransp.calcform
+        Using closer As New DialogCloser()
+            calc = NewCase(main, MuIn)
+            main.ToolStripMenuItem15.PerformClick()
+        End Using
+        Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        ' A real printer prints these; print to file is set where a user's print dialog would set it.
+        calc.PrintDocument1.PrinterSettings.PrintToFile = True
+        calc.PrintDocument1.PrinterSettings.PrintFileName = IO.Path.Combine(folder, "report.ps")
+        main.PrintForm.PrintAction = Drawing.Printing.PrintAction.PrintToFile
+        main.PrintForm.PrintFileName = IO.Path.Combine(folder, "window.png")
+        Try
+            Using accepter As New DialogAccepter()
+                main.ToolStripMenuItem27.PerformClick()
+                main.ToolStripMenuItem14.PerformClick()
+                Assert.Equal(2, accepter.Titles.Where(Function(t) t = "Page Setup").Count())
+            End Using
+        Finally
+            main.PrintForm.PrintAction = Drawing.Printing.PrintAction.PrintToPrinter
+        End Try
+
+        Assert.StartsWith("%!PS", IO.File.ReadAllText(IO.Path.Combine(folder, "report.ps")))
+        Using image As New Drawing.Bitmap(IO.Path.Combine(folder, "window.png"))
+            Assert.Equal(calc.Size, image.Size)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SendingAnEnquiryForAnUnsavedCaseAsksToSaveItFirstAndSendsNothingWhenThatIsCancelled()
+        Dim main = hitransp.My.MyProject.Forms.mainform
+        main.Show()
+        Using closer As New DialogCloser()
+            Dim calc = NewCase(main, MuIn)
+            main.ToolStripMenuItem15.PerformClick()
+            ' Next from the results page, then from the report page, to the enquiry page.
+            calc.GetPrintButton.PerformClick()
+            calc.GetHelpButton.PerformClick()
+            Assert.Same(calc.TabPageC, calc.TabControl2.SelectedTab)
+            calc.TextBoxK.Text = "Jo Bloggs"
+            ' The address check looks for two hidden strings; with the stand-in string table an
+            ' address passes when it holds their key texts.
+            calc.TextBoxL.Text = "jo-1645756939example-1645762911org"
+            Dim shown = closer.Texts.Count
+            calc.ButtonB.PerformClick()
+
+            ' The notice that the case is saved first (its texts are hidden strings), then the save
+            ' dialog, which the closer cancels; with no file the enquiry is not sent.
+            Assert.Equal(2, closer.Texts.Count - shown)
+            Assert.StartsWith("-1645756541", closer.Texts(shown))
+            Assert.StartsWith("Save the Calculation", closer.Texts(shown + 1))
+            Assert.Null(calc.SavedFilename)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Presses OK on the dialogs the program shows (DialogCloser cancels them) and keeps their titles.
+    ''' </summary>
+    Private NotInheritable Class DialogAccepter
+        Implements IDisposable
+
+        Private ReadOnly _timer As New Timer With {.Interval = 50}
+        Private ReadOnly _keep As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
+        Public ReadOnly Titles As New List(Of String)
+
+        Public Sub New()
+            AddHandler _timer.Tick, AddressOf AcceptDialogs
+            _timer.Start()
+        End Sub
+
+        Private Sub AcceptDialogs(ByVal sender As Object, ByVal e As EventArgs)
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                If f.Modal AndAlso Not _keep.Contains(f) Then
+                    Titles.Add(f.Text)
+                    f.DialogResult = DialogResult.OK
+                    f.Close()
+                End If
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            _timer.Dispose()
+        End Sub
+    End Class
+End Class
