@@ -55,6 +55,16 @@ Namespace Global.Gigasoft.ProEssentials
             Return If(top > 0, top, 1)
         End Function
 
+        ''' <summary>
+        ''' Mono stacks the window of a control first shown after its siblings below them, whatever
+        ''' its place in the parent's order; brought to the front, the chart covers the "graph
+        ''' invisible" label laid under it, as on Windows.
+        ''' </summary>
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible Then BringToFront()
+        End Sub
+
         Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
             PeUserInterface.Cursor.LastMouse = e.Location
             If PeUserInterface.Cursor.Mode = Enums.CursorMode.DataCross AndAlso PeUserInterface.Cursor.MouseCursorControl Then
