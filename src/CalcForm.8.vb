@@ -93,9 +93,9 @@ Partial Public Class calcform
                 Select Case Me.ShellsideFlowDirection
                     Case "Parallel Flow"
                         Dim walltempinlet As Single
-                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
+                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
                         Dim walltempoutlet As Single
-                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel43.Text)))
+                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel43.Text)))
                         ' The boxes are the hand-off: the OptionRadio47 checks further down
                         ' validate these same two boxes, so this must come before them.
                         Me.KeyTextBox46.Text = CStr(walltempinlet)
@@ -104,9 +104,9 @@ Partial Public Class calcform
                         ParseInputValues(Me.txbxProcessOptOutletWallTemp)
                     Case "Counter-Current Flow"
                         Dim walltempinlet As Single
-                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
+                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
                         Dim walltempoutlet As Single
-                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel43.Text)))
+                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel43.Text)))
                         Me.KeyTextBox46.Text = CStr(walltempinlet)
                         Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
                         ParseInputValues(Me.KeyTextBox46)

@@ -100,7 +100,8 @@ Public Class InputTests
     <Fact>
     Public Sub AnOutOfRangeAndAnEmptyFieldKeepCalculateDisabledButValidationStopsBeforeMarkingThem()
         Dim calc = NewCalc()
-        Assert.False(Main.CalculationButtonsEnabled)
+        ' Calculation tests set Calculate enabled to stand for valid inputs; start from disabled.
+        Main.CalculationButtonsEnabled = False
 
         ' 100 mm is above the tube OD limit of 42 mm, and the wall thickness stays empty. The first
         ' check of PerformValidation throws, so no field is marked and Calculate keeps its state.

@@ -20,6 +20,8 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks.Printing
 
         Public Sub Print()
             Dim area As Rectangle = If(Form.Parent Is Nothing, Form.Bounds, Form.Parent.RectangleToScreen(Form.Bounds))
+            ' Only the part of the window that is on the screen can be copied from it.
+            area.Intersect(Screen.GetBounds(area))
             Using image As New Bitmap(area.Width, area.Height)
                 Using screen As Graphics = Graphics.FromImage(image)
                     screen.CopyFromScreen(area.Location, Point.Empty, area.Size)
