@@ -36,4 +36,25 @@ Public Class CalcWindowTests
             calc.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ClosingAfterAnEditAsksToSaveAndClosingWithoutOneDoesNot()
+        Using closer As New DialogCloser()
+            Dim untouched = NewCalculation(closer)
+            Dim edited = NewCalculation(closer)
+            closer.Texts.Clear()
+            untouched.Close()
+            Assert.True(untouched.IsDisposed)
+            Assert.Empty(closer.Texts)
+
+            ' A key typed into a value box marks the case changed (MarkChanged).
+            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edited.txtTemper7, {New KeyPressEventArgs("7"c)})
+            edited.Close()
+            ' The closer answers the save question with Cancel, which keeps the window open.
+            Assert.Single(closer.Texts)
+            Assert.False(edited.IsDisposed)
+            edited.ChangesMadeSinceSaved = False
+            edited.Close()
+        End Using
+    End Sub
 End Class
