@@ -157,10 +157,10 @@ Public Class CalculationTests
         main.PrintForm.PrintAction = Drawing.Printing.PrintAction.PrintToFile
         main.PrintForm.PrintFileName = IO.Path.Combine(folder, "window.png")
         Try
-            Using accepter As New DialogAccepter()
+            Using accepter As New DialogCloser(DialogResult.OK)
                 main.ToolStripMenuItem27.PerformClick()
                 main.ToolStripMenuItem14.PerformClick()
-                Assert.Equal(2, accepter.Titles.Where(Function(t) t = "Page Setup").Count())
+                Assert.Equal(2, accepter.Texts.Where(Function(t) t.StartsWith("Page Setup: ")).Count())
             End Using
         Finally
             main.PrintForm.PrintAction = Drawing.Printing.PrintAction.PrintToPrinter
@@ -200,34 +200,4 @@ Public Class CalculationTests
             Assert.Null(calc.SavedFilename)
         End Using
     End Sub
-
-    ''' <summary>
-    ''' Presses OK on the dialogs the program shows (DialogCloser cancels them) and keeps their titles.
-    ''' </summary>
-    Private NotInheritable Class DialogAccepter
-        Implements IDisposable
-
-        Private ReadOnly _timer As New Timer With {.Interval = 50}
-        Private ReadOnly _keep As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
-        Public ReadOnly Titles As New List(Of String)
-
-        Public Sub New()
-            AddHandler _timer.Tick, AddressOf AcceptDialogs
-            _timer.Start()
-        End Sub
-
-        Private Sub AcceptDialogs(ByVal sender As Object, ByVal e As EventArgs)
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-                If f.Modal AndAlso Not _keep.Contains(f) Then
-                    Titles.Add(f.Text)
-                    f.DialogResult = DialogResult.OK
-                    f.Close()
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            _timer.Dispose()
-        End Sub
-    End Class
 End Class

@@ -1,15 +1,17 @@
 ''' <summary>
 ''' Closes the message boxes and dialogs that the program shows while a test runs (under Xvfb no one
-''' clicks them), and keeps their texts for the test to check.
+''' clicks them) with the answer given (Cancel unless told), and keeps their texts for the test to check.
 ''' </summary>
 Public NotInheritable Class DialogCloser
     Implements IDisposable
 
     Private ReadOnly _timer As New Timer With {.Interval = 50}
     Private ReadOnly _keep As Form()
+    Private ReadOnly _answer As DialogResult
     Public ReadOnly Texts As New List(Of String)
 
-    Public Sub New()
+    Public Sub New(Optional ByVal answer As DialogResult = DialogResult.Cancel)
+        _answer = answer
         _keep = Application.OpenForms.Cast(Of Form)().ToArray()
         AddHandler _timer.Tick, AddressOf CloseDialogs
         _timer.Start()
@@ -19,7 +21,7 @@ Public NotInheritable Class DialogCloser
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If f.Modal AndAlso Not _keep.Contains(f) Then
                 Texts.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
-                f.DialogResult = DialogResult.Cancel
+                f.DialogResult = _answer
                 f.Close()
             End If
         Next
