@@ -199,7 +199,7 @@ Partial Class mainform
         Me.ToolStripMenuItem08.Name = "fnew"
         Me.ToolStripMenuItem08.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem08.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem08.Text = "&New Project"
+        Me.ToolStripMenuItem08.Text = "&New Calculation"
         '
         'fopen
         '
@@ -207,21 +207,21 @@ Partial Class mainform
         Me.ToolStripMenuItem02.Name = "fopen"
         Me.ToolStripMenuItem02.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem02.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem02.Text = "Open"
+        Me.ToolStripMenuItem02.Text = "&Open Case..."
         '
         'fconvert
         '
         Me.ConvertMenuItem.Name = "fconvert"
         Me.ConvertMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
         Me.ConvertMenuItem.Size = New System.Drawing.Size(233, 22)
-        Me.ConvertMenuItem.Text = "Convert gasdb *.par files"
+        Me.ConvertMenuItem.Text = "Import &Excel Data..."
         '
         'exitToolStripMenuItem
         '
         Me.ToolStripMenuItem29.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileHistoryMenuItem, Me.ToolStripMenuItem31})
         Me.ToolStripMenuItem29.Name = "exitToolStripMenuItem"
         Me.ToolStripMenuItem29.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem29.Text = "Recent"
+        Me.ToolStripMenuItem29.Text = "&Import File"
         Me.ToolStripMenuItem29.Visible = False
         '
         'OpenFileHistoryToolStripMenuItem1
@@ -249,13 +249,13 @@ Partial Class mainform
         Me.ToolStripMenuItem13.Name = "NoHistoryWillBeAdded"
         Me.ToolStripMenuItem13.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem13.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem13.Text = "Save Project"
+        Me.ToolStripMenuItem13.Text = "&Save"
         '
         'ClearRecentFileHistoryToolStripMenuItem
         '
         Me.ToolStripMenuItem22.Name = "ClearRecentFileHistoryToolStripMenuItem"
         Me.ToolStripMenuItem22.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem22.Text = "Save Project As.."
+        Me.ToolStripMenuItem22.Text = "Save &As..."
         '
         'ToolStripSeparator
         '
@@ -277,7 +277,7 @@ Partial Class mainform
         Me.ToolStripMenuItem27.Name = "fsaveas"
         Me.ToolStripMenuItem27.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem27.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem27.Text = "Save Results and Continue"
+        Me.ToolStripMenuItem27.Text = "Print &Report"
         '
         'screenshot_input
         '
@@ -285,7 +285,7 @@ Partial Class mainform
         Me.ExportLayoutMenuItem.Name = "screenshot_input"
         Me.ExportLayoutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
         Me.ExportLayoutMenuItem.Size = New System.Drawing.Size(233, 22)
-        Me.ExportLayoutMenuItem.Text = "Export Current Layout to Image"
+        Me.ExportLayoutMenuItem.Text = "&Export Report..."
         '
         'fprint
         '
@@ -293,7 +293,7 @@ Partial Class mainform
         Me.ToolStripMenuItem14.Name = "fprint"
         Me.ToolStripMenuItem14.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem14.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem14.Text = "Print Results"
+        Me.ToolStripMenuItem14.Text = "&Print"
         '
         'ToolStripMenuItem14
         '
@@ -304,13 +304,13 @@ Partial Class mainform
         '
         Me.ToolStripMenuItem17.Name = "fprinterrs"
         Me.ToolStripMenuItem17.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem17.Text = "Print Project Configuration to *.pdf file"
+        Me.ToolStripMenuItem17.Text = "Recent &Documents"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem03.Name = "ToolStripMenuItem2"
         Me.ToolStripMenuItem03.Size = New System.Drawing.Size(233, 22)
-        Me.ToolStripMenuItem03.Text = "Start from Scratch"
+        Me.ToolStripMenuItem03.Text = "E&xit"
         '
         'editMenuItem31
         '
@@ -345,31 +345,31 @@ Partial Class mainform
         Me.AdvancedMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NewUiMenuItem, Me.FullTtMenuItem, Me.NoTtMenuItem})
         Me.AdvancedMenuItem.Name = "AutoSpectraToolStripMenuItem"
         Me.AdvancedMenuItem.Size = New System.Drawing.Size(193, 22)
-        Me.AdvancedMenuItem.Text = "Advanced "
+        Me.AdvancedMenuItem.Text = "Select &Units"
         '
         'newUIToolStripMenuItem
         '
         Me.NewUiMenuItem.Name = "SIunitsMenu"
         Me.NewUiMenuItem.Size = New System.Drawing.Size(101, 22)
-        Me.NewUiMenuItem.Text = "New UI"
+        Me.NewUiMenuItem.Text = "SI"
         '
         'fullswitchstaticview
         '
         Me.FullTtMenuItem.Name = "ImperialunitsMenu"
         Me.FullTtMenuItem.Size = New System.Drawing.Size(101, 22)
-        Me.FullTtMenuItem.Text = "Full TT"
+        Me.FullTtMenuItem.Text = "US"
         '
         'tabbedmdiMenuItem
         '
         Me.NoTtMenuItem.Name = "SI_DDunitsMenu"
         Me.NoTtMenuItem.Size = New System.Drawing.Size(101, 22)
-        Me.NoTtMenuItem.Text = "No TT"
+        Me.NoTtMenuItem.Text = "MKH"
         '
         'AutoslantToolStripMenuItem
         '
         Me.ToolStripMenuItem26.Name = "AutoslantToolStripMenuItem"
         Me.ToolStripMenuItem26.Size = New System.Drawing.Size(193, 22)
-        Me.ToolStripMenuItem26.Text = "Autoslant"
+        Me.ToolStripMenuItem26.Text = "Program &Preferences..."
         '
         'viewMenuItem28
         '
@@ -385,7 +385,7 @@ Partial Class mainform
         Me.ToolStripMenuItem07.CheckState = System.Windows.Forms.CheckState.Checked
         Me.ToolStripMenuItem07.Name = "autoslant_on"
         Me.ToolStripMenuItem07.Size = New System.Drawing.Size(168, 22)
-        Me.ToolStripMenuItem07.Text = "On"
+        Me.ToolStripMenuItem07.Text = "&Toolbars"
         '
         'autoslant_off
         '
@@ -394,38 +394,38 @@ Partial Class mainform
         Me.ToolStripMenuItem35.CheckState = System.Windows.Forms.CheckState.Checked
         Me.ToolStripMenuItem35.Name = "autoslant_off"
         Me.ToolStripMenuItem35.Size = New System.Drawing.Size(168, 22)
-        Me.ToolStripMenuItem35.Text = "Off"
+        Me.ToolStripMenuItem35.Text = "&Status Bar"
         '
         'SnapoffMenuItem
         '
         Me.ToolStripMenuItem09.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem10, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12})
         Me.ToolStripMenuItem09.Name = "SnapoffMenuItem"
         Me.ToolStripMenuItem09.Size = New System.Drawing.Size(168, 22)
-        Me.ToolStripMenuItem09.Text = "Menu Orientation"
+        Me.ToolStripMenuItem09.Text = "&Arrange"
         '
         'AutorientMenuItem
         '
         Me.ToolStripMenuItem10.Name = "AutorientMenuItem"
         Me.ToolStripMenuItem10.Size = New System.Drawing.Size(151, 22)
-        Me.ToolStripMenuItem10.Text = "Autoorientientation"
+        Me.ToolStripMenuItem10.Text = "&Cascade"
         '
         'SnaponMenuItem
         '
         Me.ToolStripMenuItem11.Name = "SnaponMenuItem"
         Me.ToolStripMenuItem11.Size = New System.Drawing.Size(151, 22)
-        Me.ToolStripMenuItem11.Text = "Autosnap"
+        Me.ToolStripMenuItem11.Text = "Tile &Vertical"
         '
         'AutosnapAutoorientientationToolStripMenuItem
         '
         Me.ToolStripMenuItem12.Name = "AutosnapAutoorientientationToolStripMenuItem"
         Me.ToolStripMenuItem12.Size = New System.Drawing.Size(151, 22)
-        Me.ToolStripMenuItem12.Text = "Off"
+        Me.ToolStripMenuItem12.Text = "Tile &Horizontal"
         '
         'windowMenuItem29
         '
         Me.ToolStripMenuItem16.Name = "windowMenuItem29"
         Me.ToolStripMenuItem16.Size = New System.Drawing.Size(68, 20)
-        Me.ToolStripMenuItem16.Text = "Layout Design >"
+        Me.ToolStripMenuItem16.Text = "&Windows"
         '
         'helpMenuItem32
         '
@@ -440,19 +440,19 @@ Partial Class mainform
         Me.ToolStripMenuItem33.Name = "helpevents"
         Me.ToolStripMenuItem33.ShortcutKeyDisplayString = ""
         Me.ToolStripMenuItem33.Size = New System.Drawing.Size(179, 22)
-        Me.ToolStripMenuItem33.Text = "HTPath"
+        Me.ToolStripMenuItem33.Text = "Help &Index"
         '
         'HTHeadsToolStripMenuItem
         '
         Me.HelpHeadsMenuItem.Name = "HTHeadsToolStripMenuItem"
         Me.HelpHeadsMenuItem.Size = New System.Drawing.Size(179, 22)
-        Me.HelpHeadsMenuItem.Text = "How To Heads of Program"
+        Me.HelpHeadsMenuItem.Text = "Check for &Updates"
         '
         'htdatabase
         '
         Me.ToolStripMenuItem05.Name = "htdatabase"
         Me.ToolStripMenuItem05.Size = New System.Drawing.Size(179, 22)
-        Me.ToolStripMenuItem05.Text = "How To Heads of Database"
+        Me.ToolStripMenuItem05.Text = "&About"
         '
         'apodizationtb
         '
@@ -506,7 +506,7 @@ Partial Class mainform
         Me.ToolStripLabel02.ForeColor = System.Drawing.SystemColors.HotTrack
         Me.ToolStripLabel02.Name = "ToolStripLabel1"
         Me.ToolStripLabel02.Size = New System.Drawing.Size(125, 22)
-        Me.ToolStripLabel02.Text = "Project Name: "
+        Me.ToolStripLabel02.Text = "Units: "
         '
         'ToolStripTextBox1
         '
@@ -526,19 +526,19 @@ Partial Class mainform
         '
         Me.ToolStripMenuItem23.Name = "SIunitsButton"
         Me.ToolStripMenuItem23.Size = New System.Drawing.Size(101, 22)
-        Me.ToolStripMenuItem23.Text = "New UI"
+        Me.ToolStripMenuItem23.Text = "SI"
         '
         'hvsddtk
         '
         Me.ToolStripMenuItem24.Name = "ImperialunitsButton"
         Me.ToolStripMenuItem24.Size = New System.Drawing.Size(101, 22)
-        Me.ToolStripMenuItem24.Text = "Full TT"
+        Me.ToolStripMenuItem24.Text = "US"
         '
         'hvseddpk
         '
         Me.ToolStripMenuItem25.Name = "SI_DDunitsButton"
         Me.ToolStripMenuItem25.Size = New System.Drawing.Size(101, 22)
-        Me.ToolStripMenuItem25.Text = "No TT"
+        Me.ToolStripMenuItem25.Text = "MKH"
         '
         'ToolStripLabel3
         '
@@ -557,8 +557,8 @@ Partial Class mainform
         Me.ToolStripButton05.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton05.Name = "ffprint"
         Me.ToolStripButton05.Size = New System.Drawing.Size(115, 22)
-        Me.ToolStripButton05.Text = "Print Spectra "
-        Me.ToolStripButton05.ToolTipText = "Print Spectra "
+        Me.ToolStripButton05.Text = "Previous Step"
+        Me.ToolStripButton05.ToolTipText = "Previous Step"
         '
         'ffprintcfg
         '
@@ -567,8 +567,8 @@ Partial Class mainform
         Me.ToolStripButton06.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton06.Name = "ffprintcfg"
         Me.ToolStripButton06.Size = New System.Drawing.Size(87, 22)
-        Me.ToolStripButton06.Text = "Print Config"
-        Me.ToolStripButton06.ToolTipText = "Print Configuration "
+        Me.ToolStripButton06.Text = "Next Step"
+        Me.ToolStripButton06.ToolTipText = "Next Step"
         '
         'ffprintrslts
         '
@@ -578,8 +578,8 @@ Partial Class mainform
         Me.ToolStripButton07.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripButton07.Name = "ffprintrslts"
         Me.ToolStripButton07.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton07.Text = "Print "
-        Me.ToolStripButton07.ToolTipText = "Print Results "
+        Me.ToolStripButton07.Text = "Help"
+        Me.ToolStripButton07.ToolTipText = "Help"
         '
         'openFileDialog1
         '
