@@ -135,14 +135,14 @@ Partial Public Class calcform
 
         ' Lower levels grant more. Levels 1 to 3 get the test-run strip, and only level 1 also
         ' gets ButtonA, an editable TAN box and the calc tool strip.
-        If My.Forms.MDIParentMain.My_DLLAuthorisationLevel <= 3 Then
+        If My.Forms.MDIParentMain.DLLAuthorisationLevel <= 3 Then
             TESTRUN_ToolStrip.Visible = True
         Else
             TESTRUN_ToolStrip.Visible = False
         End If
 
 
-        If My.Forms.MDIParentMain.My_DLLAuthorisationLevel = 1 Then
+        If My.Forms.MDIParentMain.DLLAuthorisationLevel = 1 Then
             ButtonA.Visible = True
 
             ' Both branches remove the geometry node, so it never stays in the tree after
