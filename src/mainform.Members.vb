@@ -118,7 +118,7 @@ Partial Public Class mainform
 
         Dim Filename As String = ActiveCalc.SavedFilename
         If ShowSaveDialog OrElse Not ActiveCalc.SavedYet OrElse String.IsNullOrEmpty(Filename) Then
-            SaveFileDialog.Filter = "HiT calculation files (*.hvd)|*.hvd|All files (*.*)|*.*"
+            SaveFileDialog.Filter = "Calculation files (*.hvd)|*.hvd|All files (*.*)|*.*"
             SaveFileDialog.Title = "Save the Calculation"
             SaveFileDialog.DefaultExt = "hvd"
             SaveFileDialog.FileName = ActiveCalc.Text
