@@ -353,7 +353,7 @@ Partial Public Class calcform
         If Utilities.HasRun Then
             ' CStr formats the Single using the current culture's number format.
             MessageBox.Show("Total overtopping & Draining flow = " & CStr(TotalFlowRate) _
-         & "cu:m " & EventLabel52().Text)
+         & "cu:m " & EventLabel52.Text)
         End If
     End Sub
 
