@@ -478,7 +478,7 @@ Partial Class calcform
         Me.lblASPI.Name = "lblASPI"
         Me.lblASPI.Size = New System.Drawing.Size(102, 13)
         Me.lblASPI.TabIndex = 0
-        Me.lblASPI.Text = "Current ASPI file: "
+        Me.lblASPI.Text = "Part number:"
         '
         'chkASPI
         '
@@ -489,8 +489,8 @@ Partial Class calcform
         Me.chkASPI.Name = "chkASPI"
         Me.chkASPI.Size = New System.Drawing.Size(87, 17)
         Me.chkASPI.TabIndex = 1
-        Me.chkASPI.Text = "Airbroadened"
-        Me.ToolTip1.SetToolTip(Me.chkASPI, "Check this box if you import Airbroadened ASPI files.")
+        Me.chkASPI.Text = "Rating mode"
+        Me.ToolTip1.SetToolTip(Me.chkASPI, "Check this box to calculate in rating mode.")
         Me.chkASPI.UseVisualStyleBackColor = False
         '
         'ErrorProvider1
@@ -522,9 +522,8 @@ Partial Class calcform
         Me.cmdSearch.Size = New System.Drawing.Size(29, 20)
         Me.cmdSearch.TabIndex = 11
         Me.cmdSearch.Tag = String.Empty
-        Me.cmdSearch.Text = "Go"
-        Me.ToolTip1.SetToolTip(Me.cmdSearch, "Click this button to View Molecular Spectral-Lines based on selected criteria fro" & _
-                "m the Optical Paths Module.")
+        Me.cmdSearch.Text = "<<"
+        Me.ToolTip1.SetToolTip(Me.cmdSearch, "Click this button to hide or show the left panel.")
         Me.cmdSearch.UseVisualStyleBackColor = False
         '
         'salesweb
@@ -596,7 +595,7 @@ Partial Class calcform
         Me.TabPage1.Name = StringTable.GetString(-1645770796)
         Me.TabPage1.Size = New System.Drawing.Size(593, 571)
         Me.TabPage1.TabIndex = 6
-        Me.TabPage1.Text = "Pre-Def Vars"
+        Me.TabPage1.Text = "Introduction"
         '
         'GetOpenButton
         '
@@ -607,7 +606,7 @@ Partial Class calcform
         Me.GetOpenButton.Name = "cmdCalculate"
         Me.GetOpenButton.Size = New System.Drawing.Size(55, 20)
         Me.GetOpenButton.TabIndex = 17
-        Me.GetOpenButton.Text = "Calc"
+        Me.GetOpenButton.Text = "Next >"
         Me.GetOpenButton.UseVisualStyleBackColor = False
         '
         'rtbVar
@@ -638,7 +637,7 @@ Partial Class calcform
         Me.TabPageAdvFilters.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageAdvFilters.Size = New System.Drawing.Size(593, 571)
         Me.TabPageAdvFilters.TabIndex = 0
-        Me.TabPageAdvFilters.Text = "Import Collision Broadened "
+        Me.TabPageAdvFilters.Text = "Revamp"
         '
         'lblXunits
         '
@@ -667,7 +666,7 @@ Partial Class calcform
         Me.lblLabels.Name = "lblLabels"
         Me.lblLabels.Size = New System.Drawing.Size(80, 13)
         Me.lblLabels.TabIndex = 0
-        Me.lblLabels.Text = "Variable Units"
+        Me.lblLabels.Text = "Revamp"
         '
         'TabPageMolecularSpecies
         '
@@ -693,7 +692,7 @@ Partial Class calcform
         Me.TabPageMolecularSpecies.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageMolecularSpecies.Size = New System.Drawing.Size(593, 571)
         Me.TabPageMolecularSpecies.TabIndex = 1
-        Me.TabPageMolecularSpecies.Text = "Molecu. Spec."
+        Me.TabPageMolecularSpecies.Text = "Calculation"
         '
         'SetSaveButton
         '
@@ -704,7 +703,7 @@ Partial Class calcform
         Me.SetSaveButton.Name = "cmdEdit"
         Me.SetSaveButton.Size = New System.Drawing.Size(55, 20)
         Me.SetSaveButton.TabIndex = 30
-        Me.SetSaveButton.Text = "Edit"
+        Me.SetSaveButton.Text = "< Previous"
         Me.SetSaveButton.UseVisualStyleBackColor = False
         '
         'GetPrintButton
@@ -716,7 +715,7 @@ Partial Class calcform
         Me.GetPrintButton.Name = "cmdCalculateIsoSpecies"
         Me.GetPrintButton.Size = New System.Drawing.Size(55, 20)
         Me.GetPrintButton.TabIndex = 29
-        Me.GetPrintButton.Text = "Calc"
+        Me.GetPrintButton.Text = "Next >"
         Me.GetPrintButton.UseVisualStyleBackColor = False
         '
         'GetChart
@@ -768,7 +767,7 @@ Partial Class calcform
         Me.GroupBox4.Size = New System.Drawing.Size(579, 196)
         Me.GroupBox4.TabIndex = 10
         Me.GroupBox4.TabStop = False
-        Me.GroupBox4.Text = "Variable and Constants"
+        Me.GroupBox4.Text = "Calculated values"
         '
         'Label36
         '
@@ -805,7 +804,7 @@ Partial Class calcform
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(112, 13)
         Me.Label25.TabIndex = 6
-        Me.Label25.Text = "Frequency (MHz) v1: "
+        Me.Label25.Text = "Nozzle pressure drop:"
         '
         'txtQ3
         '
@@ -824,7 +823,7 @@ Partial Class calcform
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(151, 13)
         Me.Label19.TabIndex = 9
-        Me.Label19.Text = "Isotope A Rel. Abund.(ppm): "
+        Me.Label19.Text = "Total pressure drop:"
         '
         'txtE3
         '
@@ -872,7 +871,7 @@ Partial Class calcform
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(131, 15)
         Me.Label16.TabIndex = 12
-        Me.Label16.Text = "Maximum Line Intensity"
+        Me.Label16.Text = "Recommendations"
         '
         'Label14
         '
@@ -881,7 +880,7 @@ Partial Class calcform
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(122, 13)
         Me.Label14.TabIndex = 3
-        Me.Label14.Text = "Partition Function -Qr:"
+        Me.Label14.Text = "Bundle pressure drop:"
         '
         'Label13
         '
@@ -890,7 +889,7 @@ Partial Class calcform
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(128, 13)
         Me.Label13.TabIndex = 0
-        Me.Label13.Text = "Multiplier E3 (user-set): "
+        Me.Label13.Text = "Tubeside HTC:"
         '
         'ComboBoxIsoSpeciesStepOpt
         '
@@ -991,7 +990,7 @@ Partial Class calcform
         Me.Label70.Name = "Label70"
         Me.Label70.Size = New System.Drawing.Size(88, 13)
         Me.Label70.TabIndex = 0
-        Me.Label70.Text = "Select Molecule:"
+        Me.Label70.Text = "Calculation"
         '
         'Label71
         '
@@ -1001,7 +1000,7 @@ Partial Class calcform
         Me.Label71.Name = "Label71"
         Me.Label71.Size = New System.Drawing.Size(506, 276)
         Me.Label71.TabIndex = 27
-        Me.Label71.Text = "Search results pending..."
+        Me.Label71.Text = "The graph appears after the calculation has run."
         Me.Label71.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'TabPageAbsCoef
@@ -1020,7 +1019,7 @@ Partial Class calcform
         Me.TabPageAbsCoef.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageAbsCoef.Size = New System.Drawing.Size(593, 571)
         Me.TabPageAbsCoef.TabIndex = 2
-        Me.TabPageAbsCoef.Text = "Abs-Trans"
+        Me.TabPageAbsCoef.Text = "Geometry"
         '
         'SetCopyButton
         '
@@ -1031,7 +1030,7 @@ Partial Class calcform
         Me.SetCopyButton.Name = "SelectedSpeciesMenu7"
         Me.SetCopyButton.Size = New System.Drawing.Size(55, 20)
         Me.SetCopyButton.TabIndex = 20
-        Me.SetCopyButton.Text = "Edit"
+        Me.SetCopyButton.Text = "< Previous"
         Me.SetCopyButton.UseVisualStyleBackColor = False
         '
         'SetPasteButton
@@ -1043,7 +1042,7 @@ Partial Class calcform
         Me.SetPasteButton.Name = "cmdCalcAbsCoef"
         Me.SetPasteButton.Size = New System.Drawing.Size(55, 20)
         Me.SetPasteButton.TabIndex = 19
-        Me.SetPasteButton.Text = "Calc"
+        Me.SetPasteButton.Text = "Next >"
         Me.SetPasteButton.UseVisualStyleBackColor = False
         '
         'GroupBox7
@@ -1068,7 +1067,7 @@ Partial Class calcform
         Me.GroupBox7.Size = New System.Drawing.Size(544, 157)
         Me.GroupBox7.TabIndex = 2
         Me.GroupBox7.TabStop = False
-        Me.GroupBox7.Text = "Line Shape Calculation Parameters - Enter Below"
+        Me.GroupBox7.Text = "Tube and bundle geometry"
         '
         'cmbLineShape7
         '
@@ -1087,7 +1086,7 @@ Partial Class calcform
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(70, 13)
         Me.Label78.TabIndex = 0
-        Me.Label78.Text = "Doppler Effect*"
+        Me.Label78.Text = "Bundle type:"
         '
         'txtStrCont7
         '
@@ -1102,7 +1101,7 @@ Partial Class calcform
         Me.Label76.Name = "Label76"
         Me.Label76.Size = New System.Drawing.Size(157, 16)
         Me.Label76.TabIndex = 11
-        Me.Label76.Text = "cm^2/g"
+        Me.Label76.Text = "Tube passes per bundle:"
         '
         'Label79
         '
@@ -1111,7 +1110,7 @@ Partial Class calcform
         Me.Label79.Name = "Label79"
         Me.Label79.Size = New System.Drawing.Size(83, 13)
         Me.Label79.TabIndex = 5
-        Me.Label79.Text = "Pressure (atm):"
+        Me.Label79.Text = "Wall thickness:"
         '
         'Label75
         '
@@ -1162,7 +1161,7 @@ Partial Class calcform
         Me.Label74.Name = "Label74"
         Me.Label74.Size = New System.Drawing.Size(54, 13)
         Me.Label74.TabIndex = 2
-        Me.Label74.Text = "Temp. (K):"
+        Me.Label74.Text = "Tube outside diameter:"
         '
         'Label72
         '
@@ -1170,7 +1169,7 @@ Partial Class calcform
         Me.Label72.Name = "Label72"
         Me.Label72.Size = New System.Drawing.Size(123, 16)
         Me.Label72.TabIndex = 13
-        Me.Label72.Text = "cm^(-1)"
+        Me.Label72.Text = "Tubes per bundle:"
         '
         'Label69
         '
@@ -1331,7 +1330,7 @@ Partial Class calcform
         Me.Label5.Name = "Label68"
         Me.Label5.Size = New System.Drawing.Size(247, 13)
         Me.Label5.TabIndex = 0
-        Me.Label5.Text = "Molecular Specie: "
+        Me.Label5.Text = "Geometry"
         '
         'Tab6
         '
@@ -1362,7 +1361,7 @@ Partial Class calcform
         Me.Tab6.Padding = New System.Windows.Forms.Padding(3)
         Me.Tab6.Size = New System.Drawing.Size(593, 571)
         Me.Tab6.TabIndex = 3
-        Me.Tab6.Text = "Strong Lines"
+        Me.Tab6.Text = "Process"
         '
         'GetExportButton
         '
@@ -1373,7 +1372,7 @@ Partial Class calcform
         Me.GetExportButton.Name = "cmdExportSL"
         Me.GetExportButton.Size = New System.Drawing.Size(55, 20)
         Me.GetExportButton.TabIndex = 26
-        Me.GetExportButton.Text = "Edit"
+        Me.GetExportButton.Text = "< Previous"
         Me.GetExportButton.UseVisualStyleBackColor = False
         '
         'SetImportButton
@@ -1385,7 +1384,7 @@ Partial Class calcform
         Me.SetImportButton.Name = "cmdCalculateStrongLines"
         Me.SetImportButton.Size = New System.Drawing.Size(55, 20)
         Me.SetImportButton.TabIndex = 25
-        Me.SetImportButton.Text = "Calc"
+        Me.SetImportButton.Text = "Next >"
         Me.SetImportButton.UseVisualStyleBackColor = False
         '
         'Label7
@@ -1412,7 +1411,7 @@ Partial Class calcform
         Me.Group8.Size = New System.Drawing.Size(327, 104)
         Me.Group8.TabIndex = 14
         Me.Group8.TabStop = False
-        Me.Group8.Text = "Fixed Lab. Cond. - Will auto-fill when you click on an Abs-Coef"
+        Me.Group8.Text = "Tubeside fouling"
         '
         'EventLabel9
         '
@@ -1435,7 +1434,7 @@ Partial Class calcform
         Me.Label10.Name = "Label65"
         Me.Label10.Size = New System.Drawing.Size(71, 13)
         Me.Label10.TabIndex = 5
-        Me.Label10.Text = "Temper.(K):"
+        Me.Label10.Text = "Fouling type:"
         '
         'Label11
         '
@@ -1444,7 +1443,7 @@ Partial Class calcform
         Me.Label11.Name = "Label64"
         Me.Label11.Size = New System.Drawing.Size(100, 13)
         Me.Label11.TabIndex = 2
-        Me.Label11.Text = "Press.(atm):"
+        Me.Label11.Text = "Fouling resistance:"
         '
         'Label12
         '
@@ -1491,7 +1490,7 @@ Partial Class calcform
         Me.Group16.Size = New System.Drawing.Size(327, 84)
         Me.Group16.TabIndex = 1
         Me.Group16.TabStop = False
-        Me.Group16.Text = "specie(s) selection"
+        Me.Group16.Text = "Tubeside heat transfer"
         '
         'EventLabel17
         '
@@ -1520,7 +1519,7 @@ Partial Class calcform
         Me.lblUnits.Name = "lblUnits"
         Me.lblUnits.Size = New System.Drawing.Size(131, 27)
         Me.lblUnits.TabIndex = 0
-        Me.lblUnits.Text = "Molecular Specie (ex. H2O):"
+        Me.lblUnits.Text = "Tubeside HTC:"
         Me.lblUnits.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Group20
@@ -1554,7 +1553,7 @@ Partial Class calcform
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(38, 13)
         Me.Label21.TabIndex = 9
-        Me.Label21.Text = "Freq Y:"
+        Me.Label21.Text = "Outlet:"
         '
         'Label22
         '
@@ -1564,7 +1563,7 @@ Partial Class calcform
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(30, 13)
         Me.Label22.TabIndex = 6
-        Me.Label22.Text = "Freq"
+        Me.Label22.Text = "Inlet:"
         '
         'Label23
         '
@@ -1643,7 +1642,7 @@ Partial Class calcform
         Me.Label29.Name = "lblStrongLineFreqStart"
         Me.Label29.Size = New System.Drawing.Size(125, 26)
         Me.Label29.TabIndex = 3
-        Me.Label29.Text = "Energy Units:"
+        Me.Label29.Text = "Shellside HTC:"
         '
         'KeyTextBox30
         '
@@ -1825,7 +1824,7 @@ Partial Class calcform
         Me.OptionRadio47.Size = New System.Drawing.Size(66, 17)
         Me.OptionRadio47.TabIndex = 1
         Me.OptionRadio47.TabStop = True
-        Me.OptionRadio47.Text = "Default"
+        Me.OptionRadio47.Text = "User-set"
         Me.OptionRadio47.UseVisualStyleBackColor = True
         '
         'CheckRadio48
@@ -1835,7 +1834,7 @@ Partial Class calcform
         Me.CheckRadio48.Name = "RadioButton15"
         Me.CheckRadio48.Size = New System.Drawing.Size(83, 17)
         Me.CheckRadio48.TabIndex = 0
-        Me.CheckRadio48.Text = "Reciprocal"
+        Me.CheckRadio48.Text = "Program-set"
         Me.CheckRadio48.UseVisualStyleBackColor = True
         '
         'Picture49
@@ -1856,7 +1855,7 @@ Partial Class calcform
         Me.Label50.Name = "Label73"
         Me.Label50.Size = New System.Drawing.Size(102, 13)
         Me.Label50.TabIndex = 0
-        Me.Label50.Text = "Selected Specie(s)"
+        Me.Label50.Text = "Process"
         '
         'Group51
         '
@@ -1873,7 +1872,7 @@ Partial Class calcform
         Me.Group51.Size = New System.Drawing.Size(339, 487)
         Me.Group51.TabIndex = 0
         Me.Group51.TabStop = False
-        Me.Group51.Text = "User Filters to Extract Strong Lines"
+        Me.Group51.Text = "Tubeside fluid"
         '
         'EventLabel52
         '
@@ -1903,7 +1902,7 @@ Partial Class calcform
         Me.Label54.Name = "Label1"
         Me.Label54.Size = New System.Drawing.Size(115, 13)
         Me.Label54.TabIndex = 3
-        Me.Label54.Text = "Minimum percentage:"
+        Me.Label54.Text = "Total flow rate:"
         Me.Label54.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'ChangeTextBox55
@@ -1920,7 +1919,7 @@ Partial Class calcform
         Me.Label56.Name = "lblEnergy1"
         Me.Label56.Size = New System.Drawing.Size(63, 13)
         Me.Label56.TabIndex = 1
-        Me.Label56.Text = "X Energy:"
+        Me.Label56.Text = "Fluid name:"
         '
         'Label57
         '
@@ -1928,7 +1927,7 @@ Partial Class calcform
         Me.Label57.Name = "lblEnergy2"
         Me.Label57.Size = New System.Drawing.Size(128, 32)
         Me.Label57.TabIndex = 0
-        Me.Label57.Text = "In how many units did you enter Frequency?"
+        Me.Label57.Text = "Allowable tubeside pressure drop:"
         '
         'Label58
         '
@@ -1938,7 +1937,7 @@ Partial Class calcform
         Me.Label58.Name = "lblFreq1"
         Me.Label58.Size = New System.Drawing.Size(30, 13)
         Me.Label58.TabIndex = 6
-        Me.Label58.Text = "Freq"
+        Me.Label58.Text = "Inlet:"
         '
         'Label59
         '
@@ -1948,7 +1947,7 @@ Partial Class calcform
         Me.Label59.Name = "lblstrongLineFreqEnd"
         Me.Label59.Size = New System.Drawing.Size(38, 13)
         Me.Label59.TabIndex = 7
-        Me.Label59.Text = "Freq Y:"
+        Me.Label59.Text = "Outlet:"
         '
         'TabPageA
         '
@@ -1971,7 +1970,7 @@ Partial Class calcform
         Me.TabPageA.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageA.Size = New System.Drawing.Size(593, 571)
         Me.TabPageA.TabIndex = 4
-        Me.TabPageA.Text = "AbsCoef-All"
+        Me.TabPageA.Text = "Fluid properties"
         '
         'GetClearButton
         '
@@ -1982,7 +1981,7 @@ Partial Class calcform
         Me.GetClearButton.Name = "AllSpAbsCoefReview"
         Me.GetClearButton.Size = New System.Drawing.Size(55, 20)
         Me.GetClearButton.TabIndex = 20
-        Me.GetClearButton.Text = "Edit"
+        Me.GetClearButton.Text = "< Previous"
         Me.GetClearButton.UseVisualStyleBackColor = False
         '
         'GetUndoButton
@@ -1994,7 +1993,7 @@ Partial Class calcform
         Me.GetUndoButton.Name = "CmdCalcAllSpAbsCoef"
         Me.GetUndoButton.Size = New System.Drawing.Size(55, 20)
         Me.GetUndoButton.TabIndex = 19
-        Me.GetUndoButton.Text = "Calc"
+        Me.GetUndoButton.Text = "Next >"
         Me.GetUndoButton.UseVisualStyleBackColor = False
         '
         'GroupBoxA
@@ -2113,7 +2112,7 @@ Partial Class calcform
         Me.GroupBoxB.Size = New System.Drawing.Size(220, 186)
         Me.GroupBoxB.TabIndex = 1
         Me.GroupBoxB.TabStop = False
-        Me.GroupBoxB.Text = "Custom Convolution"
+        Me.GroupBoxB.Text = "Inlet"
         '
         'LabelF
         '
@@ -2273,7 +2272,7 @@ Partial Class calcform
         Me.RadioButtonA.Name = "RadioButtonA"
         Me.RadioButtonA.Size = New System.Drawing.Size(66, 17)
         Me.RadioButtonA.TabIndex = 1
-        Me.RadioButtonA.Text = "Default"
+        Me.RadioButtonA.Text = "User-set"
         Me.RadioButtonA.UseVisualStyleBackColor = True
         '
         'RadioButtonB
@@ -2285,7 +2284,7 @@ Partial Class calcform
         Me.RadioButtonB.Size = New System.Drawing.Size(83, 17)
         Me.RadioButtonB.TabIndex = 0
         Me.RadioButtonB.TabStop = True
-        Me.RadioButtonB.Text = "Reciprocal"
+        Me.RadioButtonB.Text = "Program-set"
         Me.RadioButtonB.UseVisualStyleBackColor = True
         '
         'LabelM
@@ -2342,7 +2341,7 @@ Partial Class calcform
         Me.LabelQ.Name = "lblHITRANbandName"
         Me.LabelQ.Size = New System.Drawing.Size(86, 13)
         Me.LabelQ.TabIndex = 0
-        Me.LabelQ.Text = "Select Molecule:"
+        Me.LabelQ.Text = "Fluid properties"
         '
         'TabPageB
         '
@@ -2371,7 +2370,7 @@ Partial Class calcform
         Me.GetRedoButton.Name = "GetRedoButton"
         Me.GetRedoButton.Size = New System.Drawing.Size(55, 20)
         Me.GetRedoButton.TabIndex = 20
-        Me.GetRedoButton.Text = "Edit"
+        Me.GetRedoButton.Text = "< Previous"
         Me.GetRedoButton.UseVisualStyleBackColor = False
         '
         'GetHelpButton
@@ -2383,7 +2382,7 @@ Partial Class calcform
         Me.GetHelpButton.Name = "GetHelpButton"
         Me.GetHelpButton.Size = New System.Drawing.Size(55, 20)
         Me.GetHelpButton.TabIndex = 19
-        Me.GetHelpButton.Text = "Calc"
+        Me.GetHelpButton.Text = "Next >"
         Me.GetHelpButton.UseVisualStyleBackColor = False
         '
         'ButtonA
@@ -2428,7 +2427,7 @@ Partial Class calcform
         Me.LabelR.Name = "Label67"
         Me.LabelR.Size = New System.Drawing.Size(218, 16)
         Me.LabelR.TabIndex = 0
-        Me.LabelR.Text = "Analysis Schematic (Not Available):"
+        Me.LabelR.Text = "Results"
         '
         'TabPageC
         '
@@ -2453,7 +2452,7 @@ Partial Class calcform
         Me.TabPageC.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageC.Size = New System.Drawing.Size(593, 571)
         Me.TabPageC.TabIndex = 7
-        Me.TabPageC.Text = "Analysis"
+        Me.TabPageC.Text = "Enquiry"
         '
         'GetCloseButton
         '
@@ -2464,7 +2463,7 @@ Partial Class calcform
         Me.GetCloseButton.Name = "GetCloseButton"
         Me.GetCloseButton.Size = New System.Drawing.Size(55, 20)
         Me.GetCloseButton.TabIndex = 22
-        Me.GetCloseButton.Text = "Edit"
+        Me.GetCloseButton.Text = "< Previous"
         Me.GetCloseButton.UseVisualStyleBackColor = False
         '
         'LabelS
@@ -2514,7 +2513,7 @@ Partial Class calcform
         Me.LabelW.Name = "LabelW"
         Me.LabelW.Size = New System.Drawing.Size(78, 13)
         Me.LabelW.TabIndex = 2
-        Me.LabelW.Text = "Molar Mass(g):"
+        Me.LabelW.Text = "Contact name:"
         '
         'TextBoxK
         '
@@ -2596,7 +2595,7 @@ Partial Class calcform
         Me.TabPageD.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPageD.Size = New System.Drawing.Size(593, 571)
         Me.TabPageD.TabIndex = 8
-        Me.TabPageD.Text = "Version"
+        Me.TabPageD.Text = "Licence"
         '
         'RichTextBoxB
         '
@@ -2623,7 +2622,7 @@ Partial Class calcform
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "calcform"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Molecular Spectral-Lines Extractor  "
+        Me.Text = "Calculation"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.salesweb, System.ComponentModel.ISupportInitialize).EndInit()
