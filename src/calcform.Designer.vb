@@ -780,7 +780,7 @@ Partial Class calcform
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(29, 13)
         Me.Label36.TabIndex = 11
-        Me.Label36.Tag = String.Empty
+        Me.Label36.Tag = StringTable.GetString(-1645771265)
         Me.Label36.Text = "unlock"
         '
         'Label27
@@ -794,7 +794,7 @@ Partial Class calcform
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(29, 13)
         Me.Label27.TabIndex = 8
-        Me.Label27.Tag = String.Empty
+        Me.Label27.Tag = StringTable.GetString(-1645771265)
         Me.Label27.Text = "unlock"
         '
         'Label25
