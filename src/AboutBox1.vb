@@ -15,7 +15,7 @@ Public Class AboutBox1
             Me.LicensedToLbl.Text &= vbCrLf & "   Trial Licence! Valid for " & CStr(My.Settings.My_DemoDaysLeft) & " more Days."
         End If
         Me.VersionLbl.Text = "Version " & My.Application.Info.Version.ToString & vbCrLf & "Modules tested for " & CStr(My.Settings.My_DaysLeft) & " more Days"
-        Me.DLLVersionLbl.Text = "ProEssentials Registration Path: " & My.Settings.My_DLLVersion
+        Me.DLLVersionLbl.Text = "DLL Version: " & My.Settings.My_DLLVersion
         ' The box is read-only and scrolls sideways, so a long path stays readable.
         Me.DLLPathTxt.Text = My.Settings.My_DLLPath
     End Sub

@@ -100,11 +100,8 @@ Partial Public Class calcform
                         .AppendLine()
 
 
-                        ' The notes reach the body through the clipboard, so whatever the user had
-                        ' on the clipboard is replaced.
-                        RichTextBoxA.SelectAll()
-                        RichTextBoxA.Copy()
-                        .Append(Clipboard.GetText())
+                        ' The notes' plain text, read from the box so the user's clipboard is kept.
+                        .Append(RichTextBoxA.Text)
 
                     End With
 
@@ -137,38 +134,39 @@ Partial Public Class calcform
         Dim Success As Boolean
         Dim smtp As New System.Net.Mail.SmtpClient
         Dim mail As New System.Net.Mail.MailMessage
-
-        mail.From = New System.Net.Mail.MailAddress(StringTable.qa(-1645757074), StringTable.qa(-1645757055))
-        mail.CC.Add(CCAddress)
-
-
-        mail.To.Add(ToAddress)
-        mail.Subject = EmailSubject
-
-        mail.Body = EmailBody
-
-
-        mail.Attachments.Add(New System.Net.Mail.Attachment(_attachmentPath))
-
-        smtp.Host = StringTable.qa(-1645757015)
-        smtp.UseDefaultCredentials = False
-        ' Port 587 with EnableSsl makes SmtpClient upgrade the plain connection with STARTTLS.
-        ' SmtpClient does not support implicit TLS on a separate port.
-        smtp.Port = 587
-        smtp.EnableSsl = True
-        ' UseDefaultCredentials is set to False first so that it cannot replace these explicit
-        ' credentials afterwards.
-        smtp.Credentials = New System.Net.NetworkCredential(StringTable.qa(-1645756962), StringTable.qa(-1645756988))
-        ' Only Send is guarded. An empty or malformed address, or a missing attachment file,
-        ' throws while the message is built and reaches the caller instead of returning False. The
-        ' wait cursor then stays set.
+        ' Building the message is guarded with Send: an empty or malformed address, or a missing
+        ' attachment file, returns False like a failed Send, and the wait cursor is reset.
         Try
+            mail.From = New System.Net.Mail.MailAddress(StringTable.qa(-1645757074), StringTable.qa(-1645757055))
+            mail.CC.Add(CCAddress)
+
+
+            mail.To.Add(ToAddress)
+            mail.Subject = EmailSubject
+
+            mail.Body = EmailBody
+
+
+            mail.Attachments.Add(New System.Net.Mail.Attachment(_attachmentPath))
+
+            smtp.Host = StringTable.qa(-1645757015)
+            smtp.UseDefaultCredentials = False
+            ' Port 587 with EnableSsl makes SmtpClient upgrade the plain connection with STARTTLS.
+            ' SmtpClient does not support implicit TLS on a separate port.
+            smtp.Port = 587
+            smtp.EnableSsl = True
+            ' UseDefaultCredentials is set to False first so that it cannot replace these explicit
+            ' credentials afterwards.
+            smtp.Credentials = New System.Net.NetworkCredential(StringTable.qa(-1645756962), StringTable.qa(-1645756988))
             smtp.Send(mail)
             Success = True
         Catch ex As Exception
             Success = False
         End Try
 
+        ' Disposing the message closes the attachment's file.
+        mail.Dispose()
+        smtp.Dispose()
         smtp = Nothing
         mail = Nothing
 
@@ -365,7 +363,7 @@ Partial Public Class calcform
         CH1 = CDbl(Math.Round(CH1, Utilities.GetDecimalPlaceCode(CH1)))
         CH2 = Utilities.CalculateFactorByType(_conductDelta, U2, ConductivityOutlet, CUH11, U11, UH15, HeatingOrCoolingCase)
         CH2 = CDbl(Math.Round(CH2, Utilities.GetDecimalPlaceCode(CH2)))
-        CH3 = Utilities.CalculateFactorByType(TubesideHTC, U2, UH16, CUH14, UH18, UH19, HeatingOrCoolingCase)
+        CH3 = Utilities.CalculateFactorByType(TubesideHTChiTRAN, U2, UH16, CUH14, UH18, UH19, HeatingOrCoolingCase)
         CH3 = CDbl(Math.Round(CH3, Utilities.GetDecimalPlaceCode(CH3)))
 
         rptTextUnits = rptTextUnits & _
@@ -425,9 +423,10 @@ Partial Public Class calcform
 
             With e1
                 .DrawRectangle(Pens.Black, contentRect)
-                ' Logos are placed 10 units inside the top-left corner of the frame.
+                ' Logos are placed 10 units below the frame's top, one 10 units inside its left
+                ' edge and one 100 units inside its right edge.
                 .DrawImage(Resources2.GetBitmapOne(), New Point(leftMargin + 10, topMargin + 10))
-                .DrawImage(Resources2.GetBitmapThree(), New Point(contentWidth - 100, topMargin + 10))
+                .DrawImage(Resources2.GetBitmapThree(), New Point(leftMargin + contentWidth - 100, topMargin + 10))
                 .DrawString(StringTable.qa(-1645754999), printFontBold, Brushes.DarkBlue, New Point(275, topMargin + 25))
                 .DrawLine(Pens.Black, leftMargin, topMargin + 70, contentWidth + leftMargin, topMargin + 70)
 
@@ -438,6 +437,8 @@ Partial Public Class calcform
 
 
         End With
+        printFont.Dispose()
+        printFontBold.Dispose()
         PrintDocument1.Dispose()
 
     End Sub

@@ -57,7 +57,9 @@ Partial Public Class mainform
                             calcForm_a.TubeOD = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 41
-                        calcForm_a.WallThickness = CType(Utilities.LocalizeDecimalSeparator(CType((calcForm_a.TubeOD - CType(linetext, Single)) / 2, String)), Single)
+                        If IsNumeric(linetext) = True Then
+                            calcForm_a.WallThickness = CType(Utilities.LocalizeDecimalSeparator(CType((calcForm_a.TubeOD - CType(linetext, Single)) / 2, String)), Single)
+                        End If
                     Case 43
                         If IsNumeric(linetext) = True Then
                             calcForm_a.TubePitch = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
@@ -252,6 +254,9 @@ Partial Public Class mainform
             sr = Nothing
         Catch IOexcep As Exception
             MessageBox.Show(StringTable.qa(-1645743265) & IOexcep.Message & StringTable.qa(-1645762692), StringTable.qa(-1645762597), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+        Finally
+            If sr IsNot Nothing Then sr.Close()
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 

@@ -672,7 +672,7 @@ Module Utilities
             Return String.Empty
         End If
 
-        Dim selectionStart, selectionLength As Long, markup, colorName As String, isBold, isItalic As Boolean, fontName As String, fontSize As Short
+        Dim selectionStart, selectionLength As Long, markup, colorName As String, isBold, isItalic As Boolean, fontName As String, fontSize As Single
 
         selectionStart = 0
         selectionLength = box.TextLength
@@ -684,7 +684,7 @@ Module Utilities
         isBold = box.SelectionFont.Bold
         isItalic = box.SelectionFont.Italic
         fontName = box.SelectionFont.FontFamily.Name
-        ' Stored as Short, so fractional font sizes are rounded to whole numbers.
+        ' Stored as Single, so a fractional size such as 8.25 compares equal to itself.
         fontSize = box.SelectionFont.Size
 
         markup = markup & StringTable.GetString(-1645804183) & fontName & StringTable.GetString(-1645804150) & fontSize & StringTable.GetString(-1645804098) & colorName & StringTable.GetString(-1645804128)

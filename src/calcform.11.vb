@@ -141,9 +141,11 @@ Partial Public Class calcform
 
             ElseIf hotSpotKind = 1 Then
                 tipText = "Subset Label: " & CType(GetChart().PeString, TextItems).SubsetLabels(CInt(data1))
+                GetChartToolTip().SetToolTip(GetChart(), tipText)
 
             ElseIf hotSpotKind = 2 Then
                 tipText = "Point Label: " & CType(GetChart().PeString, TextItems).PointLabels(CInt(data1))
+                GetChartToolTip().SetToolTip(GetChart(), tipText)
             Else
                 'If no text area popup then remove all Tooltips from the graph
                 GetChartToolTip().RemoveAll()

@@ -69,7 +69,7 @@ Partial Public Class calcform
                 e.Cancel = True
             End If
         End If
-        My.Forms.MDIParentMain.CalculationButtonsEnabled = False
+        If Not e.Cancel Then My.Forms.MDIParentMain.CalculationButtonsEnabled = False
     End Sub
 
     Private Sub OnHelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested

@@ -45,6 +45,7 @@ Partial Public Class calcform
                 clickedOne = FindControlByName(ClickedOneName, Me)
                 If clickedOne Is Nothing Then
                     MessageBox.Show("An internal component is missing. Reinstall the software")
+                    Exit Sub
                 End If
                 Dim old As Single
                 If IsNumeric(clickedOne.Text) Then
@@ -71,6 +72,7 @@ Partial Public Class calcform
                     SyncDisplayedUnits()
                 End If
                 .Close()
+                .Dispose()
             End With
             f = Nothing
         Catch ex As Exception

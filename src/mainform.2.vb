@@ -6,6 +6,7 @@ Partial Public Class mainform
     ''' saves xml file of current case 
     ''' </summary>
     Private Sub SaveCalcReport(ByVal filename As String, ByVal cf As calcform)
+        Dim writer As XmlTextWriter = Nothing
         Try
 
             ' Most values are read from cf, but the part number, the units-per-calc selection and
@@ -23,7 +24,7 @@ Partial Public Class mainform
 
             'Start XML file 
 
-            Dim writer As New XmlTextWriter(filename, System.Text.Encoding.UTF8)
+            writer = New XmlTextWriter(filename, System.Text.Encoding.UTF8)
             ' Indented output puts each element on its own line, four spaces per nesting level.
             writer.Formatting = Formatting.Indented
             writer.Indentation = 4
@@ -196,6 +197,8 @@ Partial Public Class mainform
             ' Every exception is caught here and shown as a message. Nothing is rethrown, so the
             ' caller cannot tell whether the save succeeded.
             MessageBox.Show("Error in save to XML procedure." & ex.Message & vbNewLine & "Press Print Screen button and paste into Word.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' The file is released, whatever part of it was written.
+            If writer IsNot Nothing Then writer.Close()
 
         End Try
     End Sub

@@ -153,7 +153,10 @@ Partial Public Class mainform
             TargetCalc = Nothing
 
         Catch ex As Exception
-            ' Any exception from the helpers or the casts ends the open here with a message.
+            ' Any exception from the helpers or the casts ends the open here with a message; the
+            ' cursor is reset and a window made for the file is closed.
+            Me.Cursor = Cursors.Default
+            If TargetCalc IsNot Nothing Then TargetCalc.Close()
             MessageBox.Show("An ERROR has occurred while attempting to open the selected calc file:" & vbCrLf & ex.Message &
                             vbCrLf & vbCrLf, "Warning", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -303,7 +306,10 @@ Partial Public Class mainform
                     FormPrintDocument.DocumentName = "hiTRAN - " & ActiveCalc.Text
 
                     FormPrintDocument.PrinterSettings = PrinterSetupDialog.PrinterSettings
-                    FormPrintDocument.PrinterSettings.DefaultPageSettings.PaperSize = PrinterSetupDialog.PrinterSettings.DefaultPageSettings.PaperSize
+                    ' The printout takes the page choices (paper, orientation, margins) from the printer settings.
+                    FormPrintDocument.PrinterSettings.DefaultPageSettings.PaperSize = PrinterSetupDialog.PageSettings.PaperSize
+                    FormPrintDocument.PrinterSettings.DefaultPageSettings.Landscape = PrinterSetupDialog.PageSettings.Landscape
+                    FormPrintDocument.PrinterSettings.DefaultPageSettings.Margins = PrinterSetupDialog.PageSettings.Margins
 
                     ' Printing is skipped without a message when the chosen printer settings are
                     ' not valid.
@@ -394,6 +400,7 @@ Partial Public Class mainform
             ' out.
             If Unitbox.ConvertValues() Then ConvertDataShift = True
             If Unitbox.InitialiseSystem() Then InitialiseDataShift = True
+            Unitbox.Dispose()
 
             'Note I have used two different routines here in case I need to track why something occured
             'I may not need to do this.
@@ -438,7 +445,7 @@ Partial Public Class mainform
             Dim VersionLine As String = HiTStreamReader.ReadLine
             LineCount = 1
             'Attempt to extract the Version number
-            If VersionLine.IndexOf("hiTRAN VM SP V") > 0 Then
+            If VersionLine.IndexOf("hiTRAN VM SP V") >= 0 Then
                 ReturnValue = False
                 GoTo LeaveRoutine
             End If
@@ -469,6 +476,8 @@ LeaveRoutine:
         Catch ex As Exception
             MessageBox.Show("A problem has been encountered when attempting to identify and open the selected file:" & vbCrLf & ex.Message &
                             vbCrLf & vbCrLf, "Warning", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If HiTStreamReader IsNot Nothing Then HiTStreamReader.Close()
+            If filStream IsNot Nothing Then filStream.Close()
             ReturnValue = False
         End Try
 

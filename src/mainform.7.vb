@@ -129,7 +129,8 @@ Partial Public Class mainform
             ' The first line is skipped; only the second line identifies the file type.
             htriReader.ReadLine()
 
-            Dim strLine As String = htriReader.ReadLine()
+            ' A file of one line has no second line, and is refused below like any other.
+            Dim strLine As String = If(htriReader.ReadLine(), String.Empty)
 
             ' The second line of the file must contain "tran" or "TRAN" after its first character,
             ' since a match at position 0 returns 0 and is rejected. The matched text is used as

@@ -49,10 +49,13 @@ Public Class CalcWindowTests
 
             ' A key typed into a value box marks the case changed (MarkChanged).
             GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edited.txtTemper7, {New KeyPressEventArgs("7"c)})
+            hitransp.My.MyProject.Forms.mainform.CalculationButtonsEnabled = True
             edited.Close()
-            ' The closer answers the save question with Cancel, which keeps the window open.
+            ' The closer answers the save question with Cancel, which keeps the window open and
+            ' its case still able to run.
             Assert.Single(closer.Texts)
             Assert.False(edited.IsDisposed)
+            Assert.True(hitransp.My.MyProject.Forms.mainform.CalculationButtonsEnabled)
             edited.ChangesMadeSinceSaved = False
             edited.Close()
         End Using

@@ -161,6 +161,8 @@ Public Class CalculationTests
                 main.ToolStripMenuItem27.PerformClick()
                 main.ToolStripMenuItem14.PerformClick()
                 Assert.Equal(2, accepter.Texts.Where(Function(t) t.StartsWith("Page Setup: ")).Count())
+                ' The window's page setup starts on landscape, and that choice reaches the printout.
+                Assert.True(main.PrintForm.PrinterSettings.DefaultPageSettings.Landscape)
             End Using
         Finally
             main.PrintForm.PrintAction = Drawing.Printing.PrintAction.PrintToPrinter
@@ -175,7 +177,7 @@ Public Class CalculationTests
     End Sub
 
     <Fact>
-    Public Sub SendingAnEnquiryForAnUnsavedCaseAsksToSaveItFirstAndSendsNothingWhenThatIsCancelled()
+    Public Sub SendingAnEnquiryAsksToSaveAnUnsavedCaseFirstAndFallsBackToTheMailClientWhenItCannotBeSent()
         Dim main = hitransp.My.MyProject.Forms.mainform
         main.Show()
         Using closer As New DialogCloser()
@@ -198,6 +200,15 @@ Public Class CalculationTests
             Assert.StartsWith("-1645756541", closer.Texts(shown))
             Assert.StartsWith("Save the Calculation", closer.Texts(shown + 1))
             Assert.Null(calc.SavedFilename)
+
+            ' Once saved, the message can't be built (its sender's address is a hidden string): the
+            ' send reports failure and the mail-client fallback runs, with the cursor back.
+            Dim file = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+            IO.File.WriteAllText(file, "case")
+            calc.SavedFilename = file
+            calc.ButtonB.PerformClick()
+            Assert.DoesNotContain(closer.Texts, Function(t) t.StartsWith("-1645757061"))
+            Assert.Equal(Cursors.Default, calc.Cursor)
         End Using
     End Sub
 End Class

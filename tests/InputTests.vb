@@ -123,7 +123,8 @@ Public Class InputTests
         ' carry the names ParseInputValues compares, so the pairing finds none.
         Using closer As New DialogCloser()
             Raise(calc.Label77, "OnClick", EventArgs.Empty)
-            Assert.Equal(2, closer.Texts.Count)
+            ' The missing-component message alone: the click ends there.
+            Assert.Single(closer.Texts)
         End Using
         Assert.Equal("25", calc.txtTemper7.Text)
         Assert.Equal(unitShown, calc.Label77.Text)
