@@ -125,7 +125,8 @@ Partial Public Class mainform
             Process_ShellInletNozzleDesignPressureDropEntrance = CDbl(CallByName(_runtimeStateB, StringTable.qa(-1645743984), CallType.Get, countbutton, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742479)))
             Process_ShellInletNozzleDesignPressureDropExit = CDbl(CallByName(_runtimeStateB, StringTable.qa(-1645743984), CallType.Get, countbutton, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742489)))
             ' The nozzle drop handed to the form is inlet plus outlet, for example 0.3 + 0.5 =
-            ' 0.8. A non-condenser reads its own two drops in the branch below, and their sum replaces this one.
+            ' 0.8. A non-condenser reads its own two drops in the branch below, and their sum
+            ' replaces this one.
             NozzlePresDropShell = Process_ShellInletNozzleDesignPressureDropEntrance + Process_ShellInletNozzleDesignPressureDropExit
 
             Shell_temp_inlet = CDbl(CallByName(_runtimeStateB, StringTable.qa(-1645743984), CallType.Get, countbutton, ProcessKey.Process_InletTemperature, StringTable.qa(-1645742450)))

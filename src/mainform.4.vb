@@ -306,7 +306,8 @@ Partial Public Class mainform
                     FormPrintDocument.DocumentName = "hiTRAN - " & ActiveCalc.Text
 
                     FormPrintDocument.PrinterSettings = PrinterSetupDialog.PrinterSettings
-                    ' The printout takes the page choices (paper, orientation, margins) from the printer settings.
+                    ' The printout takes the page choices (paper, orientation, margins) from the
+                    ' printer settings.
                     FormPrintDocument.PrinterSettings.DefaultPageSettings.PaperSize = PrinterSetupDialog.PageSettings.PaperSize
                     FormPrintDocument.PrinterSettings.DefaultPageSettings.Landscape = PrinterSetupDialog.PageSettings.Landscape
                     FormPrintDocument.PrinterSettings.DefaultPageSettings.Margins = PrinterSetupDialog.PageSettings.Margins
