@@ -263,6 +263,7 @@ Partial Public Class mainform
     Private Sub ShowPreferences(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem26.Click
         Dim preferencesForm_a As New preferencesform
         preferencesForm_a.ShowDialog()
+        preferencesForm_a.Dispose()
     End Sub
     Private Sub ExportActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportLayoutMenuItem.Click
         ' ActiveMdiChild is Nothing when no child window is open, and then nothing is exported.

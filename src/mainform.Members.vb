@@ -102,6 +102,7 @@ Partial Public Class mainform
     Private Sub AboutClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem05.Click
         Dim AboutForm As New AboutBox1
         AboutForm.ShowDialog()
+        AboutForm.Dispose()
     End Sub
 
     Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs) Handles HelpHeadsMenuItem.Click
