@@ -1,5 +1,5 @@
 ''' <summary>
-''' Message texts of the case-file reader and writer (mainform.3).
+''' Message texts of the case-file reader and writer (mainform.CaseFileReader.vb).
 ''' </summary>
 Friend Module ResStrings
 

@@ -1,5 +1,5 @@
 ' Stand-in for Excel's Application object (CreateObject("Excel.Application")), which can't be had
-' here. It does what mainform.7's import of the exchanger-design program's text export asks of it:
+' here. It does what mainform.ExportFileImport.vb's import of the exchanger-design program's text export asks of it:
 ' Workbooks.Open reads a text file as a workbook, Worksheets.Item gives one of its worksheets by
 ' name, a worksheet gives its cells (Cells(row, column).Value), and Quit closes what was opened.
 ' A text file is read line by line as rows, split at tabs into cells. A line "[name]" begins a
