@@ -453,7 +453,7 @@ Module Utilities
         Try
             Dim scaledValue As Double
 
-            Dim customerNumber As Object = My.Forms.MainForm.DLLCustomerNumber
+            Dim customerNumber As Object = My.Forms.mainform.DLLCustomerNumber
             Dim datumCode, scaleCode, ratingCode As Object
 
             If rating = 200 Then
@@ -472,7 +472,7 @@ Module Utilities
             scaleCode = Hex(Math.Round((1.63 * customerNumber) * 23, 0))
             ' DecodeRecordValue adds 3578 back to recover the customer number.
             Dim offsetCode As Object = Hex(customerNumber - 3578)
-            BuildExportCode = PadToFiftyChars(scaledValue & StringTable.GetString(-1645770005) & ratingCode & StringTable.GetString(-1645770005) & datumCode & StringTable.GetString(-1645770005) & scaleCode & StringTable.GetString(-1645770005) & StringTable.GetString(-1645803559) & StringTable.GetString(-1645770005) & offsetCode & StringTable.GetString(-1645803863) & My.Forms.MainForm.DLLVersion)
+            BuildExportCode = PadToFiftyChars(scaledValue & StringTable.GetString(-1645770005) & ratingCode & StringTable.GetString(-1645770005) & datumCode & StringTable.GetString(-1645770005) & scaleCode & StringTable.GetString(-1645770005) & StringTable.GetString(-1645803559) & StringTable.GetString(-1645770005) & offsetCode & StringTable.GetString(-1645803863) & My.Forms.mainform.DLLVersion)
 
         Catch ex As Exception
             MessageBox.Show(StringTable.GetString(-1645803567) & ex.Message, StringTable.GetString(-1645762597), MessageBoxButtons.OK, MessageBoxIcon.Error)

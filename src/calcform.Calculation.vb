@@ -310,8 +310,8 @@ Partial Public Class calcform
 
     Private Sub OnCalculateClicked(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        ' Nothing is validated here; the call goes ahead only on InputForm's enable flag.
-        If My.Forms.InputForm.CalculationButtonsEnabled = True Then
+        ' Nothing is validated here; the call goes ahead only on the main window's enable flag.
+        If My.Forms.mainform.CalculationButtonsEnabled = True Then
 
             ' The bore is passed, not the outside diameter: 25 and 2 give (25 - 2*2)/1000 = 0.021.
             Dim UsedTubeOD As Single = (TubeOD - 2 * WallThickness) / 1000
@@ -336,7 +336,7 @@ Partial Public Class calcform
                         U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet,
                         Me.ConductivityOutlet, Me.NozzlePresDrop,
                         Me.rbtnSI.Checked, Me.txbxReynPrandtlNusselt.Text,
-                        Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.InputForm.My_DLLAuthorisationLevel, SettingsAccess.GetSettings().DataValuesInGraphDisplay, Me.BundleType)
+                        Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
             Me.GetImageListProvider.ShowResults()
 
         Else
@@ -376,7 +376,7 @@ Partial Public Class calcform
                 U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet,
                 Me.ConductivityOutlet, Me.NozzlePresDrop,
                 Me.rbtnSI.Checked, Utilities.PadToFiftyChars(Me.txbxReynPrandtlNusselt.Text),
-                Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.InputForm.My_DLLAuthorisationLevel, SettingsAccess.GetSettings().DataValuesInGraphDisplay, Me.BundleType)
+                Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
         Me.GetImageListProvider.UpdateResults()
 
         ' With CheckRadio48 set, the case is run two more times. Each pass recomputes the wall
@@ -386,7 +386,7 @@ Partial Public Class calcform
             Dim flagindexcheckinput As Integer = 1
             While flagindexcheckinput <= 2
                 ValidateAndComputeTubeside()
-                Me.GetImageListProvider.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop, Me.TotalFlowRate, U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet, Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube, U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet, Me.ConductivityOutlet, Me.NozzlePresDrop, Me.rbtnSI.Checked, Utilities.PadToFiftyChars(Me.txbxReynPrandtlNusselt.Text), Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.InputForm.My_DLLAuthorisationLevel, SettingsAccess.GetSettings().DataValuesInGraphDisplay, Me.BundleType)
+                Me.GetImageListProvider.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop, Me.TotalFlowRate, U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet, Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube, U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet, Me.ConductivityOutlet, Me.NozzlePresDrop, Me.rbtnSI.Checked, Utilities.PadToFiftyChars(Me.txbxReynPrandtlNusselt.Text), Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
                 Me.GetImageListProvider.UpdateResults()
                 flagindexcheckinput = flagindexcheckinput + 1
             End While

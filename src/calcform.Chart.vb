@@ -122,7 +122,7 @@ Partial Public Class calcform
             If hotSpotKind = 5 Then
                 ' And does not short-circuit, so the settings are read even when the authorisation
                 ' level is not 1.
-                If My.Forms.MainForm.My_DLLAuthorisationLevel = 1 And SettingsAccess.GetSettings().DataValuesInGraphDisplay Then
+                If My.Forms.mainform.My_DLLAuthorisationLevel = 1 And My.Settings.DataValuesInGraphDisplay Then
                     ' data1 and data2 are used as the two indices into the X and Y data at the
                     ' hovered point.
                     tipText = "Data: X=" & Str(CType(GetChart().PeData, DataItems).X(CInt(data1), CInt(data2))) & ", Y= " & Str(CType(GetChart().PeData, DataItems).Y(CInt(data1), CInt(data2)))

@@ -64,12 +64,12 @@ Partial Public Class calcform
             ' Yes saves and then lets the close go ahead. No closes without saving. Cancel
             ' keeps the form open.
             If answer = DialogResult.Yes Then
-                My.Forms.MDIParentMain.SaveCalc(False)
+                My.Forms.mainform.SaveCalc(False)
             ElseIf answer = DialogResult.Cancel Then
                 e.Cancel = True
             End If
         End If
-        If Not e.Cancel Then My.Forms.MDIParentMain.CalculationButtonsEnabled = False
+        If Not e.Cancel Then My.Forms.mainform.CalculationButtonsEnabled = False
     End Sub
 
     Private Sub OnHelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
@@ -130,19 +130,19 @@ Partial Public Class calcform
         End With
 
         ' An empty Color means no colour was saved, so the designer colour is kept.
-        If Not SettingsAccess.GetSettings().FormColour.IsEmpty Then Me.BackColor = SettingsAccess.GetSettings().FormColour
-        If Not SettingsAccess.GetSettings().TreeViewColour.IsEmpty Then Me.NewTreeView.BackColor = SettingsAccess.GetSettings().TreeViewColour
+        If Not My.Settings.FormColour.IsEmpty Then Me.BackColor = My.Settings.FormColour
+        If Not My.Settings.TreeViewColour.IsEmpty Then Me.NewTreeView.BackColor = My.Settings.TreeViewColour
 
         ' Lower levels grant more. Levels 1 to 3 get the test-run strip, and only level 1 also
         ' gets ButtonA, an editable TAN box and the calc tool strip.
-        If My.Forms.MDIParentMain.DLLAuthorisationLevel <= 3 Then
+        If My.Forms.mainform.DLLAuthorisationLevel <= 3 Then
             TESTRUN_ToolStrip.Visible = True
         Else
             TESTRUN_ToolStrip.Visible = False
         End If
 
 
-        If My.Forms.MDIParentMain.DLLAuthorisationLevel = 1 Then
+        If My.Forms.mainform.DLLAuthorisationLevel = 1 Then
             ButtonA.Visible = True
 
             ' Both branches remove the geometry node, so it never stays in the tree after
@@ -151,10 +151,10 @@ Partial Public Class calcform
 
             txtImportASPI.ReadOnly = False
 
-            My.Forms.MDIParentMain.CalcToolStrip.Visible = True
+            My.Forms.mainform.CalcToolStrip.Visible = True
 
             ' allow advanced debugging mode
-            Utilities.HasRun = SettingsAccess.GetSettings().DebuggingMode
+            Utilities.HasRun = My.Settings.DebuggingMode
 
         Else
             ButtonA.Visible = False
@@ -163,7 +163,7 @@ Partial Public Class calcform
 
             txtImportASPI.ReadOnly = True
 
-            My.Forms.MDIParentMain.CalcToolStrip.Visible = False
+            My.Forms.mainform.CalcToolStrip.Visible = False
 
         End If
 
@@ -179,9 +179,9 @@ Partial Public Class calcform
         End If
 
         If Utilities.HasChecked = True Then
-            My.Forms.MDIParentMain.CalculationToolBar.Visible = False
-            My.Forms.MDIParentMain.ViewStandardCalcsToolStripMenuItem.Checked = False
-            For Each Item As ToolStripItem In My.Forms.MDIParentMain.CalculationButtonsToolBar.Items
+            My.Forms.mainform.CalculationToolBar.Visible = False
+            My.Forms.mainform.ViewStandardCalcsToolStripMenuItem.Checked = False
+            For Each Item As ToolStripItem In My.Forms.mainform.CalculationButtonsToolBar.Items
                 ' AutoSize has to be off, or the ToolStrip ignores the fixed height of 44.
                 Item.AutoSize = False
                 Item.Height = 44
@@ -362,7 +362,7 @@ Partial Public Class calcform
                     ' Opening the process or hitran page with pending changes, while
                     ' calculation buttons are enabled, shows a warning and then recalculates
                     ' before the page is used.
-                    If _isDirty And My.Forms.MDIParentMain.CalculationButtonsEnabled Then
+                    If _isDirty And My.Forms.mainform.CalculationButtonsEnabled Then
                         MessageBox.Show(StringTable.GetString(-1645762869), StringTable.GetString(-1645762753), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         RunCalculation()
                     End If
@@ -393,7 +393,7 @@ Partial Public Class calcform
                     SpecificationTabControl.TabPages.Clear()
                     SpecificationTabControl.TabPages.Add(_tabPages(7))
                     NewTreeView.SelectedNode = _hitranNode
-                    If _isDirty And My.Forms.MDIParentMain.CalculationButtonsEnabled Then
+                    If _isDirty And My.Forms.mainform.CalculationButtonsEnabled Then
                         MessageBox.Show(StringTable.GetString(-1645762869), StringTable.GetString(-1645762753), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         RunCalculation()
                     End If

@@ -43,7 +43,7 @@ Partial Public Class calcform
                 MessageBox.Show(StringTable.qa(-1645756558), StringTable.qa(-1645756541), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
                 ' save automatically
-                My.Forms.MainForm.SaveCalc(True)
+                My.Forms.mainform.SaveCalc(True)
 
             End If
 
@@ -58,7 +58,7 @@ Partial Public Class calcform
                 With strb
                     .Append(StringTable.qa(-1645756493)).AppendLine()
                     .AppendLine()
-                    .Append(StringTable.qa(-1645756506) & My.Forms.MainForm.My_DLLCustomerName).AppendLine()
+                    .Append(StringTable.qa(-1645756506) & My.Forms.mainform.My_DLLCustomerName).AppendLine()
                     .AppendLine()
                     .Append(StringTable.qa(-1645756430) & Format(Now, StringTable.qa(-1645756433))).AppendLine()
                     .Append(StringTable.qa(-1645757424) & TextBoxL.Text).AppendLine()
@@ -76,7 +76,7 @@ Partial Public Class calcform
 
                 Dim res As Boolean
                 ' Fixed recipient, with the customer address from TextBoxL as the copy recipient.
-                res = SendMailWithAttachment(StringTable.qa(-1645757329), TextBoxL.Text, StringTable.qa(-1645757300) & My.Forms.MainForm.My_DLLCustomerName, strb.ToString)
+                res = SendMailWithAttachment(StringTable.qa(-1645757329), TextBoxL.Text, StringTable.qa(-1645757300) & My.Forms.mainform.My_DLLCustomerName, strb.ToString)
                 ' Fallback when direct sending fails. This path gets no attachment path, so the
                 ' notes text goes into the body instead.
                 If res = False Then
@@ -88,7 +88,7 @@ Partial Public Class calcform
                     With strb
                         .Append(StringTable.qa(-1645756493)).AppendLine()
                         .AppendLine()
-                        .Append(StringTable.qa(-1645756506) & My.Forms.MainForm.My_DLLCustomerName).AppendLine()
+                        .Append(StringTable.qa(-1645756506) & My.Forms.mainform.My_DLLCustomerName).AppendLine()
                         .AppendLine()
                         .Append(StringTable.qa(-1645756430) & Format(Now, StringTable.qa(-1645756433))).AppendLine()
                         .Append(StringTable.qa(-1645757424) & TextBoxL.Text).AppendLine()
@@ -105,7 +105,7 @@ Partial Public Class calcform
 
                     End With
 
-                    res = Utilities.OpenLink(StringTable.qa(-1645757329), StringTable.qa(-1645757300) & My.Forms.MainForm.My_DLLCustomerName, strb.ToString)
+                    res = Utilities.OpenLink(StringTable.qa(-1645757329), StringTable.qa(-1645757300) & My.Forms.mainform.My_DLLCustomerName, strb.ToString)
                     If res = False Then
                         MessageBox.Show(StringTable.qa(-1645757225), StringTable.qa(-1645757184), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
@@ -273,7 +273,7 @@ Partial Public Class calcform
         ' Len of an unset AppNameOutput is 0, so the application name line is left out rather than
         ' printed empty.
         rptHeading = _
-         StringTable.qa(-1645755627) & My.Forms.MainForm.My_DLLCustomerName & StringTable.qa(-1645755590) & Me.Text & _
+         StringTable.qa(-1645755627) & My.Forms.mainform.My_DLLCustomerName & StringTable.qa(-1645755590) & Me.Text & _
                         StringTable.qa(-1645755601) & FormatDateTime(Now, DateFormat.GeneralDate) & StringTable.qa(-1645755561) & _
                         My.Application.Info.Version.ToString & StringTable.qa(-1645761735) & _
                         IIf(Len(AppNameOutput) > 0, StringTable.qa(-1645755535) & AppNameOutput & StringTable.qa(-1645761735), String.Empty) & _
@@ -396,7 +396,7 @@ Partial Public Class calcform
 
         ' Only authorisation level 1 gets the detailed property and result section. All other
         ' levels get the heading and the status text only.
-        If My.Forms.MainForm.My_DLLAuthorisationLevel = 1 Then
+        If My.Forms.mainform.My_DLLAuthorisationLevel = 1 Then
             rptText = rptHeading & rptTextUnits & rptScriptHTC
         Else
             rptText = rptHeading & rptScriptHTC

@@ -204,7 +204,7 @@ Partial Public Class calcform
 
         ' Each Replace acts on every occurrence. A value inserted here that contains a later
         ' placeholder token would also be substituted.
-        headerText = headerText.Replace(StringTable.GetString(-1645758511), My.Forms.MainForm.My_DLLCustomerName)
+        headerText = headerText.Replace(StringTable.GetString(-1645758511), My.Forms.mainform.My_DLLCustomerName)
         headerText = headerText.Replace(StringTable.GetString(-1645758471), Me.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645758481), FormatDateTime(Now, DateFormat.GeneralDate))
         headerText = headerText.Replace(StringTable.GetString(-1645759480), My.Application.Info.Version.ToString())
@@ -283,7 +283,7 @@ Partial Public Class calcform
 
         ' Only authorisation level 1 sees the detail section. Every level still gets the chart
         ' below.
-        If My.Forms.MainForm.My_DLLAuthorisationLevel = 1 Then
+        If My.Forms.mainform.My_DLLAuthorisationLevel = 1 Then
             RichTextBoxA.Rtf = headerText & detailText & footerText
         Else
             RichTextBoxA.Rtf = headerText & footerText
@@ -380,7 +380,7 @@ Partial Public Class calcform
 
         PerformValidation()
 
-        If My.Forms.MainForm.CalculationButtonsEnabled Then
+        If My.Forms.mainform.CalculationButtonsEnabled Then
 
             Dim _DTube As Single = (TubeOD - 2 * WallThickness) / 1000
 
@@ -398,7 +398,7 @@ Partial Public Class calcform
 
             ' This call produces the results that the Get methods read in CalculateAndReport, so
             ' it has to run before the report is built.
-            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, chkASPI.Checked, Utilities.PadToFiftyChars(txtImportASPI.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.MainForm.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
+            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, chkASPI.Checked, Utilities.PadToFiftyChars(txtImportASPI.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
 
             ' Text that is not numeric leaves the previous _accumulator in place, so the chart
             ' keeps its last limit.

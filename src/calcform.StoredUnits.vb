@@ -349,9 +349,9 @@ Partial Public Class calcform
            ValidateFluidProperties() Then
             ' The buttons live on the main form, so this page's validity decides whether
             ' calculations can start.
-            My.GetForms().MainForm.CalculationButtonsEnabled = True
+            My.Forms.mainform.CalculationButtonsEnabled = True
         Else
-            My.GetForms().MainForm.CalculationButtonsEnabled = False
+            My.Forms.mainform.CalculationButtonsEnabled = False
         End If
 
     End Sub

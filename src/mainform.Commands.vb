@@ -96,9 +96,9 @@ Partial Public Class mainform
                 HiTOpenFileDialog.FileName = String.Empty
                 HiTOpenFileDialog.DefaultExt = "*.hvd"
                 ' With no stored directory, the dialog keeps its own default start folder.
-                If Not String.IsNullOrEmpty(SettingsAccess.GetSettings().HITFileDirectory) Then
+                If Not String.IsNullOrEmpty(My.Settings.HITFileDirectory) Then
                     'Ensure that if a file directory was stored from last file-save operation, it is set as the initial directory
-                    HiTOpenFileDialog.InitialDirectory = SettingsAccess.GetSettings().HITFileDirectory
+                    HiTOpenFileDialog.InitialDirectory = My.Settings.HITFileDirectory
                 End If
 
                 If HiTOpenFileDialog.ShowDialog = DialogResult.OK Then

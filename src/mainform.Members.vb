@@ -13,8 +13,8 @@ Partial Public Class mainform
     Public Sub NewCalculationForm()
         Dim NewCalc As New calcform()
         NewCalc.MdiParent = Me
-        If SettingsAccess.GetSettings().DefaultUnitMeasure.Length > 0 Then
-            NewCalc.UnitsPerCalc = SettingsAccess.GetSettings().DefaultUnitMeasure
+        If My.Settings.DefaultUnitMeasure.Length > 0 Then
+            NewCalc.UnitsPerCalc = My.Settings.DefaultUnitMeasure
         Else
             NewCalc.UnitsPerCalc = UnitConversion.UnitSystemNames(0)
         End If
@@ -42,7 +42,7 @@ Partial Public Class mainform
     ''' saved as the program ends.
     ''' </summary>
     Private Sub MainformClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        SettingsAccess.GetSettings().Save()
+        My.Settings.Save()
     End Sub
 
     Private Sub NewCalculationClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem08.Click, ToolStripButton01.Click
@@ -123,8 +123,8 @@ Partial Public Class mainform
             SaveFileDialog.Title = "Save the Calculation"
             SaveFileDialog.DefaultExt = "hvd"
             SaveFileDialog.FileName = ActiveCalc.Text
-            If Not String.IsNullOrEmpty(SettingsAccess.GetSettings().HITFileDirectory) Then
-                SaveFileDialog.InitialDirectory = SettingsAccess.GetSettings().HITFileDirectory
+            If Not String.IsNullOrEmpty(My.Settings.HITFileDirectory) Then
+                SaveFileDialog.InitialDirectory = My.Settings.HITFileDirectory
             End If
             If SaveFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
             Filename = SaveFileDialog.FileName
@@ -134,7 +134,7 @@ Partial Public Class mainform
         ActiveCalc.SavedFilename = Filename
         ActiveCalc.SavedYet = True
         ActiveCalc.ChangesMadeSinceSaved = False
-        SettingsAccess.GetSettings().HITFileDirectory = System.IO.Path.GetDirectoryName(Filename)
+        My.Settings.HITFileDirectory = System.IO.Path.GetDirectoryName(Filename)
         RecentFilesList.AddFile(Filename)
     End Sub
 

@@ -15,19 +15,19 @@ Public Class preferencesform
         Next
         'Check for any default preferences
 
-        If SettingsAccess.GetSettings().DefaultUnitMeasure.Length > 0 Then
+        If My.Settings.DefaultUnitMeasure.Length > 0 Then
             ' Must follow the loop above, because a DropDownList only takes a Text that matches an
             ' item already in the list.
-            StoredUnitMeasureCombo.Text = SettingsAccess.GetSettings().DefaultUnitMeasure
+            StoredUnitMeasureCombo.Text = My.Settings.DefaultUnitMeasure
         End If
 
-        StoredFormColour = SettingsAccess.GetSettings().FormColour
-        StoredTreeColour = SettingsAccess.GetSettings().TreeViewColour
-        FolderLocator = SettingsAccess.GetSettings().HITFileDirectory
+        StoredFormColour = My.Settings.FormColour
+        StoredTreeColour = My.Settings.TreeViewColour
+        FolderLocator = My.Settings.HITFileDirectory
         DefaultDirTxt.Text = FolderLocator
 
-        EnableValuesGraphChk.Checked = SettingsAccess.GetSettings().DataValuesInGraphDisplay
-        EnableDebuggingChk.Checked = SettingsAccess.GetSettings().DebuggingMode
+        EnableValuesGraphChk.Checked = My.Settings.DataValuesInGraphDisplay
+        EnableDebuggingChk.Checked = My.Settings.DebuggingMode
         'Checks to see if the hidden features should be visible
         If My.Forms.mainform.My_DLLAuthorisationLevel = 1 Then
 
@@ -48,15 +48,15 @@ Public Class preferencesform
 
         ' With nothing selected this is an empty string, which Load skips when the form next
         ' opens.
-        SettingsAccess.GetSettings().DefaultUnitMeasure = StoredUnitMeasureCombo.Text
-        SettingsAccess.GetSettings().FormColour = StoredFormColour
-        SettingsAccess.GetSettings().TreeViewColour = StoredTreeColour
-        SettingsAccess.GetSettings().HITFileDirectory = FolderLocator
+        My.Settings.DefaultUnitMeasure = StoredUnitMeasureCombo.Text
+        My.Settings.FormColour = StoredFormColour
+        My.Settings.TreeViewColour = StoredTreeColour
+        My.Settings.HITFileDirectory = FolderLocator
         ' The hidden checkboxes are still loaded and saved for every user, so their values are
         ' kept even when the box is not shown.
-        SettingsAccess.GetSettings().DataValuesInGraphDisplay = EnableValuesGraphChk.Checked
-        SettingsAccess.GetSettings().DebuggingMode = EnableDebuggingChk.Checked
-        SettingsAccess.GetSettings().Save()
+        My.Settings.DataValuesInGraphDisplay = EnableValuesGraphChk.Checked
+        My.Settings.DebuggingMode = EnableDebuggingChk.Checked
+        My.Settings.Save()
 
 
     End Sub
