@@ -183,7 +183,7 @@ Partial Public Class calcform
         End Get
         Set(ByVal value As String)
             _unitSystem = value
-            My.Forms.mainform.ToolStripTextBox.Text = _unitSystem
+            My.Forms.mainform.UnitMainTxt.Text = _unitSystem
         End Set
     End Property
     Public Property SavedFilename As String

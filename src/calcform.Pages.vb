@@ -179,9 +179,9 @@ Partial Public Class calcform
         End If
 
         If Utilities.HasChecked = True Then
-            My.Forms.mainform.CalculationToolBar.Visible = False
-            My.Forms.mainform.ViewStandardCalcsToolStripMenuItem.Checked = False
-            For Each Item As ToolStripItem In My.Forms.mainform.CalculationButtonsToolBar.Items
+            My.Forms.mainform.ToolStrip.Visible = False
+            My.Forms.mainform.ToolbarsToolStripMenuItem.Checked = False
+            For Each Item As ToolStripItem In My.Forms.mainform.ToolStrip.Items
                 ' AutoSize has to be off, or the ToolStrip ignores the fixed height of 44.
                 Item.AutoSize = False
                 Item.Height = 44

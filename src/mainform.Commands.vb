@@ -166,7 +166,7 @@ Partial Public Class mainform
 
 #Region "Table of Contents"
 
-    Private Sub NewCalcMenuClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem02.Click, ToolStripButton02.Click
+    Private Sub OpenCaseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenCaseToolStripMenuItem.Click, OpenBtn.Click
         ' Passing an empty name makes OpenCalc show the file dialog.
         OpenCalc(String.Empty)
     End Sub
@@ -188,15 +188,15 @@ Partial Public Class mainform
 
             If ActiveCalc Is Nothing Then
                 'Disable anything that requires a calculation to be open:
-                ContinueCalcInHTPButton.Enabled = False
-                ContinueCalcInHTPButton.Text = String.Empty
+                UnitMainCombo.Enabled = False
+                UnitMainCombo.Text = String.Empty
                 Exit Sub
             Else
-                ContinueCalcInHTPButton.Enabled = True
+                UnitMainCombo.Enabled = True
                 With ActiveCalc
                     ' The button text shows the active calculation's unit system, and it is
                     ' cleared when no calculation is open.
-                    ContinueCalcInHTPButton.Text = .UnitsPerCalc
+                    UnitMainCombo.Text = .UnitsPerCalc
                 End With
                 'For this instance rerun the validation of the calculation
                 ActiveCalc.PerformValidation()
@@ -211,10 +211,11 @@ Partial Public Class mainform
     End Sub
 
     ''' <summary>
-    ''' This runs on every repaint of the main form, so frmTOC is closed whenever the form paints.
+    ''' This runs on every repaint of the main form, so the splash screen is closed whenever the
+    ''' form paints.
     ''' </summary>
-    Private Sub CloseActiveChildClick(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        frmTOC.Close()
+    Private Sub CloseSplashOnPaint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
+        mySplashScreen.Close()
     End Sub
 
     ''' <summary>
@@ -231,7 +232,7 @@ Partial Public Class mainform
 
 #End Region
 
-    Private Sub RunCalculationClick(sender As Object, e As EventArgs) Handles ToolStripMenuItem15.Click, ToolStripButton04.Click
+    Private Sub RunCalculationClick(sender As Object, e As EventArgs) Handles RunCalculationToolStripMenuItem.Click, CalcBtn.Click
 
         Dim ActiveCalc = DirectCast(ActiveMdiChild, calcform)
 
@@ -273,24 +274,24 @@ Partial Public Class mainform
     Public Property CalculationButtonsEnabled() As Boolean
         Get
 
-            ' The getter reports ToolStripMenuItem15 only, because its value overwrites the first
+            ' The getter reports RunCalculationToolStripMenuItem only, because its value overwrites the first
             ' read. The setter keeps both controls in step, so they agree whenever the value is
             ' set through this property.
-            Dim IsEnabled As Boolean = ToolStripButton04.Enabled
-            IsEnabled = ToolStripMenuItem15.Enabled
+            Dim IsEnabled As Boolean = CalcBtn.Enabled
+            IsEnabled = RunCalculationToolStripMenuItem.Enabled
 
             Return IsEnabled
 
         End Get
         Set(value As Boolean)
 
-            ToolStripButton04.Enabled = value
-            ToolStripMenuItem15.Enabled = value
+            CalcBtn.Enabled = value
+            RunCalculationToolStripMenuItem.Enabled = value
 
         End Set
     End Property
 
-    Private Sub PrintCalc(sender As Object, e As EventArgs) Handles ToolStripMenuItem14.Click
+    Private Sub PrintCalc(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         'Load in the page setup dialog and allow their choice to be saved in preparation for a printout
         Try
             Dim ActiveCalc = DirectCast(ActiveMdiChild, calcform)
@@ -303,25 +304,25 @@ Partial Public Class mainform
                 ' Landscape is only the starting choice; the user can change it in the dialog.
                 PrinterSetupDialog.PageSettings.Landscape = True
                 If PrinterSetupDialog.ShowDialog() = DialogResult.OK Then
-                    FormPrintDocument.DocumentName = "hiTRAN - " & ActiveCalc.Text
+                    PrintForm.DocumentName = "hiTRAN - " & ActiveCalc.Text
 
-                    FormPrintDocument.PrinterSettings = PrinterSetupDialog.PrinterSettings
+                    PrintForm.PrinterSettings = PrinterSetupDialog.PrinterSettings
                     ' The printout takes the page choices (paper, orientation, margins) from the
                     ' printer settings.
-                    FormPrintDocument.PrinterSettings.DefaultPageSettings.PaperSize = PrinterSetupDialog.PageSettings.PaperSize
-                    FormPrintDocument.PrinterSettings.DefaultPageSettings.Landscape = PrinterSetupDialog.PageSettings.Landscape
-                    FormPrintDocument.PrinterSettings.DefaultPageSettings.Margins = PrinterSetupDialog.PageSettings.Margins
+                    PrintForm.PrinterSettings.DefaultPageSettings.PaperSize = PrinterSetupDialog.PageSettings.PaperSize
+                    PrintForm.PrinterSettings.DefaultPageSettings.Landscape = PrinterSetupDialog.PageSettings.Landscape
+                    PrintForm.PrinterSettings.DefaultPageSettings.Margins = PrinterSetupDialog.PageSettings.Margins
 
                     ' Printing is skipped without a message when the chosen printer settings are
                     ' not valid.
-                    If FormPrintDocument.PrinterSettings.IsValid() Then
-                        FormPrintDocument.Form = DirectCast(ActiveCalc, Form)
+                    If PrintForm.PrinterSettings.IsValid() Then
+                        PrintForm.Form = DirectCast(ActiveCalc, Form)
 
                         'This wait is intended to permit the drawing process to complete before the print command is issued
                         Application.DoEvents()
                         ' DoEvents lets pending paint messages of the calc form run before its
                         ' image is printed.
-                        FormPrintDocument.Print()
+                        PrintForm.Print()
                     End If
                 End If
 
@@ -333,9 +334,9 @@ Partial Public Class mainform
 
     End Sub
 
-    Private Sub ToggleWindowPanel(sender As Object, e As EventArgs) Handles ToolStripMenuItem07.Click
+    Private Sub ToggleToolbar(sender As Object, e As EventArgs) Handles ToolbarsToolStripMenuItem.Click
         'turn the visibility of the panel on or off via the menu option.
-        If ToolStripMenuItem07.Checked Then
+        If ToolbarsToolStripMenuItem.Checked Then
             ToolStrip.Show()
         Else
             ToolStrip.Hide()
@@ -348,25 +349,25 @@ Partial Public Class mainform
 
     End Sub
 
-    Private Sub SendShortcutA(sender As Object, e As EventArgs) Handles ToolStripMenuItem33.Click, ToolStripButton07.Click
+    Private Sub SendHelpKey(sender As Object, e As EventArgs) Handles HelpIndexToolStripMenuItem.Click, HelpBtn.Click
         ' The key goes to whichever control has focus, as if the user had pressed F1. F2 and F3
         ' below work the same way.
         System.Windows.Forms.SendKeys.Send("{F1}")
     End Sub
 
-    Private Sub SendShortcutB(sender As Object, e As EventArgs) Handles ToolStripButton05.Click
+    Private Sub SendPreviousStepKey(sender As Object, e As EventArgs) Handles PreviousStepBtn.Click
         System.Windows.Forms.SendKeys.Send("{F2}")
     End Sub
 
-    Private Sub SendShortcutC(sender As Object, e As EventArgs) Handles ToolStripButton06.Click
+    Private Sub SendNextStepKey(sender As Object, e As EventArgs) Handles NextStepBtn.Click
         System.Windows.Forms.SendKeys.Send("{F3}")
     End Sub
 
-    Private Sub SaveCalcClick(sender As Object, e As EventArgs) Handles ToolStripMenuItem13.Click, ToolStripButton03.Click, ToolStripMenuItem22.Click
+    Private Sub SaveCalcClick(sender As Object, e As EventArgs) Handles SaveCalculationToolStripMenuItem.Click, SaveBtn.Click, SaveAsToolStripMenuItem.Click
         SaveCalc(True)
     End Sub
 
-    Private Sub ChangeUnitsClick(sender As Object, e As EventArgs) Handles NewUiMenuItem.Click, FullTtMenuItem.Click, NoTtMenuItem.Click, ToolStripMenuItem23.Click, ToolStripMenuItem24.Click, ToolStripMenuItem25.Click
+    Private Sub ChangeUnitsClick(sender As Object, e As EventArgs) Handles SIUnitsMenuItem.Click, USUnitsMenuItem.Click, MKHUnitsMenuItem.Click, SIToolStripMenuItem.Click, USToolStripMenuItem.Click, MKHToolStripMenuItem.Click
         'The link on the main form is tied to whatever calculation is currently displayed 
         'we can therefore get the target and manage the calculation units there.
 

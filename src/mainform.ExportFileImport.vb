@@ -42,7 +42,7 @@ Partial Public Class mainform
 
     End Sub
 
-    Private Sub ImportHTRIDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConvertMenuItem.Click
+    Private Sub ImportHTRIDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExcelDataToolStripMenuItem.Click
 
         Dim CurrentCalcForm As calcform
 

@@ -27,10 +27,10 @@ Partial Public Class mainform
     ''' </summary>
     Private Sub MainformLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         mySplashScreen.Show()
-        MyMrulist = New RecentFilesMenu(Application.ProductName, ToolStripMenuItem17, 8)
-        MyMrulist.AddListener(AddressOf OpenCalcFile)
-        GetToolStripLabel03().Text = T1_0reference_data.StandardSpecNumText
-        GetToolStripLabel04().Text = T1_0reference_data.StandardTubeSpecText
+        RecentFilesList = New RecentFilesMenu(Application.ProductName, RecentDocumentsToolStripMenuItem, 8)
+        RecentFilesList.AddListener(AddressOf OpenCalcFile)
+        CustNameLbl.Text = T1_0reference_data.StandardSpecNumText
+        CustNumberLbl.Text = T1_0reference_data.StandardTubeSpecText
     End Sub
 
     Private Sub CloseSplash() Handles mySplashScreen.TimerExpired
@@ -45,26 +45,26 @@ Partial Public Class mainform
         My.Settings.Save()
     End Sub
 
-    Private Sub NewCalculationClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem08.Click, ToolStripButton01.Click
+    Private Sub NewCalculationClick(ByVal sender As Object, ByVal e As EventArgs) Handles NewCalculationToolStripMenuItem.Click, NewBtn.Click
         NewCalculationForm()
     End Sub
 
-    Private Sub ExitClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem03.Click
+    Private Sub ExitClick(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub ToggleStatusBar(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem35.Click
-        If ToolStripMenuItem35.Checked Then
+    Private Sub ToggleStatusBar(ByVal sender As Object, ByVal e As EventArgs) Handles StatusBarToolStripMenuItem.Click
+        If StatusBarToolStripMenuItem.Checked Then
             StatusStrip.Show()
         Else
             StatusStrip.Hide()
         End If
     End Sub
 
-    Private Sub ArrangeClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem10.Click, ToolStripMenuItem11.Click, ToolStripMenuItem12.Click
-        If sender Is ToolStripMenuItem10 Then
+    Private Sub ArrangeClick(ByVal sender As Object, ByVal e As EventArgs) Handles CascadeToolStripMenuItem.Click, TileVerticalToolStripMenuItem.Click, TileHorizontalToolStripMenuItem.Click
+        If sender Is CascadeToolStripMenuItem Then
             LayoutMdi(MdiLayout.Cascade)
-        ElseIf sender Is ToolStripMenuItem11 Then
+        ElseIf sender Is TileVerticalToolStripMenuItem Then
             LayoutMdi(MdiLayout.TileVertical)
         Else
             LayoutMdi(MdiLayout.TileHorizontal)
@@ -84,28 +84,28 @@ Partial Public Class mainform
         Return TryCast(Focused, TextBoxBase)
     End Function
 
-    Private Sub CutClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem19.Click
+    Private Sub CutClick(ByVal sender As Object, ByVal e As EventArgs) Handles CutToolStripMenuItem.Click
         Dim Target As TextBoxBase = FocusedTextBox()
         If Target IsNot Nothing Then Target.Cut()
     End Sub
 
-    Private Sub CopyClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem20.Click
+    Private Sub CopyClick(ByVal sender As Object, ByVal e As EventArgs) Handles CopyToolStripMenuItem.Click
         Dim Target As TextBoxBase = FocusedTextBox()
         If Target IsNot Nothing Then Target.Copy()
     End Sub
 
-    Private Sub PasteClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem21.Click
+    Private Sub PasteClick(ByVal sender As Object, ByVal e As EventArgs) Handles PasteToolStripMenuItem.Click
         Dim Target As TextBoxBase = FocusedTextBox()
         If Target IsNot Nothing Then Target.Paste()
     End Sub
 
-    Private Sub AboutClick(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripMenuItem05.Click
+    Private Sub AboutClick(ByVal sender As Object, ByVal e As EventArgs) Handles AboutToolStripMenuItem.Click
         Dim AboutForm As New AboutBox1
         AboutForm.ShowDialog()
         AboutForm.Dispose()
     End Sub
 
-    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs) Handles HelpHeadsMenuItem.Click
+    Private Sub CheckForUpdatesClick(ByVal sender As Object, ByVal e As EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
         Utilities.CheckForUpdates(True)
     End Sub
 
@@ -149,59 +149,8 @@ Partial Public Class mainform
         writer.WriteEndElement()
     End Sub
 
-    Private Function GetToolStripLabel03() As ToolStripLabel
-        Return ToolStripLabel03
-    End Function
-
-    Private Function GetToolStripLabel04() As ToolStripLabel
-        Return ToolStripLabel04
-    End Function
-
-    ' Other names the code uses for this window's parts.
-    Private ReadOnly Property RecentFilesList As RecentFilesMenu
-        Get
-            Return MyMrulist
-        End Get
-    End Property
-
-    Private ReadOnly Property FormPrintDocument As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
-        Get
-            Return PrintForm
-        End Get
-    End Property
-
-    Private ReadOnly Property ContinueCalcInHTPButton As ToolStripDropDownButton
-        Get
-            Return ToolStripDropDownButton
-        End Get
-    End Property
-
-    Private ReadOnly Property frmTOC As SplashScreen1
-        Get
-            Return mySplashScreen
-        End Get
-    End Property
-
     ' The level-1 calculation tool strip. This window has none of its own (its one tool strip holds
     ' New, Open, Save, Help and the steps, which every level uses), so the strip a calculation
     ' window shows or hides is not placed on it.
     Friend ReadOnly CalcToolStrip As New ToolStrip
-
-    Friend ReadOnly Property CalculationToolBar As ToolStrip
-        Get
-            Return ToolStrip
-        End Get
-    End Property
-
-    Friend ReadOnly Property CalculationButtonsToolBar As ToolStrip
-        Get
-            Return ToolStrip
-        End Get
-    End Property
-
-    Friend ReadOnly Property ViewStandardCalcsToolStripMenuItem As ToolStripMenuItem
-        Get
-            Return ToolStripMenuItem07
-        End Get
-    End Property
 End Class

@@ -260,12 +260,12 @@ Partial Public Class mainform
         End Try
     End Sub
 
-    Private Sub ShowPreferences(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem26.Click
+    Private Sub ShowPreferences(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProgramPreferencesToolStripMenuItem.Click
         Dim preferencesForm_a As New preferencesform
         preferencesForm_a.ShowDialog()
         preferencesForm_a.Dispose()
     End Sub
-    Private Sub ExportActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportLayoutMenuItem.Click
+    Private Sub ExportActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportReportToolStripMenuItem.Click
         ' ActiveMdiChild is Nothing when no child window is open, and then nothing is exported.
         Dim calcForm_a As calcform = CType(Me.ActiveMdiChild, calcform)
         If calcForm_a IsNot Nothing Then
@@ -274,7 +274,7 @@ Partial Public Class mainform
         End If
     End Sub
 
-    Private Sub PrintActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem27.Click
+    Private Sub PrintActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintReportToolStripMenuItem.Click
         ' With no active child window, the print request does nothing.
         Dim calcform_a As calcform = CType(Me.ActiveMdiChild, calcform)
         If calcform_a IsNot Nothing Then
@@ -283,7 +283,7 @@ Partial Public Class mainform
         End If
     End Sub
 
-    Private Sub OpenHitFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileHistoryMenuItem.Click
+    Private Sub OpenHitFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles HTRIXchangerToolStripMenuItem.Click
         Dim calcform_a As calcform
         Try
             ' An empty server name creates the object on the local machine. If creation fails, the

@@ -2,9 +2,9 @@ Partial Public Class mainform
     Inherits System.Windows.Forms.Form
 
     Private _components As System.ComponentModel.IContainer
-    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
-    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ImageList As System.Windows.Forms.ImageList
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenCaseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -12,36 +12,32 @@ Partial Public Class mainform
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolbarsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents NewCalculationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ArrangeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CascadeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TileVerticalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TileHorizontalToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveCalculationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents NewBtn As System.Windows.Forms.ToolStripButton
     Friend WithEvents OpenBtn As System.Windows.Forms.ToolStripButton
     Friend WithEvents SaveBtn As System.Windows.Forms.ToolStripButton
     Friend WithEvents CalcBtn As System.Windows.Forms.ToolStripButton
-    Friend WithEvents PrintForm1 As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+    Friend WithEvents PrintForm As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    ''' <summary>
-    ''' Despite its name, this is a label, while UnitMainLbl below is a text box and UnitMainCombo
-    ''' is a drop-down button.
-    ''' </summary>
-    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents UnitsCaptionLbl As System.Windows.Forms.ToolStripLabel
     Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RunCalculationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WindowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RecentDocumentsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CopyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PasteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UnitMainLbl As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents UnitMainTxt As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents UnitMainCombo As System.Windows.Forms.ToolStripDropDownButton
     Friend WithEvents SIToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -82,7 +78,7 @@ Partial Public Class mainform
     ''' Handles methods for this field run only once a RecentFilesMenu is assigned to it. While it
     ''' is Nothing, no events arrive.
     ''' </summary>
-    Friend WithEvents MyMrulist As RecentFilesMenu
+    Friend WithEvents RecentFilesList As RecentFilesMenu
 
     Public My_DLLCustomerNumber As Long
     Public My_DLLCustomerName As String

@@ -3,7 +3,7 @@ Public Class CalcWindowTests
     Private Shared Function NewCalculation(ByVal closer As DialogCloser) As hitransp.calcform
         Dim main = hitransp.My.MyProject.Forms.mainform
         main.Show()
-        main.ToolStripMenuItem08.PerformClick()
+        main.NewCalculationToolStripMenuItem.PerformClick()
         Return DirectCast(main.ActiveMdiChild, hitransp.calcform)
     End Function
 

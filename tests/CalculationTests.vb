@@ -18,7 +18,7 @@ Public Class CalculationTests
     ''' CalculationButtonsEnabled stands for "the inputs are valid".
     ''' </summary>
     Private Shared Function NewCase(ByVal main As hitransp.mainform, ByVal inletViscosity As Single) As hitransp.calcform
-        main.ToolStripMenuItem08.PerformClick()
+        main.NewCalculationToolStripMenuItem.PerformClick()
         Dim calc = DirectCast(main.ActiveMdiChild, hitransp.calcform)
         With calc
             .txtTemper7.Text = CStr(TubeOD) : .txtPress7.Text = CStr(Wall) : .txtFactor7.Text = CStr(TubeLength)
@@ -68,7 +68,7 @@ Public Class CalculationTests
         main.Show()
         Using closer As New DialogCloser()
             Dim calc = NewCase(main, MuIn)
-            main.ToolStripMenuItem15.PerformClick()
+            main.RunCalculationToolStripMenuItem.PerformClick()
 
             ' Hand calculation at mean conditions (mean of the two temperatures, mean properties),
             ' turbulent: Petukhov f = (0.790 ln Re - 1.64)^-2, Gnielinski
@@ -110,7 +110,7 @@ Public Class CalculationTests
         main.Show()
         Using closer As New DialogCloser()
             Dim calc = NewCase(main, MuIn)
-            main.ToolStripMenuItem15.PerformClick()
+            main.RunCalculationToolStripMenuItem.PerformClick()
             Dim chart = calc.GetChart
             Assert.True(chart.Visible)
             Assert.Equal(20, chart.PeData.Points)
@@ -131,7 +131,7 @@ Public Class CalculationTests
         main.Show()
         Using closer As New DialogCloser()
             Dim calc = NewCase(main, 0)
-            main.ToolStripMenuItem15.PerformClick()
+            main.RunCalculationToolStripMenuItem.PerformClick()
 
             Assert.Equal(4, calc.GetImageListProvider.HiPerfCheckMissingViscosities())
             Assert.Same(calc.TabPageB, calc.TabControl2.SelectedTab)
@@ -148,7 +148,7 @@ Public Class CalculationTests
         Dim calc As hitransp.calcform
         Using closer As New DialogCloser()
             calc = NewCase(main, MuIn)
-            main.ToolStripMenuItem15.PerformClick()
+            main.RunCalculationToolStripMenuItem.PerformClick()
         End Using
         Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
         ' A real printer prints these; print to file is set where a user's print dialog would set it.
@@ -158,8 +158,8 @@ Public Class CalculationTests
         main.PrintForm.PrintFileName = IO.Path.Combine(folder, "window.png")
         Try
             Using accepter As New DialogCloser(DialogResult.OK)
-                main.ToolStripMenuItem27.PerformClick()
-                main.ToolStripMenuItem14.PerformClick()
+                main.PrintReportToolStripMenuItem.PerformClick()
+                main.PrintToolStripMenuItem.PerformClick()
                 Assert.Equal(2, accepter.Texts.Where(Function(t) t.StartsWith("Page Setup: ")).Count())
                 ' The window's page setup starts on landscape, and that choice reaches the printout.
                 Assert.True(main.PrintForm.PrinterSettings.DefaultPageSettings.Landscape)
@@ -182,7 +182,7 @@ Public Class CalculationTests
         main.Show()
         Using closer As New DialogCloser()
             Dim calc = NewCase(main, MuIn)
-            main.ToolStripMenuItem15.PerformClick()
+            main.RunCalculationToolStripMenuItem.PerformClick()
             ' Next from the results page, then from the report page, to the enquiry page.
             calc.GetPrintButton.PerformClick()
             calc.GetHelpButton.PerformClick()

@@ -1,7 +1,7 @@
 Public Class CaseFileTests
 
     Private Shared Function NewCalc(ByVal main As hitransp.mainform) As hitransp.calcform
-        main.ToolStripMenuItem08.PerformClick()
+        main.NewCalculationToolStripMenuItem.PerformClick()
         Return DirectCast(main.ActiveMdiChild, hitransp.calcform)
     End Function
 
@@ -61,7 +61,7 @@ Public Class CaseFileTests
             Assert.Equal("Pa s", reopened.FluidViscoWallOutlet_Units)
             reopened.Close()
         End Using
-        main.MyMrulist.RemoveFile(file)
+        main.RecentFilesList.RemoveFile(file)
     End Sub
 
     ' Fields of the form that the case file does not carry back (written only, or not written).
@@ -82,7 +82,7 @@ Public Class CaseFileTests
             main.OpenCalc(file)
         End Using
         Assert.Equal(windows, main.MdiChildren.Length)
-        Assert.DoesNotContain(main.ToolStripMenuItem17.DropDownItems.Cast(Of ToolStripItem)(), Function(i) i.Text.EndsWith("Other.hvd"))
+        Assert.DoesNotContain(main.RecentDocumentsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)(), Function(i) i.Text.EndsWith("Other.hvd"))
     End Sub
 
     <Fact>
@@ -96,7 +96,7 @@ Public Class CaseFileTests
             calc.CaseDescription = "From the recent list"
             SaveAndClose(main, calc, file)
 
-            Dim item = main.ToolStripMenuItem17.DropDownItems.Cast(Of ToolStripItem)().First()
+            Dim item = main.RecentDocumentsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().First()
             Assert.EndsWith("Recent Case.hvd", item.Text)
             item.PerformClick()
             Dim reopened = DirectCast(main.ActiveMdiChild, hitransp.calcform)
@@ -105,7 +105,7 @@ Public Class CaseFileTests
             Assert.Equal("From the recent list", reopened.CaseDescription)
             reopened.Close()
         End Using
-        main.MyMrulist.RemoveFile(file)
+        main.RecentFilesList.RemoveFile(file)
     End Sub
 
     <Fact>
@@ -113,12 +113,12 @@ Public Class CaseFileTests
         Dim main = hitransp.My.MyProject.Forms.mainform
         main.Show()
         Dim file = IO.Path.Combine(TempFolder(), "Gone.hvd")
-        main.MyMrulist.AddFile(file)
+        main.RecentFilesList.AddFile(file)
         Dim windows = main.MdiChildren.Length
         Using closer As New DialogCloser()
-            main.ToolStripMenuItem17.DropDownItems.Cast(Of ToolStripItem)().First().PerformClick()
+            main.RecentDocumentsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)().First().PerformClick()
             Assert.Equal(windows, main.MdiChildren.Length)
         End Using
-        Assert.DoesNotContain(main.ToolStripMenuItem17.DropDownItems.Cast(Of ToolStripItem)(), Function(i) i.Text.EndsWith("Gone.hvd"))
+        Assert.DoesNotContain(main.RecentDocumentsToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem)(), Function(i) i.Text.EndsWith("Gone.hvd"))
     End Sub
 End Class

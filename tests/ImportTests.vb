@@ -32,7 +32,7 @@ Public Class ImportTests
         main.Show()
         Dim before = main.MdiChildren
         Using answer As New FileDialogAnswer(WriteExportFile("[tran]"))
-            main.ConvertMenuItem.PerformClick()
+            main.ExcelDataToolStripMenuItem.PerformClick()
             ' Under Mono a message box shows its text by drawing it, so only captions and buttons are kept;
             ' "Error" is the caption of the import's refusal and read-error messages.
             Assert.DoesNotContain("Error: OK", answer.Closer.Texts)
@@ -56,7 +56,7 @@ Public Class ImportTests
         main.Show()
         Dim before = main.MdiChildren
         Using answer As New FileDialogAnswer(WriteExportFile("[case]"))
-            main.ConvertMenuItem.PerformClick()
+            main.ExcelDataToolStripMenuItem.PerformClick()
             Assert.Contains("Error: OK", answer.Closer.Texts)
         End Using
         Assert.Empty(NewWindows(main, before))
@@ -72,7 +72,7 @@ Public Class ImportTests
         Dim before = main.MdiChildren
         Using closer As New DialogCloser()
             ' The COM reader's ProgID is a hidden string, so creating it fails before any file dialog.
-            main.FileHistoryMenuItem.PerformClick()
+            main.HTRIXchangerToolStripMenuItem.PerformClick()
             Assert.StartsWith("-1645744009: ", Assert.Single(closer.Texts))
         End Using
         Assert.Empty(NewWindows(main, before))

@@ -14,7 +14,7 @@ Public Class InputTests
     Private Shared Function NewCalc() As hitransp.calcform
         Main.Show()
         Using closer As New DialogCloser()
-            Main.ToolStripMenuItem08.PerformClick()
+            Main.NewCalculationToolStripMenuItem.PerformClick()
         End Using
         Return DirectCast(Main.ActiveMdiChild, hitransp.calcform)
     End Function
@@ -154,7 +154,7 @@ Public Class InputTests
         Dim calc = NewCalc()
         Dim texts As New List(Of String)
 
-        Assert.IsType(Of MissingMemberException)(ChooseUnits(Main.FullTtMenuItem, "Reset values", texts))
+        Assert.IsType(Of MissingMemberException)(ChooseUnits(Main.USUnitsMenuItem, "Reset values", texts))
 
         Assert.Equal(hitransp.UnitConversion.UnitSystemNames(1), calc.UnitsPerCalc)
         Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_in), calc.Label77.Text)
@@ -169,7 +169,7 @@ Public Class InputTests
         TypeInto(calc.txtTemper7, "25")
         Dim texts As New List(Of String)
 
-        Assert.IsType(Of MissingMemberException)(ChooseUnits(Main.ToolStripMenuItem24, "Convert values", texts))
+        Assert.IsType(Of MissingMemberException)(ChooseUnits(Main.USToolStripMenuItem, "Convert values", texts))
 
         Assert.Equal(hitransp.UnitConversion.UnitSystemNames(1), calc.UnitsPerCalc)
         Assert.Equal(25.0, CDbl(calc.TubeOD), 3)

@@ -28,7 +28,7 @@ Public Class MainWindowTests
             calc.ChangesMadeSinceSaved = False
         Next
         Using closer As New DialogCloser()
-            main.ToolStripMenuItem03.PerformClick()
+            main.ExitToolStripMenuItem.PerformClick()
         End Using
         Assert.True(main.IsDisposed)
     End Sub
@@ -36,12 +36,12 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ToolbarsAndStatusBarItemsHideAndShowTheirStrips()
         Dim main = ShownMainWindow()
-        main.ToolStripMenuItem07.PerformClick()
-        main.ToolStripMenuItem35.PerformClick()
+        main.ToolbarsToolStripMenuItem.PerformClick()
+        main.StatusBarToolStripMenuItem.PerformClick()
         Assert.False(main.ToolStrip.Visible)
         Assert.False(main.StatusStrip.Visible)
-        main.ToolStripMenuItem07.PerformClick()
-        main.ToolStripMenuItem35.PerformClick()
+        main.ToolbarsToolStripMenuItem.PerformClick()
+        main.StatusBarToolStripMenuItem.PerformClick()
         Assert.True(main.ToolStrip.Visible)
         Assert.True(main.StatusStrip.Visible)
     End Sub
@@ -51,20 +51,20 @@ Public Class MainWindowTests
         Dim main = ShownMainWindow()
         ' Each new calculation window shows the activation message; the closer clicks it away.
         Using closer As New DialogCloser()
-            main.ToolStripMenuItem08.PerformClick()
-            main.ToolStripMenuItem08.PerformClick()
+            main.NewCalculationToolStripMenuItem.PerformClick()
+            main.NewCalculationToolStripMenuItem.PerformClick()
             Dim first = main.MdiChildren(main.MdiChildren.Length - 2)
             Dim second = main.MdiChildren(main.MdiChildren.Length - 1)
 
-            main.ToolStripMenuItem11.PerformClick()
+            main.TileVerticalToolStripMenuItem.PerformClick()
             Assert.NotEqual(first.Left, second.Left)
             Assert.Equal(first.Top, second.Top)
 
-            main.ToolStripMenuItem12.PerformClick()
+            main.TileHorizontalToolStripMenuItem.PerformClick()
             Assert.Equal(first.Left, second.Left)
             Assert.NotEqual(first.Top, second.Top)
 
-            main.ToolStripMenuItem10.PerformClick()
+            main.CascadeToolStripMenuItem.PerformClick()
             Assert.NotEqual(first.Left, second.Left)
             Assert.NotEqual(first.Top, second.Top)
         End Using
@@ -74,7 +74,7 @@ Public Class MainWindowTests
     Public Sub CutCopyAndPasteMoveTextThroughTheClipboardInACalculationWindow()
         Dim main = ShownMainWindow()
         Using closer As New DialogCloser()
-            main.ToolStripMenuItem08.PerformClick()
+            main.NewCalculationToolStripMenuItem.PerformClick()
             Dim calc = DirectCast(main.ActiveMdiChild, hitransp.calcform)
             ' The calculation window's own page steps lead to the enquiry page and its name box,
             ' whose edits run no validation (which stops at a hidden string).
@@ -85,11 +85,11 @@ Public Class MainWindowTests
             calc.TextBoxK.Text = "Case A"
             calc.TextBoxK.SelectAll()
 
-            main.ToolStripMenuItem20.PerformClick()
+            main.CopyToolStripMenuItem.PerformClick()
             Assert.Equal("Case A", Clipboard.GetText())
-            main.ToolStripMenuItem19.PerformClick()
+            main.CutToolStripMenuItem.PerformClick()
             Assert.Equal("", calc.TextBoxK.Text)
-            main.ToolStripMenuItem21.PerformClick()
+            main.PasteToolStripMenuItem.PerformClick()
             Assert.Equal("Case A", calc.TextBoxK.Text)
         End Using
     End Sub
@@ -103,7 +103,7 @@ Public Class MainWindowTests
                 prefs.StoredUnitMeasureCombo.SelectedIndex = 1
                 prefs.OKCmd.PerformClick()
             End Sub)
-            main.ToolStripMenuItem26.PerformClick()
+            main.ProgramPreferencesToolStripMenuItem.PerformClick()
         End Using
         Try
             Assert.Equal(hitransp.UnitConversion.UnitSystemNames(1), hitransp.My.Settings.DefaultUnitMeasure)
@@ -122,7 +122,7 @@ Public Class MainWindowTests
                 licence = about.LicensedToLbl.Text
                 about.OK_Button.PerformClick()
             End Sub)
-            main.ToolStripMenuItem05.PerformClick()
+            main.AboutToolStripMenuItem.PerformClick()
         End Using
         Assert.Equal("Licensed to: " & vbCrLf & "Customer Number: 0", licence)
     End Sub
