@@ -13,7 +13,7 @@ End Module
 ''' <summary>
 ''' The standard texts in front of the specification and tube specification shown in the status bar.
 ''' </summary>
-Friend Module T1_0reference_data
+Friend Module SpecificationTexts
 
     Public Const StandardSpecNumText As String = "Specification: "
     Public Const StandardTubeSpecText As String = "Tube specification: "

@@ -50,9 +50,9 @@ Partial Public Class mainform
             writeelement(writer, "Bundle_Type", cf.BundleType, String.Empty)
             ' Replace removes the standard spec text from the toolbar label and keeps only the
             ' rest. If that text is absent, the label is stored unchanged.
-            writeelement(writer, "Spec_Title", Replace(CustNameLbl.Text, T1_0reference_data.StandardSpecNumText, String.Empty), String.Empty)
+            writeelement(writer, "Spec_Title", Replace(CustNameLbl.Text, SpecificationTexts.StandardSpecNumText, String.Empty), String.Empty)
             writeelement(writer, "Part_Number", calcform_.HitranPartNum, String.Empty)
-            writeelement(writer, "Tube_Spec", Replace(CustNumberLbl.Text, T1_0reference_data.StandardTubeSpecText, String.Empty), String.Empty)
+            writeelement(writer, "Tube_Spec", Replace(CustNumberLbl.Text, SpecificationTexts.StandardTubeSpecText, String.Empty), String.Empty)
             writeelement(writer, "Material_Required", cf.MaterialRequired, String.Empty)
             ' Each WriteEndElement closes the most recently opened element. The start and end
             ' calls must stay paired in this order or the nesting shifts.

@@ -19,11 +19,11 @@ Partial Public Class mainform
                 Exit Sub
             End If
 
-            If _comObject.Open(Filename) Then
+            If _caseFileReader.Open(Filename) Then
 
-                _comObject.Add(Filename)
+                _caseFileReader.Add(Filename)
 
-                _runtimeStateB = _comObject.Item(0)
+                _readerCase = _caseFileReader.Item(0)
 
             Else
 
@@ -48,7 +48,7 @@ Partial Public Class mainform
 
         Try
 
-            _runtimeStateC = CreateObject("Excel.Application")
+            _excelApplication = CreateObject("Excel.Application")
             Dim ImportFileDialogBox As New OpenFileDialog()
             ImportFileDialogBox.Filter = "d code output files (*.out)|*.out|Op TI file (*.txt)|*.txt|All files (*.*)|*.*"
             ImportFileDialogBox.Title = "Open HTRI Export File"
@@ -71,7 +71,7 @@ Partial Public Class mainform
                 ' On failure the new calculation window is closed rather than left empty.
                 If Not ImportHtriExportFile(CurrentCalcForm, ImportFileDialogBox.FileName) Then
                     CurrentCalcForm.Close()
-                    _runtimeStateC.Quit()
+                    _excelApplication.Quit()
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
@@ -95,16 +95,16 @@ Partial Public Class mainform
 
             MessageBox.Show("Error calling HTRI." & vbCrLf &
                             "Install 32-bit MS Office to perform automated HTRI import.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            If _runtimeStateC IsNot Nothing Then _runtimeStateC.Quit()
+            If _excelApplication IsNot Nothing Then _excelApplication.Quit()
             Exit Sub
 
         End Try
 
-        _runtimeStateC.Quit()
-        Utilities.DoNothing(_runtimeStateC)
+        _excelApplication.Quit()
+        Utilities.DoNothing(_excelApplication)
 
-        _runtimeStateC = Nothing
-        _runtimeStateD = Nothing
+        _excelApplication = Nothing
+        _exportWorksheet = Nothing
 
         CurrentCalcForm = Nothing
 
@@ -155,9 +155,9 @@ Partial Public Class mainform
             htriReader = Nothing
             htriFile = Nothing
 
-            _runtimeStateC.Workbooks.Open(SubmittedFilename, 1)
+            _excelApplication.Workbooks.Open(SubmittedFilename, 1)
 
-            Me._runtimeStateD = _runtimeStateC.Worksheets.Item(CalcType)
+            Me._exportWorksheet = _excelApplication.Worksheets.Item(CalcType)
 
             read_htri_case_import_file(CurrentCalcForm, CalcType)
 
@@ -178,25 +178,25 @@ Partial Public Class mainform
 
     ''' <summary>
     ''' Reads the fixed geometry and the case data from the export file's worksheet, which
-    ''' ImportHtriExportFile opened as _runtimeStateD under the name CalcType. Column 2 of rows 1 to
+    ''' ImportHtriExportFile opened as _exportWorksheet under the name CalcType. Column 2 of rows 1 to
     ''' 10 holds in turn: tube OD (mm), wall thickness (mm), tube length (m), tubes per bundle, tube
     ''' passes per bundle, head type, case description, job/run number, item number and remarks.
     ''' Text where a number is read throws, and the caller then closes the new window.
     ''' </summary>
     Private Sub read_htri_case_import_file(ByVal CurrentCalcForm As calcform, ByVal CalcType As String)
 
-        Dim Cfundef_EndHeadType As Integer = CInt(_runtimeStateD.Cells(6, 2).Value)
+        Dim Cfundef_EndHeadType As Integer = CInt(_exportWorksheet.Cells(6, 2).Value)
 
         With CurrentCalcForm
-            .TubeOD = CSng(_runtimeStateD.Cells(1, 2).Value)
-            .WallThickness = CSng(_runtimeStateD.Cells(2, 2).Value)
-            .TubeLength = CSng(_runtimeStateD.Cells(3, 2).Value)
-            .TotalTubesBundle = CInt(_runtimeStateD.Cells(4, 2).Value)
-            .NumTubePassesBundle = CInt(_runtimeStateD.Cells(5, 2).Value)
-            .CaseDescription = CStr(_runtimeStateD.Cells(7, 2).Value)
-            .JobRunNumber = CStr(_runtimeStateD.Cells(8, 2).Value)
-            .ItemNumber = CStr(_runtimeStateD.Cells(9, 2).Value)
-            .RemarksSpec = CStr(_runtimeStateD.Cells(10, 2).Value)
+            .TubeOD = CSng(_exportWorksheet.Cells(1, 2).Value)
+            .WallThickness = CSng(_exportWorksheet.Cells(2, 2).Value)
+            .TubeLength = CSng(_exportWorksheet.Cells(3, 2).Value)
+            .TotalTubesBundle = CInt(_exportWorksheet.Cells(4, 2).Value)
+            .NumTubePassesBundle = CInt(_exportWorksheet.Cells(5, 2).Value)
+            .CaseDescription = CStr(_exportWorksheet.Cells(7, 2).Value)
+            .JobRunNumber = CStr(_exportWorksheet.Cells(8, 2).Value)
+            .ItemNumber = CStr(_exportWorksheet.Cells(9, 2).Value)
+            .RemarksSpec = CStr(_exportWorksheet.Cells(10, 2).Value)
             .AppNameOutput = StringTable.qa(-1645742354)
         End With
         ' Head type 17 picks the bundle type as read_htri_import_file does.

@@ -29,8 +29,8 @@ Partial Public Class mainform
         mySplashScreen.Show()
         RecentFilesList = New RecentFilesMenu(Application.ProductName, RecentDocumentsToolStripMenuItem, 8)
         RecentFilesList.AddListener(AddressOf OpenCalcFile)
-        CustNameLbl.Text = T1_0reference_data.StandardSpecNumText
-        CustNumberLbl.Text = T1_0reference_data.StandardTubeSpecText
+        CustNameLbl.Text = SpecificationTexts.StandardSpecNumText
+        CustNumberLbl.Text = SpecificationTexts.StandardTubeSpecText
     End Sub
 
     Private Sub CloseSplash() Handles mySplashScreen.TimerExpired

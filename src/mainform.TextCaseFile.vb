@@ -288,7 +288,7 @@ Partial Public Class mainform
         Try
             ' An empty server name creates the object on the local machine. If creation fails, the
             ' Catch shows a message and no file dialog opens.
-            _comObject = CreateObject(StringTable.qa(-1645743260), String.Empty)
+            _caseFileReader = CreateObject(StringTable.qa(-1645743260), String.Empty)
             Dim openfile_dialog As New OpenFileDialog
             openfile_dialog.Filter = StringTable.qa(-1645743176)
             openfile_dialog.Title = StringTable.qa(-1645743147)
@@ -314,14 +314,14 @@ Partial Public Class mainform
             End If
             openfile_dialog = Nothing
         Catch fileExcep As Exception
-            ' Exit Sub skips the release of _comObject and the GC.Collect below.
+            ' Exit Sub skips the release of _caseFileReader and the GC.Collect below.
             MessageBox.Show(StringTable.qa(-1645744100), StringTable.qa(-1645744009), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End Try
-        Utilities.DoNothing(_comObject)
+        Utilities.DoNothing(_caseFileReader)
         ' The COM reference is dropped before GC.Collect so the collection can release it.
-        _comObject = Nothing
-        _runtimeStateB = Nothing
+        _caseFileReader = Nothing
+        _readerCase = Nothing
         calcform_a = Nothing
         GC.Collect()
     End Sub

@@ -93,10 +93,10 @@ Partial Public Class mainform
     ''' calls compile only with Option Strict Off, and a wrong member name fails at run time, not at
     ''' build time.
     ''' </summary>
-    Private _comObject As Object
-    Private _runtimeStateB As Object
-    Private _runtimeStateC As Object
-    Private _runtimeStateD As Object
+    Private _caseFileReader As Object
+    Private _readerCase As Object
+    Private _excelApplication As Object
+    Private _exportWorksheet As Object
 
     ''' <summary>
     ''' Controls and their event wiring exist only after InitializeComponent returns, so anything

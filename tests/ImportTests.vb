@@ -61,7 +61,7 @@ Public Class ImportTests
         End Using
         Assert.Empty(NewWindows(main, before))
         ' The refusal leaves Excel's stand-in in the main window's field; quitting it dropped its workbooks.
-        Dim excel = GetType(hitransp.mainform).GetField("_runtimeStateC", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
+        Dim excel = GetType(hitransp.mainform).GetField("_excelApplication", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main)
         Assert.Null(excel.Workbooks)
     End Sub
 
