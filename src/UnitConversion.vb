@@ -134,10 +134,10 @@ Module UnitConversion
     ''' wherever one exists. The third maps to SI_ codes such as SI_tph, SI_kgfpcm2 and the
     ''' kcal-based units. An unknown system or kind yields String.Empty.
     ''' </summary>
-    Private Function ResolveUnitSymbol(ByVal choice As UnitKind, ByVal us As String) As String
-        Select Case choice
+    Private Function ResolveUnitSymbol(ByVal kind As UnitKind, ByVal unitSystem As String) As String
+        Select Case kind
             Case UnitKind.LongLength
-                Select Case us
+                Select Case unitSystem
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_m)
                     Case StringTable.GetString(-1645751842)
@@ -150,7 +150,7 @@ Module UnitConversion
             ' The first and third systems both use millimetres for short lengths; only the second
             ' system differs.
             Case UnitKind.ShortLength
-                Select Case us
+                Select Case unitSystem
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_mm)
                     Case StringTable.GetString(-1645751842)
@@ -162,7 +162,7 @@ Module UnitConversion
                 End Select
 
             Case UnitKind.Massflow
-                Select Case us
+                Select Case unitSystem
 
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_kgps)
@@ -175,7 +175,7 @@ Module UnitConversion
                 End Select
 
             Case UnitKind.Temperature
-                Select Case us
+                Select Case unitSystem
 
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_C)
@@ -189,7 +189,7 @@ Module UnitConversion
 
                 End Select
             Case UnitKind.Pressure
-                Select Case us
+                Select Case unitSystem
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_kPa)
                     Case StringTable.GetString(-1645751842)
@@ -201,7 +201,7 @@ Module UnitConversion
                 End Select
 
             Case UnitKind.Density
-                Select Case us
+                Select Case unitSystem
 
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_kgpm3)
@@ -214,7 +214,7 @@ Module UnitConversion
                 End Select
 
             Case UnitKind.Conductivity
-                Select Case us
+                Select Case unitSystem
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_WpmK)
                     Case StringTable.GetString(-1645751842)
@@ -225,7 +225,7 @@ Module UnitConversion
                         Return String.Empty
                 End Select
             Case UnitKind.SpecificHeat
-                Select Case us
+                Select Case unitSystem
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_kJpkgK)
                     Case StringTable.GetString(-1645751842)
@@ -239,7 +239,7 @@ Module UnitConversion
             ' The second and third systems use SI_cP and the first uses SI_mPas. The two are
             ' numerically equal in ConvertUnitValue.
             Case UnitKind.DynamicViscosity
-                Select Case us
+                Select Case unitSystem
 
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_mPas)
@@ -252,7 +252,7 @@ Module UnitConversion
                 End Select
 
             Case UnitKind.HeatTransferCoefficient
-                Select Case us
+                Select Case unitSystem
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_Wpm2K)
                     Case StringTable.GetString(-1645751842)
@@ -264,7 +264,7 @@ Module UnitConversion
                 End Select
 
             Case UnitKind.Fouling
-                Select Case us
+                Select Case unitSystem
                     Case StringTable.GetString(-1645763389)
                         Return UnitCodeToName(UnitCode.SI_m2KpW)
                     Case StringTable.GetString(-1645751842)
@@ -279,27 +279,25 @@ Module UnitConversion
         End Select
     End Function
 
-    Public Function ResolveUnitSymbolByName(ByVal us As String, ByVal choice As String) As String
-        ' Here us carries the kind name and choice the unit-system name, the reverse of what the
-        ' parameters named us and choice hold in ResolveUnitSymbol. Assigning the UnitKind to the
-        ' String parameter stores its numeric text, for example "4" for Temperature, and CType
-        ' turns that back into the enum. An unknown kind becomes "0" and leads to String.Empty.
+    Public Function ResolveUnitSymbolByName(ByVal kindName As String, ByVal unitSystem As String) As String
+        ' The kind comes first here, but as a name. Assigning the UnitKind to the String parameter
+        ' stores its numeric text, for example "4" for Temperature, and CType turns that back into
+        ' the enum. An unknown kind becomes "0" and leads to String.Empty.
         ' The caller's string is not changed because it is passed ByVal.
-        us = ParseUnitKind(us)
-        Return ResolveUnitSymbol(CType(us, UnitKind), choice)
+        kindName = ParseUnitKind(kindName)
+        Return ResolveUnitSymbol(CType(kindName, UnitKind), unitSystem)
     End Function
-    Public Function GetUnitSymbol(ByVal choice As UnitKind, ByVal us As String) As String
-        Return ResolveUnitSymbol(choice, us)
+    Public Function GetUnitSymbol(ByVal kind As UnitKind, ByVal unitSystem As String) As String
+        Return ResolveUnitSymbol(kind, unitSystem)
     End Function
     ''' <summary>
-    ''' Both arguments are converted to strings before the lookup, so mis must hold the kind name
-    ''' and us the unit-system name.
+    ''' Both arguments are converted to strings before the lookup.
     ''' </summary>
-    Public Function ResolveUnitSymbolDynamic(ByVal mis As Object, ByVal us As Object) As String
+    Public Function ResolveUnitSymbolDynamic(ByVal kindName As Object, ByVal unitSystem As Object) As String
         MessageBox.Show(StringTable.GetString(-1645751871))
-        mis = ParseUnitKind(CStr(mis))
-        us = CStr(us)
-        Return ResolveUnitSymbol(CType(mis, UnitKind), CStr(us))
+        kindName = ParseUnitKind(CStr(kindName))
+        unitSystem = CStr(unitSystem)
+        Return ResolveUnitSymbol(CType(kindName, UnitKind), CStr(unitSystem))
     End Function
 
     ''' <summary>
@@ -307,10 +305,10 @@ Module UnitConversion
     ''' member. Each Case calls StringTable.GetString in turn until one matches, so kinds further
     ''' down need more lookups.
     ''' </summary>
-    Public Function ParseUnitKind(ByVal mis As String) As UnitKind
+    Public Function ParseUnitKind(ByVal kindName As String) As UnitKind
         Try
 
-            Select Case mis
+            Select Case kindName
                 Case StringTable.GetString(-1645769043)
                     Return UnitKind.LongLength
                 Case StringTable.GetString(-1645768938)
@@ -348,9 +346,9 @@ Module UnitConversion
     ''' Inverse of UnitCodeToName; every name here uses the same string ID as there. An unknown name
     ''' returns 0, which ConvertUnitValue reads as no conversion when it is the output unit.
     ''' </summary>
-    Public Function ParseUnitCode(ByVal mis As String) As UnitCode
+    Public Function ParseUnitCode(ByVal unitName As String) As UnitCode
         Try
-            Select Case mis
+            Select Case unitName
                 Case StringTable.GetString(-1645768904)
                     Return UnitCode.SI_mm
                 Case StringTable.GetString(-1645752208)
@@ -445,9 +443,9 @@ Module UnitConversion
     ''' An unknown code, including 0, returns Nothing, while an exception inside the lookup returns
     ''' String.Empty. A caller that tests for only one of the two will miss the other.
     ''' </summary>
-    Public Function UnitCodeToName(ByVal mis As UnitCode) As String
+    Public Function UnitCodeToName(ByVal code As UnitCode) As String
         Try
-            Select Case mis
+            Select Case code
 
                 Case UnitCode.SI_mm
                     Return StringTable.GetString(-1645768904)
@@ -544,44 +542,44 @@ Module UnitConversion
     ''' CType turns it back. An unknown output name returns the value unconverted, while an unknown
     ''' base or kind name gives 0.
     ''' </summary>
-    Public Function ConvertUnitValueByName(ByVal conversionBase As String, ByVal conversionOutput As String, ByVal inputValue As Single, ByVal choice As String) As Single
+    Public Function ConvertUnitValueByName(ByVal conversionBase As String, ByVal conversionOutput As String, ByVal inputValue As Single, ByVal kindName As String) As Single
         conversionBase = ParseUnitCode(conversionBase)
         conversionOutput = ParseUnitCode(conversionOutput)
-        choice = ParseUnitKind(choice)
-        Return ConvertUnitValue(CType(conversionBase, UnitCode), CType(conversionOutput, UnitCode), inputValue, CType(choice, UnitKind))
+        kindName = ParseUnitKind(kindName)
+        Return ConvertUnitValue(CType(conversionBase, UnitCode), CType(conversionOutput, UnitCode), inputValue, CType(kindName, UnitKind))
     End Function
     ''' <summary>
     ''' Only the kind arrives as a name; an unknown kind name gives 0.
     ''' </summary>
-    Public Function ConvertUnitValueByCodeAndName(ByVal conversionBase As UnitCode, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal choice As String) As Single
-        choice = ParseUnitKind(choice)
-        Return ConvertUnitValue(conversionBase, conversionOutput, inputValue, CType(choice, UnitKind))
+    Public Function ConvertUnitValueByCodeAndName(ByVal conversionBase As UnitCode, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal kindName As String) As Single
+        kindName = ParseUnitKind(kindName)
+        Return ConvertUnitValue(conversionBase, conversionOutput, inputValue, CType(kindName, UnitKind))
     End Function
 
-    Public Function ConvertUnitValueByCodes(ByVal conversionBase As UnitCode, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal choice As UnitKind) As Single
-        Return ConvertUnitValue(conversionBase, conversionOutput, inputValue, choice)
+    Public Function ConvertUnitValueByCodes(ByVal conversionBase As UnitCode, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal kind As UnitKind) As Single
+        Return ConvertUnitValue(conversionBase, conversionOutput, inputValue, kind)
     End Function
 
     ''' <summary>
     ''' An unknown output name parses to 0, so the input comes back unconverted.
     ''' </summary>
-    Public Function ConvertUnitValueToName(ByVal conversionBase As UnitCode, ByVal conversionOutput As String, ByVal inputValue As Single, ByVal choice As UnitKind) As Single
+    Public Function ConvertUnitValueToName(ByVal conversionBase As UnitCode, ByVal conversionOutput As String, ByVal inputValue As Single, ByVal kind As UnitKind) As Single
         conversionOutput = ParseUnitCode(conversionOutput)
-        Return ConvertUnitValue(conversionBase, CType(conversionOutput, UnitCode), inputValue, choice)
+        Return ConvertUnitValue(conversionBase, CType(conversionOutput, UnitCode), inputValue, kind)
     End Function
     ''' <summary>
     ''' An unknown base name parses to 0, matches no branch, and gives 0.
     ''' </summary>
-    Public Function ConvertUnitValueFromName(ByVal conversionBase As String, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal choice As UnitKind) As Single
+    Public Function ConvertUnitValueFromName(ByVal conversionBase As String, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal kind As UnitKind) As Single
 
         conversionBase = ParseUnitCode(conversionBase)
-        Return ConvertUnitValue(CType(conversionBase, UnitCode), conversionOutput, inputValue, choice)
+        Return ConvertUnitValue(CType(conversionBase, UnitCode), conversionOutput, inputValue, kind)
     End Function
 
-    Public Function ConvertUnitValueByNames(ByVal conversionBase As String, ByVal conversionOutput As String, ByVal inputValue As Single, ByVal choice As UnitKind) As Single
+    Public Function ConvertUnitValueByNames(ByVal conversionBase As String, ByVal conversionOutput As String, ByVal inputValue As Single, ByVal kind As UnitKind) As Single
         conversionBase = ParseUnitCode(conversionBase)
         conversionOutput = ParseUnitCode(conversionOutput)
-        Return ConvertUnitValue(CType(conversionBase, UnitCode), CType(conversionOutput, UnitCode), inputValue, choice)
+        Return ConvertUnitValue(CType(conversionBase, UnitCode), CType(conversionOutput, UnitCode), inputValue, kind)
     End Function
 
 
@@ -591,7 +589,7 @@ Module UnitConversion
     ''' Single result. Results therefore keep about seven significant digits, however many digits
     ''' the factor has.
     ''' </summary>
-    Private Function ConvertUnitValue(ByVal conversionBase As UnitCode, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal choice As UnitKind) As Single
+    Private Function ConvertUnitValue(ByVal conversionBase As UnitCode, ByVal conversionOutput As UnitCode, ByVal inputValue As Single, ByVal kind As UnitKind) As Single
 
         ' Stays 0 whenever kind, base and output do not form a pair listed below. Examples are a
         ' length code passed with UnitKind.Pressure, or two codes from different kinds. Callers
@@ -606,7 +604,7 @@ Module UnitConversion
             End If
 
 
-            Select Case choice
+            Select Case kind
                 ' Both length kinds go through this one table, so a short length can be converted
                 ' to metres and a long length to inches.
                 Case UnitKind.LongLength, UnitKind.ShortLength
@@ -1102,8 +1100,8 @@ Module UnitConversion
     ''' An unknown name returns Nothing, so callers must test for Nothing before converting the
     ''' result.
     ''' </summary>
-    Public Function ReadCalcFormValue(ByVal us As String, ByVal cCalc As hitransp.calcform) As Object
-        Select Case us
+    Public Function ReadCalcFormValue(ByVal fieldName As String, ByVal cCalc As hitransp.calcform) As Object
+        Select Case fieldName
             Case StringTable.GetString(-1645768829)
                 Return cCalc.TubeOD
             Case StringTable.GetString(-1645769002)
