@@ -20,7 +20,7 @@ Public NotInheritable Class RecentFilesMenu
         _Max = Max
 
         ' Get List from Registry
-        Me.RetreiveMRUList()
+        Me.RetrieveMruList()
 
         ' Build Display Menu
         Me.PopulateMruMenu()
@@ -46,7 +46,7 @@ Public NotInheritable Class RecentFilesMenu
         Loop While current IsNot previous
     End Sub
 
-    Private Sub RetreiveMRUList()
+    Private Sub RetrieveMruList()
         Try
             Dim items As New Collection
             For iCnt As Integer = 1 To _Max
@@ -67,7 +67,7 @@ Public NotInheritable Class RecentFilesMenu
         End Try
     End Sub
 
-    Private Sub PersistentMRUList()
+    Private Sub SaveMruList()
         Try
             If GetSetting(_SubKeyName, "iHT-P Recent Files", "File1", String.Empty).Length > 0 Then
                 DeleteSetting(_SubKeyName, "iHT-P Recent Files")
@@ -95,7 +95,7 @@ Public NotInheritable Class RecentFilesMenu
                 Dim tmp As New ToolStripMenuItem()
                 For iCnt As Integer = 1 To _recentList.Count
                     newFN = New FileInfo(_recentList(iCnt).ToString)
-                    tmp = New ToolStripMenuItem(StringTable.qa(-1645803946) & CStr(iCnt) & "    " & newFN.Name, Nothing, New EventHandler(AddressOf mru_clicked))
+                    tmp = New ToolStripMenuItem(StringTable.qa(-1645803946) & CStr(iCnt) & "    " & newFN.Name, Nothing, New EventHandler(AddressOf MruItemClicked))
                     _recentDisplayControls.Add(tmp, Nothing, Nothing, Nothing)
                     _ParentMenu.DropDownItems.Add(tmp)
                 Next
@@ -107,7 +107,7 @@ Public NotInheritable Class RecentFilesMenu
         End Try
     End Sub
 
-    Private Sub mru_clicked(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MruItemClicked(ByVal sender As Object, ByVal e As EventArgs)
         Dim ctrl As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
 
         Try
@@ -139,7 +139,7 @@ Public NotInheritable Class RecentFilesMenu
             If _recentList.Count > _Max Then _recentList.Remove(_Max + 1)
 
             Me.PopulateMruMenu()
-            Me.PersistentMRUList()
+            Me.SaveMruList()
         Catch ex As Exception
             MessageBox.Show("Error adding to list: " & ex.Message & "." & vbNewLine & "Contact Technical Support for assistance.",
                             "iHT-P", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -160,7 +160,7 @@ Public NotInheritable Class RecentFilesMenu
             If tmp > 0 Then
                 _recentList.Remove(tmp)
                 Me.PopulateMruMenu()
-                Me.PersistentMRUList()
+                Me.SaveMruList()
             End If
         Catch ex As Exception
             MessageBox.Show("Error removing from list: " & ex.Message & "." & vbNewLine & "Contact Technical Support for assistance.",

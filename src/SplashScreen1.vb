@@ -13,7 +13,7 @@ Public NotInheritable Class SplashScreen1
   ''' If anything in this Try fails, Timer.Enabled is skipped, so the timer never starts and
   ''' TimerExpired is never raised.
   ''' </summary>
-  Private Sub Splash_Form(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+  Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Try
       '
       ' Get info about our app stored in the Assembly Manifest using the entry assembly

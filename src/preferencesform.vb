@@ -7,7 +7,7 @@ Public Class preferencesform
     Dim FolderLocator As String
 
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub preferencesform_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         For Each DisplayItem As String In UnitConversion.UnitSystemNames
 
             StoredUnitMeasureCombo.Items.Add(DisplayItem)
