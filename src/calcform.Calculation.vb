@@ -30,60 +30,60 @@ Partial Public Class calcform
 
         ' Every check runs even after one fails, so each bad box gets its own error mark. The flag
         ' only collects the result.
-        If Utilities.ValidateAboveZero(Me.ChangeTextBox55, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.fluidNameTxt, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.KeyTextBox53, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.totalFlowRateTxt, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.KeyTextBox53, Me.TotalFlowRate, Me.ErrProvInputData) = False Then
-            flagGeometryWrongData = True
-        End If
-
-        If Utilities.ValidateAboveZero(Me.KeyTextBox41, Me.ErrProvInputData) = False Then
-            flagGeometryWrongData = True
-        End If
-        If Utilities.ValidateNumeric(Me.KeyTextBox41, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.totalFlowRateTxt, Me.TotalFlowRate, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
 
-        If Utilities.ValidateAboveZero(Me.KeyTextBox40, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.inletTempTxt, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidateNumeric(Me.KeyTextBox40, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateNumeric(Me.inletTempTxt, Me.ErrProvInputData) = False Then
+            flagGeometryWrongData = True
+        End If
+
+        If Utilities.ValidateAboveZero(Me.outletTempTxt, Me.ErrProvInputData) = False Then
+            flagGeometryWrongData = True
+        End If
+        If Utilities.ValidateNumeric(Me.outletTempTxt, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
 
         If ProcessOptWalltempProgramSet = True Then
-            If Utilities.ValidateAboveZero(Me.KeyTextBox18, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.tubesideHTCTxt, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidatePositive(Me.KeyTextBox18, Me.TubesideHTC, Me.ErrProvInputData) = False Then
-                flagGeometryWrongData = True
-            End If
-
-            If Utilities.ValidateAboveZero(Me.KeyTextBox31, Me.ErrProvInputData) = False Then
-                flagGeometryWrongData = True
-            End If
-            If Utilities.ValidatePositive(Me.KeyTextBox31, Me.ShellsideHTC, Me.ErrProvInputData) = False Then
+            If Utilities.ValidatePositive(Me.tubesideHTCTxt, Me.TubesideHTC, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.KeyTextBox14, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.shellsideHTCTxt, Me.ErrProvInputData) = False Then
+                flagGeometryWrongData = True
+            End If
+            If Utilities.ValidatePositive(Me.shellsideHTCTxt, Me.ShellsideHTC, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.KeyTextBox32, Me.ErrProvInputData) = False Then
-                flagGeometryWrongData = True
-            End If
-            If Utilities.ValidateNumeric(Me.KeyTextBox32, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.foulingResistanceTxt, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.KeyTextBox30, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.inletTempShellTxt, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidateNumeric(Me.KeyTextBox30, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateNumeric(Me.inletTempShellTxt, Me.ErrProvInputData) = False Then
+                flagGeometryWrongData = True
+            End If
+
+            If Utilities.ValidateAboveZero(Me.outletTempShellTxt, Me.ErrProvInputData) = False Then
+                flagGeometryWrongData = True
+            End If
+            If Utilities.ValidateNumeric(Me.outletTempShellTxt, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
 
@@ -93,23 +93,23 @@ Partial Public Class calcform
                 Select Case Me.ShellsideFlowDirection
                     Case "Parallel Flow"
                         Dim walltempinlet As Single
-                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
+                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.inletWallTempUnitsLbl.Text)))
                         Dim walltempoutlet As Single
-                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel43.Text)))
-                        ' The boxes are the hand-off: the OptionRadio47 checks further down
+                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.outletWallTempUnitsLbl.Text)))
+                        ' The boxes are the hand-off: the wallTempUserSetOpt checks further down
                         ' validate these same two boxes, so this must come before them.
-                        Me.KeyTextBox46.Text = CStr(walltempinlet)
+                        Me.inletWallTempTxt.Text = CStr(walltempinlet)
                         Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
-                        ParseInputValues(Me.KeyTextBox46)
+                        ParseInputValues(Me.inletWallTempTxt)
                         ParseInputValues(Me.txbxProcessOptOutletWallTemp)
                     Case "Counter-Current Flow"
                         Dim walltempinlet As Single
-                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
+                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.inletWallTempUnitsLbl.Text)))
                         Dim walltempoutlet As Single
-                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel43.Text)))
-                        Me.KeyTextBox46.Text = CStr(walltempinlet)
+                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.outletWallTempUnitsLbl.Text)))
+                        Me.inletWallTempTxt.Text = CStr(walltempinlet)
                         Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
-                        ParseInputValues(Me.KeyTextBox46)
+                        ParseInputValues(Me.inletWallTempTxt)
                         ParseInputValues(Me.txbxProcessOptOutletWallTemp)
                     Case "Crossflow"
                         Dim temp As Single
@@ -117,12 +117,12 @@ Partial Public Class calcform
                         ' give 70.
                         temp = CSng(Me.InletTempShellside + Me.OutletTempShellside) / 2
                         Dim walltempinlet As Single
-                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, temp, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel44.Text)))
+                        walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, temp, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.inletWallTempUnitsLbl.Text)))
                         Dim walltempoutlet As Single
-                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, temp, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.EventLabel43.Text)))
-                        Me.KeyTextBox46.Text = CStr(walltempinlet)
+                        walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, temp, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.outletWallTempUnitsLbl.Text)))
+                        Me.inletWallTempTxt.Text = CStr(walltempinlet)
                         Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
-                        ParseInputValues(Me.KeyTextBox46)
+                        ParseInputValues(Me.inletWallTempTxt)
                         ParseInputValues(Me.txbxProcessOptOutletWallTemp)
                     ' An unrecognised flow direction leaves both wall temperature boxes as they
                     ' were.
@@ -132,28 +132,28 @@ Partial Public Class calcform
             Else
                 ' Clear the boxes rather than keep wall temperatures worked out from earlier
                 ' inputs.
-                Me.KeyTextBox46.Text = Nothing
+                Me.inletWallTempTxt.Text = Nothing
                 Me.txbxProcessOptOutletWallTemp.Text = Nothing
-                ParseInputValues(Me.KeyTextBox46)
+                ParseInputValues(Me.inletWallTempTxt)
                 ParseInputValues(Me.txbxProcessOptOutletWallTemp)
             End If
         Else
             ' These five inputs only feed the wall temperature calculation, so error marks from an
             ' earlier program-set pass are cleared.
-            Me.ErrProvInputData.SetError(KeyTextBox18, String.Empty)
-            Me.ErrProvInputData.SetError(KeyTextBox31, String.Empty)
-            Me.ErrProvInputData.SetError(KeyTextBox14, String.Empty)
-            Me.ErrProvInputData.SetError(KeyTextBox32, String.Empty)
-            Me.ErrProvInputData.SetError(KeyTextBox30, String.Empty)
+            Me.ErrProvInputData.SetError(tubesideHTCTxt, String.Empty)
+            Me.ErrProvInputData.SetError(shellsideHTCTxt, String.Empty)
+            Me.ErrProvInputData.SetError(foulingResistanceTxt, String.Empty)
+            Me.ErrProvInputData.SetError(inletTempShellTxt, String.Empty)
+            Me.ErrProvInputData.SetError(outletTempShellTxt, String.Empty)
         End If
 
-        ' Wall temperatures are checked only when OptionRadio47 is selected; otherwise their error
+        ' Wall temperatures are checked only when wallTempUserSetOpt is selected; otherwise their error
         ' marks are cleared.
-        If Me.OptionRadio47.Checked = True Then
-            If Utilities.ValidateAboveZero(Me.KeyTextBox46, Me.ErrProvInputData) = False Then
+        If Me.wallTempUserSetOpt.Checked = True Then
+            If Utilities.ValidateAboveZero(Me.inletWallTempTxt, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidateNumeric(Me.KeyTextBox46, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateNumeric(Me.inletWallTempTxt, Me.ErrProvInputData) = False Then
                 flagGeometryWrongData = True
             End If
             If Utilities.ValidateAboveZero(Me.txbxProcessOptOutletWallTemp, Me.ErrProvInputData) = False Then
@@ -163,18 +163,18 @@ Partial Public Class calcform
                 flagGeometryWrongData = True
             End If
         Else
-            ErrProvInputData.SetError(KeyTextBox46, String.Empty)
+            ErrProvInputData.SetError(inletWallTempTxt, String.Empty)
             ErrProvInputData.SetError(txbxProcessOptOutletWallTemp, String.Empty)
         End If
 
-        If Utilities.ValidateAboveZero(Me.KeyTextBox39, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.allowedPresDropTubesideTxt, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.KeyTextBox39, Me.AllowTubesidePresDrop, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.allowedPresDropTubesideTxt, Me.AllowTubesidePresDrop, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
 
-        If Utilities.ValidateAboveZero(Me.ChoiceCombo15, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.foulingTendencyCombobox, Me.ErrProvInputData) = False Then
             flagGeometryWrongData = True
         End If
 
@@ -197,52 +197,52 @@ Partial Public Class calcform
     Private Function ValidateFluidProperties() As Boolean
         '---------------------------------------------------------------------
         Dim flagPhysicalWrongData As Boolean = False
-        If Utilities.ValidateAboveZero(Me.TextBoxE, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletDensityTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxE, Me.DensityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletDensityTxt, Me.DensityInlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.TextBoxF, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletConductTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxF, Me.ConductivityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletConductTxt, Me.ConductivityInlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.TextBoxG, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletSpecHeatTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxG, Me.SpecificHeatInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletSpecHeatTxt, Me.SpecificHeatInlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.TextBoxH, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletFluidViscTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxH, Me.FluidViscosityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletFluidViscTxt, Me.FluidViscosityInlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.TextBoxA, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletDensityTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxA, Me.DensityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletDensityTxt, Me.DensityOutlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.TextBoxB, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletConductTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxB, Me.ConductivityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletConductTxt, Me.ConductivityOutlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.TextBoxC, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletSpecHeatTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxC, Me.SpecificHeatOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletSpecHeatTxt, Me.SpecificHeatOutlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.TextBoxD, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletFluidViscTxt, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.TextBoxD, Me.FluidViscosityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletFluidViscTxt, Me.FluidViscosityOutlet, Me.ErrProvInputData) = False Then
             flagPhysicalWrongData = True
         End If
         ' Wall viscosities are computed only when all eight property checks passed and both wall
@@ -250,36 +250,36 @@ Partial Public Class calcform
         If Me.PropOptWallViscoProgramset = True Then
             ' The numeric test is on the box text, but the call reads InletWallTemp and
             ' OutletTempWall. Those fields need to hold the same values as the boxes.
-            If flagPhysicalWrongData = False And IsNumeric(Me.KeyTextBox46.Text) And IsNumeric(Me.txbxProcessOptOutletWallTemp.Text) Then
-                Me.TextBoxJ.Text = CStr(Utilities.GetViscosityByFluidCode(Me.FluidViscosityInlet, Me.FluidViscosityOutlet, Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, LabelK.Text))
+            If flagPhysicalWrongData = False And IsNumeric(Me.inletWallTempTxt.Text) And IsNumeric(Me.txbxProcessOptOutletWallTemp.Text) Then
+                Me.fluidViscWallInletTxt.Text = CStr(Utilities.GetViscosityByFluidCode(Me.FluidViscosityInlet, Me.FluidViscosityOutlet, Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, fluidViscWallInletUnitsLbl.Text))
 
-                Me.TextBoxI.Text = CStr(Utilities.GetViscosityByFluidCode(Me.FluidViscosityInlet, Me.FluidViscosityOutlet, Me.InletTempTubeside, Me.OutletTempTubeside, Me.OutletTempWall, LabelJ.Text))
-                ParseInputValues(Me.TextBoxJ)
-                ParseInputValues(Me.TextBoxI)
+                Me.fluidViscWallOutletTxt.Text = CStr(Utilities.GetViscosityByFluidCode(Me.FluidViscosityInlet, Me.FluidViscosityOutlet, Me.InletTempTubeside, Me.OutletTempTubeside, Me.OutletTempWall, fluidViscWallOutletUnitsLbl.Text))
+                ParseInputValues(Me.fluidViscWallInletTxt)
+                ParseInputValues(Me.fluidViscWallOutletTxt)
             Else
-                Me.TextBoxJ.Text = Nothing
-                Me.TextBoxI.Text = Nothing
+                Me.fluidViscWallInletTxt.Text = Nothing
+                Me.fluidViscWallOutletTxt.Text = Nothing
             End If
         End If
         ' Typed wall viscosities are checked; computed ones are not, and their error marks are
         ' cleared instead.
         If Me.PropOptWallViscoProgramset = False Then
-            If Utilities.ValidateAboveZero(Me.TextBoxJ, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.fluidViscWallInletTxt, Me.ErrProvInputData) = False Then
                 flagPhysicalWrongData = True
             End If
-            If Utilities.ValidatePositive(Me.TextBoxJ, Me.FluidViscoWallInlet, Me.ErrProvInputData) = False Then
+            If Utilities.ValidatePositive(Me.fluidViscWallInletTxt, Me.FluidViscoWallInlet, Me.ErrProvInputData) = False Then
                 flagPhysicalWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.TextBoxI, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.fluidViscWallOutletTxt, Me.ErrProvInputData) = False Then
                 flagPhysicalWrongData = True
             End If
-            If Utilities.ValidatePositive(Me.TextBoxI, Me.FluidViscoWallOutlet, Me.ErrProvInputData) = False Then
+            If Utilities.ValidatePositive(Me.fluidViscWallOutletTxt, Me.FluidViscoWallOutlet, Me.ErrProvInputData) = False Then
                 flagPhysicalWrongData = True
             End If
         Else
-            Me.ErrProvInputData.SetError(TextBoxJ, String.Empty)
-            Me.ErrProvInputData.SetError(TextBoxI, String.Empty)
+            Me.ErrProvInputData.SetError(fluidViscWallInletTxt, String.Empty)
+            Me.ErrProvInputData.SetError(fluidViscWallOutletTxt, String.Empty)
         End If
 
         ' The license tree node shows the same pass or fail state as the return value.
@@ -294,16 +294,16 @@ Partial Public Class calcform
 #End Region
 
     ''' <summary>
-    ''' RadioButtonB locks the two wall-viscosity boxes against typing. Any change of option marks
+    ''' wallViscoProgSetOpt locks the two wall-viscosity boxes against typing. Any change of option marks
     ''' the form dirty.
     ''' </summary>
-    Private Sub OnWallViscosityCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButtonB.CheckedChanged
-        If RadioButtonB.Checked = True Then
-            Me.TextBoxJ.ReadOnly = True
-            Me.TextBoxI.ReadOnly = True
+    Private Sub OnWallViscosityCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wallViscoProgSetOpt.CheckedChanged
+        If wallViscoProgSetOpt.Checked = True Then
+            Me.fluidViscWallInletTxt.ReadOnly = True
+            Me.fluidViscWallOutletTxt.ReadOnly = True
         Else
-            Me.TextBoxJ.ReadOnly = False
-            Me.TextBoxI.ReadOnly = False
+            Me.fluidViscWallInletTxt.ReadOnly = False
+            Me.fluidViscWallOutletTxt.ReadOnly = False
         End If
         _isDirty = True
     End Sub
@@ -379,10 +379,10 @@ Partial Public Class calcform
                 Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
         Me.GetImageListProvider.UpdateResults()
 
-        ' With CheckRadio48 set, the case is run two more times. Each pass recomputes the wall
+        ' With wallTempProgSetOpt set, the case is run two more times. Each pass recomputes the wall
         ' temperatures through ValidateAndComputeTubeside and submits again. Both passes submit
         ' whatever that validation returns.
-        If Me.CheckRadio48.Checked = True Then
+        If Me.wallTempProgSetOpt.Checked = True Then
             Dim flagindexcheckinput As Integer = 1
             While flagindexcheckinput <= 2
                 ValidateAndComputeTubeside()

@@ -80,7 +80,7 @@ Partial Public Class calcform
     'calls: SetLayoutMode
     'Tasks: Toggles the graph between its normal and maximized size
     '===================================================================
-    Private Sub OnToggleMaximizeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GetChart.DoubleClick
+    Private Sub OnToggleMaximizeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Pego1.DoubleClick
         SetLayoutMode(0)
     End Sub
 
@@ -92,7 +92,7 @@ Partial Public Class calcform
     'called by: the graph
     'Tasks: Shows hotspot information of the point under the mouse.
     '===================================================================
-    Private Sub OnChartMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GetChart.MouseMove
+    Private Sub OnChartMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pego1.MouseMove
 
         'Getting hotspot type information
         Try
@@ -104,15 +104,15 @@ Partial Public Class calcform
             Dim mouseY As Integer
             ' The hot spot is looked up at the chart's last recorded mouse position, not at e's
             ' coordinates.
-            Dim lastMove As Point = CType(GetChart().PeUserInterface.Cursor, CursorUIItems).LastMouseMove()
+            Dim lastMove As Point = CType(Pego1().PeUserInterface.Cursor, CursorUIItems).LastMouseMove()
             mouseX = lastMove.X
             mouseY = lastMove.Y
 
             ' GetHotSpotData reads the result of this lookup, so this call must come before it.
-            CType(GetChart().PeFunction, FunctionItems).GetHotSpot(mouseX, mouseY)
+            CType(Pego1().PeFunction, FunctionItems).GetHotSpot(mouseX, mouseY)
 
             'Populating properties from hotspot object
-            Dim hotSpot As Gigasoft.ProEssentials.Structs.HotSpotData = CType(GetChart().PeFunction, FunctionItems).GetHotSpotData
+            Dim hotSpot As Gigasoft.ProEssentials.Structs.HotSpotData = CType(Pego1().PeFunction, FunctionItems).GetHotSpotData
 
             hotSpotKind = CType(hotSpot.Type, Integer)
             data1 = hotSpot.Data1
@@ -125,7 +125,7 @@ Partial Public Class calcform
                 If My.Forms.mainform.My_DLLAuthorisationLevel = 1 And My.Settings.DataValuesInGraphDisplay Then
                     ' data1 and data2 are used as the two indices into the X and Y data at the
                     ' hovered point.
-                    tipText = "Data: X=" & Str(CType(GetChart().PeData, DataItems).X(CInt(data1), CInt(data2))) & ", Y= " & Str(CType(GetChart().PeData, DataItems).Y(CInt(data1), CInt(data2)))
+                    tipText = "Data: X=" & Str(CType(Pego1().PeData, DataItems).X(CInt(data1), CInt(data2))) & ", Y= " & Str(CType(Pego1().PeData, DataItems).Y(CInt(data1), CInt(data2)))
                 ElseIf data1 = 0 Then
                     ' data2 is zero-based, so data2 = 9 shows "10 Points".
                     tipText = (data2 + 1) & " Points"
@@ -135,17 +135,17 @@ Partial Public Class calcform
 
                 ' The tooltip is only set when the text changes, so repeated moves over the same
                 ' spot leave it as it is.
-                If GetChartToolTip().GetToolTip(GetChart()) <> tipText Then
-                    GetChartToolTip().SetToolTip(GetChart(), tipText)
+                If GetChartToolTip().GetToolTip(Pego1()) <> tipText Then
+                    GetChartToolTip().SetToolTip(Pego1(), tipText)
                 End If
 
             ElseIf hotSpotKind = 1 Then
-                tipText = "Subset Label: " & CType(GetChart().PeString, TextItems).SubsetLabels(CInt(data1))
-                GetChartToolTip().SetToolTip(GetChart(), tipText)
+                tipText = "Subset Label: " & CType(Pego1().PeString, TextItems).SubsetLabels(CInt(data1))
+                GetChartToolTip().SetToolTip(Pego1(), tipText)
 
             ElseIf hotSpotKind = 2 Then
-                tipText = "Point Label: " & CType(GetChart().PeString, TextItems).PointLabels(CInt(data1))
-                GetChartToolTip().SetToolTip(GetChart(), tipText)
+                tipText = "Point Label: " & CType(Pego1().PeString, TextItems).PointLabels(CInt(data1))
+                GetChartToolTip().SetToolTip(Pego1(), tipText)
             Else
                 'If no text area popup then remove all Tooltips from the graph
                 GetChartToolTip().RemoveAll()
@@ -165,13 +165,13 @@ Partial Public Class calcform
     'called by: the graph's CustomMenu event
     'Tasks: Do any custom behavior to a custom menus
     '===================================================================
-    Private Sub OnCustomMenuClicked(ByVal sender As Object, ByVal e As Gigasoft.ProEssentials.EventArg.CustomMenuEventArgs) Handles GetChart.PeCustomMenu
+    Private Sub OnCustomMenuClicked(ByVal sender As Object, ByVal e As Gigasoft.ProEssentials.EventArg.CustomMenuEventArgs) Handles Pego1.PeCustomMenu
         Dim menuState As Integer
         Select Case e.MenuIndex
             Case 0
                 ' The state is toggled between 0 and 1, and any nonzero stored state counts as on
                 ' and becomes 0.
-                menuState = CInt(CType(GetChart().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0))
+                menuState = CInt(CType(Pego1().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0))
                 If menuState = 0 Then
                     menuState = 1
                 Else
@@ -179,21 +179,21 @@ Partial Public Class calcform
                 End If
                 ' The new state is written back before the cursor is changed, so the menu check
                 ' mark matches what follows.
-                CType(GetChart().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0) = CType(menuState, CustomMenuState)
+                CType(Pego1().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0) = CType(menuState, CustomMenuState)
 
                 If menuState = 1 Then
                     'triggers the Cursor on
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).Mode = CursorMode.DataCross
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).MouseCursorControl = True
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptStyle = CursorPromptStyle.XYValues
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptLocation = CType(0, CursorPromptLocation)
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).Mode = CursorMode.DataCross
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).MouseCursorControl = True
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptStyle = CursorPromptStyle.XYValues
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptLocation = CType(0, CursorPromptLocation)
 
                 Else
                     'triggers the Cursor off
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).Mode = CursorMode.NoCursor
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).MouseCursorControl = False
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptStyle = CursorPromptStyle.None
-                    CType(GetChart().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptLocation = CType(0, CursorPromptLocation)
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).Mode = CursorMode.NoCursor
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).MouseCursorControl = False
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptStyle = CursorPromptStyle.None
+                    CType(Pego1().PeUserInterface.Cursor, BaseGraphCursorUIItems).PromptLocation = CType(0, CursorPromptLocation)
 
 
                 End If
@@ -201,14 +201,14 @@ Partial Public Class calcform
             Case 1
                 ' This item toggles in the same way, but drives the layout through
                 ' SetLayoutMode(1) and SetLayoutMode(2) instead of the toggle mode.
-                menuState = CInt(CType(GetChart().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0))
+                menuState = CInt(CType(Pego1().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0))
                 If menuState = 0 Then
                     menuState = 1
                 Else
                     menuState = 0
                 End If
 
-                CType(GetChart().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0) = CType(menuState, CustomMenuState)
+                CType(Pego1().PeUserInterface.Menu, MenuUIItems).CustomMenuState(e.MenuIndex, 0) = CType(menuState, CustomMenuState)
 
                 If menuState = 1 Then
                     'Maximize the graph when user selects maximize toolstrip option
@@ -239,42 +239,42 @@ Partial Public Class calcform
             ' maximized, so the next toggle restores.
             Case 0
                 'Toggles between the default and the maximized setting
-                If GetChart().Height = _normalHeight Then
+                If Pego1().Height = _normalHeight Then
                     'Sets the graph height and width
 
                     Me.WindowState = FormWindowState.Maximized
                     ' The form is maximized before the host is measured, so the chart takes the
                     ' host's size after the state change. The chart keeps a 30 px vertical and 15
                     ' px horizontal margin, so an 800x600 host gives a 785x570 chart.
-                    GetChart().Height = GetChartHost().Height - 30
-                    GetChart().Width = GetChartHost().Width - 15
-                    GetChart().Location = New Point(0, 0)
-                    GetChart().PeFont.FontSize = FontSize.Large
+                    Pego1().Height = GetChartHost().Height - 30
+                    Pego1().Width = GetChartHost().Width - 15
+                    Pego1().Location = New Point(0, 0)
+                    Pego1().PeFont.FontSize = FontSize.Large
                 Else
-                    GetChart().Height = _normalHeight
-                    GetChart().Width = _normalWidth
+                    Pego1().Height = _normalHeight
+                    Pego1().Width = _normalWidth
                     ' _dragOrigin is the chart's normal location, so maximize and restore both
                     ' depend on it being set along with the normal size.
-                    GetChart().Location = _dragOrigin
-                    GetChart().PeFont.FontSize = FontSize.Medium
+                    Pego1().Location = _dragOrigin
+                    Pego1().PeFont.FontSize = FontSize.Medium
 
                 End If
             Case 1
                 'Sets the form to the maximized window state
                 Me.WindowState = FormWindowState.Maximized
                 'Sets the graph height and width
-                GetChart().Height = GetChartHost().Height - 30
-                GetChart().Width = GetChartHost().Width - 15
-                GetChart().Location = New Point(0, 0)
-                GetChart().PeFont.FontSize = FontSize.Large
+                Pego1().Height = GetChartHost().Height - 30
+                Pego1().Width = GetChartHost().Width - 15
+                Pego1().Location = New Point(0, 0)
+                Pego1().PeFont.FontSize = FontSize.Large
             ' Restoring never changes WindowState, so the form stays maximized and only the chart
             ' returns to its stored size, location and font.
             Case 2
                 'Sets the normal size of the graph
-                GetChart().Height = _normalHeight
-                GetChart().Width = _normalWidth
-                GetChart().Location = _dragOrigin
-                GetChart().PeFont.FontSize = FontSize.Medium
+                Pego1().Height = _normalHeight
+                Pego1().Width = _normalWidth
+                Pego1().Location = _dragOrigin
+                Pego1().PeFont.FontSize = FontSize.Medium
 
         End Select
     End Sub
@@ -287,7 +287,7 @@ Partial Public Class calcform
     'Tasks: Able to handle LinkText to open web pages or email clients.
     '===================================================================
 
-    Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles rtbVar.LinkClicked, RichTextBoxB.LinkClicked
+    Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles HitranRichtextBox.LinkClicked, licenseRichtextBox.LinkClicked
         ' The link text goes to the shell, which opens it with the default handler for its scheme,
         ' such as a browser or a mail client.
         System.Diagnostics.Process.Start(e.LinkText)
@@ -300,7 +300,7 @@ Partial Public Class calcform
     'Tasks: This expands or collapses the panel that displays
     '       the background charts.
     '===================================================================
-    Private Sub ToggleLeftPanel(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
+    Private Sub ToggleLeftPanel(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShrinkMenuCmd.Click
 
         ' This is used as the second case label, so the two cases cover Panel1Collapsed being
         ' False and True, and exactly one runs.
@@ -330,14 +330,14 @@ Partial Public Class calcform
     'outputs:  nothing
     'Tasks: hides the notice when there is an error and text to show
     '===================================================================
-    Private Sub OnPaintHideNotice(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles GetChart.Paint
+    Private Sub OnPaintHideNotice(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Pego1.Paint
 
         'allows the collapse of the graph when text in populated.
         If _errorCode > 0 And _displayText.Length > 0 Then
             ' The notice is hidden only when both an event condition is recorded and there is text
             ' to show. _displayText must be set before the first paint, because its Length is read
             ' whatever _errorCode is.
-            GetChart.Hide()
+            Pego1.Hide()
         End If
 
     End Sub
@@ -355,7 +355,7 @@ Partial Public Class calcform
         If Utilities.HasRun Then
             ' CStr formats the Single using the current culture's number format.
             MessageBox.Show("Total overtopping & Draining flow = " & CStr(TotalFlowRate) _
-         & "cu:m " & EventLabel52.Text)
+         & "cu:m " & totalFlowRateUnitsLbl.Text)
         End If
     End Sub
 
@@ -366,10 +366,10 @@ Partial Public Class calcform
     'Tasks: Trnsverses the tabs by one tab and allows
     '   cycling of tabs by incrementing or decrementing the tab control
     '===================================================================
-    Private Sub OnNextTabClick(ByVal sender As Object, ByVal e As EventArgs) Handles GetOpenButton.Click, GetPrintButton.Click, SetPasteButton.Click, SetImportButton.Click, GetUndoButton.Click, GetHelpButton.Click
+    Private Sub OnNextTabClick(ByVal sender As Object, ByVal e As EventArgs) Handles NextHitranBtn.Click, NextCalcBtn.Click, NextGeometryBtn.Click, NextProcessBtn.Click, NextPropertiesBtn.Click, NextResultsBtn.Click
         MoveNextTab()
     End Sub
-    Private Sub OnPreviousTabClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetSaveButton.Click, SetCopyButton.Click, GetExportButton.Click, GetClearButton.Click, GetRedoButton.Click, GetCloseButton.Click
+    Private Sub OnPreviousTabClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrevCalcBtn.Click, PrevGeometryBtn.Click, PrevProcessBtn.Click, PrevPropertiesBtn.Click, PrevResultsBtn.Click, PrevEnquiryBtn.Click
         MovePreviousTab()
     End Sub
 

@@ -17,20 +17,20 @@ Partial Public Class calcform
     ''' and a sender without a Name property throws here. A control name matching no Case still
     ''' reaches validation and sets the dirty flag.
     ''' </summary>
-    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs) Handles TextBoxN.TextChanged, TextBoxO.TextChanged, TextBoxP.TextChanged, GetInputBox.TextChanged, cmbLineShape7.SelectedIndexChanged, Label69.TextChanged, txtStrCont7.TextChanged, ChangeTextBox55.TextChanged, ComboBoxA.TextChanged, ChoiceCombo25.SelectedIndexChanged, ChoiceCombo15.SelectedIndexChanged, ChangeTextBox13.TextChanged
+    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs) Handles caseDescTxt.TextChanged, jobNoTxt.TextChanged, itemNoTxt.TextChanged, RemarksTxt.TextChanged, BundleTypeCombo.SelectedIndexChanged, NoTubePassPerBundleTxt.TextChanged, TotalTubesPerBundleTxt.TextChanged, fluidNameTxt.TextChanged, materialCombobox.TextChanged, shellsideFlowCombobox.SelectedIndexChanged, foulingTendencyCombobox.SelectedIndexChanged, foulingTypeTxt.TextChanged
         Dim tso As Object
         tso = e.Name
 
         'save the change in what ever variable the control is linked to
         Select Case tso
             Case "TextBox_HitNum_CaseDes"
-                CaseDescription = Me.TextBoxN.Text
+                CaseDescription = Me.caseDescTxt.Text
             Case "TextBox_Job_Run_Num"
-                JobRunNumber = Me.TextBoxO.Text
+                JobRunNumber = Me.jobNoTxt.Text
             Case "TextBox_Item_Num"
-                ItemNumber = Me.TextBoxP.Text
+                ItemNumber = Me.itemNoTxt.Text
             Case "TextBox_HitNum_RemarksSpec"
-                RemarksSpec = Me.GetInputBox.Text
+                RemarksSpec = Me.RemarksTxt.Text
             Case "TextBox_BundleType"
                 BundleType = Me.TextBox_BundleType.Text
                 'numeric variable case checking update
@@ -46,7 +46,7 @@ Partial Public Class calcform
                 End If
                 ' This copies the raw combo text, not the parsed value. An entry such as "abc"
                 ' appears as typed in the nozzle-detail box while NumTubePassesBundle holds 0.
-                Me.TextBox1.Text = Me.NumberComboBox_TubePassBundle.Text
+                Me.PassesPerBundleCalcTxt.Text = Me.NumberComboBox_TubePassBundle.Text
             Case "ComboBox_Normal_Total_Tubes_Bundle"
                 ' This follows the same rule as the tube passes: CInt for numeric text, 0
                 ' otherwise.
@@ -57,15 +57,15 @@ Partial Public Class calcform
                 End If
                 'update of text values 
             Case "TextBox_HitNum_FluidName"
-                FluidName = Me.ChangeTextBox55.Text
+                FluidName = Me.fluidNameTxt.Text
             Case "TextBox_MaterialRequired"
-                MaterialRequired = Me.ComboBoxA.Text
+                MaterialRequired = Me.materialCombobox.Text
             Case "TextBox_Shellside_FlowDirection"
                 ShellsideFlowDirection = Me.TextBox_Shellside_FlowDirection.Text
             Case "TextBox_Fouling_Tendency"
-                FoulingTendency = Me.ChoiceCombo15.Text
+                FoulingTendency = Me.foulingTendencyCombobox.Text
             Case "TextBox_FoulingType"
-                FoulingType = Me.ChangeTextBox13.Text
+                FoulingType = Me.foulingTypeTxt.Text
         End Select
 
         'cause a save and revaldiation
@@ -80,7 +80,7 @@ Partial Public Class calcform
     Private Sub OnAdvancedToggled(ByVal e As Object, ByVal [as] As EventArgs)
         'user selects to go to HiTRAN with wall tube program to get the tubw wall 
         '  temperature or not to go to the tube wall program
-        If CheckRadio48.Checked Then
+        If wallTempProgSetOpt.Checked Then
             Me.ButtonInstr_Wall_Temp.BackColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Control)
             Me.Label_Inlet_Outlet_Tubeside.Visible = False
             Me.CheckBox_InOut_TubesideHTC.Visible = False
@@ -103,151 +103,151 @@ Partial Public Class calcform
             ' update all the fields
             ' labels and textboxes
 
-            Me.txtImportASPI.Text = Utilities.RemoveSeparators(HitranPartNum)
+            Me.hitranpartnumTxt.Text = Utilities.RemoveSeparators(HitranPartNum)
 
-            Me.TextBoxN.Text = CaseDescription
+            Me.caseDescTxt.Text = CaseDescription
 
-            Me.ChangeTextBox55.Text = FluidName
+            Me.fluidNameTxt.Text = FluidName
 
-            Me.TextBoxO.Text = JobRunNumber
+            Me.jobNoTxt.Text = JobRunNumber
 
-            Me.TextBoxP.Text = ItemNumber
+            Me.itemNoTxt.Text = ItemNumber
 
-            Me.GetInputBox.Text = RemarksSpec
+            Me.RemarksTxt.Text = RemarksSpec
 
             Me.TextBox_BundleType.Text = BundleType
 
-            Me.ComboBoxA.Text = MaterialRequired
+            Me.materialCombobox.Text = MaterialRequired
 
             'unit changes
-            Me.KeyTextBox53.Text = CStr(UnitConversion.ConvertUnitValueToName(5, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
+            Me.totalFlowRateTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(5, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
 
             ' The unit label is replaced only when a unit name was stored. An empty or Nothing
             ' unit leaves the label the form already shows, while the value above is still
             ' converted with that empty unit. The same rule applies to every unit label below.
-            If Not String.IsNullOrEmpty(TotalFlowRate_Units) Then Me.EventLabel52.Text = TotalFlowRate_Units
+            If Not String.IsNullOrEmpty(TotalFlowRate_Units) Then Me.totalFlowRateUnitsLbl.Text = TotalFlowRate_Units
             '  allow presure drop in tubes
-            Me.KeyTextBox39.Text = CStr(UnitConversion.ConvertUnitValueToName(15, AllowTubesidePresDrop_Units, AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure))
+            Me.allowedPresDropTubesideTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(15, AllowTubesidePresDrop_Units, AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure))
 
-            If Not String.IsNullOrEmpty(AllowTubesidePresDrop_Units) Then Me.EventLabel34.Text = AllowTubesidePresDrop_Units
+            If Not String.IsNullOrEmpty(AllowTubesidePresDrop_Units) Then Me.allowedPresDropTubesideUnitsLbl.Text = AllowTubesidePresDrop_Units
             ' allowed presure drop
-            Me.KeyTextBox38.Text = CStr(UnitConversion.ConvertUnitValueToName(15, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure))
+            Me.nozzlePresDropTubesideTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(15, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure))
 
-            If Not String.IsNullOrEmpty(NozzlePresDrop_Units) Then Me.EventLabel33.Text = NozzlePresDrop_Units
+            If Not String.IsNullOrEmpty(NozzlePresDrop_Units) Then Me.nozzlePresDropTubesideUnitsLbl.Text = NozzlePresDrop_Units
             ' inlet shell temp
-            Me.KeyTextBox32.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletTempShellside_Units, InletTempShellside, UnitConversion.UnitKind.Temperature))
+            Me.inletTempShellTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletTempShellside_Units, InletTempShellside, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(InletTempShellside_Units) Then Me.EventLabel28.Text = InletTempShellside_Units
+            If Not String.IsNullOrEmpty(InletTempShellside_Units) Then Me.inletTempShellUnitsLbl.Text = InletTempShellside_Units
             ' outlet shellside temp
-            Me.KeyTextBox30.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempShellside_Units, OutletTempShellside, UnitConversion.UnitKind.Temperature))
+            Me.outletTempShellTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempShellside_Units, OutletTempShellside, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(OutletTempShellside_Units) Then Me.EventLabel26.Text = OutletTempShellside_Units
+            If Not String.IsNullOrEmpty(OutletTempShellside_Units) Then Me.outletTempShellUnitsLbl.Text = OutletTempShellside_Units
             'inlet tubeside temp
-            Me.KeyTextBox41.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletTempTubeside_Units, InletTempTubeside, UnitConversion.UnitKind.Temperature))
+            Me.inletTempTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletTempTubeside_Units, InletTempTubeside, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(InletTempTubeside_Units) Then Me.EventLabel36.Text = InletTempTubeside_Units
+            If Not String.IsNullOrEmpty(InletTempTubeside_Units) Then Me.inletTempUnitsLbl.Text = InletTempTubeside_Units
             'outlet tubeside temp
-            Me.KeyTextBox40.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempTubeside_Units, OutletTempTubeside, UnitConversion.UnitKind.Temperature))
+            Me.outletTempTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempTubeside_Units, OutletTempTubeside, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(OutletTempTubeside_Units) Then Me.EventLabel35.Text = OutletTempTubeside_Units
+            If Not String.IsNullOrEmpty(OutletTempTubeside_Units) Then Me.outletTempUnitsLbl.Text = OutletTempTubeside_Units
             ' inlet wall temp
-            Me.KeyTextBox46.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletWallTemp_Units, InletWallTemp, UnitConversion.UnitKind.Temperature))
+            Me.inletWallTempTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(10, InletWallTemp_Units, InletWallTemp, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(InletWallTemp_Units) Then Me.EventLabel44.Text = InletWallTemp_Units
+            If Not String.IsNullOrEmpty(InletWallTemp_Units) Then Me.inletWallTempUnitsLbl.Text = InletWallTemp_Units
             'outlet wall temp
-            Me.KeyTextBox45.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
+            Me.outletWallTempTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(10, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
 
-            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.EventLabel43.Text = OutletTempWall_Units
+            If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.outletWallTempUnitsLbl.Text = OutletTempWall_Units
             'flow direction 
             Me.TextBox_Shellside_FlowDirection.Text = ShellsideFlowDirection
             ' shell side htc
-            Me.KeyTextBox31.Text = CStr(UnitConversion.ConvertUnitValueToName(30, ShellsideHTC_Units, ShellsideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
+            Me.shellsideHTCTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(30, ShellsideHTC_Units, ShellsideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
 
-            If Not String.IsNullOrEmpty(ShellsideHTC_Units) Then Me.EventLabel27.Text = ShellsideHTC_Units
+            If Not String.IsNullOrEmpty(ShellsideHTC_Units) Then Me.shellsideHTCUnitsLbl.Text = ShellsideHTC_Units
             'tubeside htc
-            Me.KeyTextBox18.Text = CStr(UnitConversion.ConvertUnitValueToName(30, TubesideHTC_Units, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
+            Me.tubesideHTCTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(30, TubesideHTC_Units, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
 
-            If Not String.IsNullOrEmpty(TubesideHTC_Units) Then Me.EventLabel17.Text = TubesideHTC_Units
+            If Not String.IsNullOrEmpty(TubesideHTC_Units) Then Me.tubesideHTCUnitsLbl.Text = TubesideHTC_Units
             ' tubepasses bundle
             Me.NumberComboBox_TubePassBundle.Text = CStr(NumTubePassesBundle)
             'tube od
-            Me.txtTemper7.Text = CStr(UnitConversion.ConvertUnitValueToName(1, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength))
+            Me.TubeODTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(1, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength))
 
-            If Not String.IsNullOrEmpty(TubeOD_Units) Then Me.Label77.Text = TubeOD_Units
+            If Not String.IsNullOrEmpty(TubeOD_Units) Then Me.TubeODUnitsLbl.Text = TubeOD_Units
             'wall thickness
-            Me.txtPress7.Text = CStr(UnitConversion.ConvertUnitValueToName(1, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength))
+            Me.WallThicknessTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(1, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength))
 
-            If Not String.IsNullOrEmpty(WallThickness_Units) Then Me.EventLabel1.Text = WallThickness_Units
+            If Not String.IsNullOrEmpty(WallThickness_Units) Then Me.wallThicknessUnitsLbl.Text = WallThickness_Units
             'total tubes bundle
             Me.ComboBox_Normal_Total_Tubes_Bundle.Text = CStr(TotalTubesBundle)
             'tubes lengths
-            Me.txtFactor7.Text = CStr(UnitConversion.ConvertUnitValueToName(4, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength))
+            Me.TubeLengthTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(4, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength))
 
-            If Not String.IsNullOrEmpty(TubeLength_Units) Then Me.Label75.Text = TubeLength_Units
+            If Not String.IsNullOrEmpty(TubeLength_Units) Then Me.TubeLengthUnitsLbl.Text = TubeLength_Units
             'tubeside density inlet
-            Me.TextBoxE.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density))
+            Me.tubesideInletDensityTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density))
 
-            If Not String.IsNullOrEmpty(DensityInlet_Units) Then Me.LabelI.Text = DensityInlet_Units
+            If Not String.IsNullOrEmpty(DensityInlet_Units) Then Me.tubesideInletDensityUnitsLbl.Text = DensityInlet_Units
             'tubeside specific heat inlet
-            Me.TextBoxG.Text = CStr(UnitConversion.ConvertUnitValueToName(23, SpecificHeatInlet_Units, SpecificHeatInlet, UnitConversion.UnitKind.SpecificHeat))
+            Me.tubesideInletSpecHeatTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(23, SpecificHeatInlet_Units, SpecificHeatInlet, UnitConversion.UnitKind.SpecificHeat))
 
-            If Not String.IsNullOrEmpty(SpecificHeatInlet_Units) Then Me.LabelG.Text = SpecificHeatInlet_Units
+            If Not String.IsNullOrEmpty(SpecificHeatInlet_Units) Then Me.tubesideInletSpecHeatUnitsLbl.Text = SpecificHeatInlet_Units
             'tubeside viscosity inlet
-            Me.TextBoxH.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscosityInlet_Units, FluidViscosityInlet, UnitConversion.UnitKind.DynamicViscosity))
+            Me.tubesideInletFluidViscTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscosityInlet_Units, FluidViscosityInlet, UnitConversion.UnitKind.DynamicViscosity))
 
-            If Not String.IsNullOrEmpty(FluidViscosityInlet_Units) Then Me.LabelF.Text = FluidViscosityInlet_Units
+            If Not String.IsNullOrEmpty(FluidViscosityInlet_Units) Then Me.tubesideInletFluidViscUnitsLbl.Text = FluidViscosityInlet_Units
             ' tubeside conductivity inlet
-            Me.TextBoxF.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
+            Me.tubesideInletConductTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
 
-            If Not String.IsNullOrEmpty(ConductivityInlet_Units) Then Me.LabelH.Text = ConductivityInlet_Units
+            If Not String.IsNullOrEmpty(ConductivityInlet_Units) Then Me.tubesideInletConductUnitsLbl.Text = ConductivityInlet_Units
             'tubeside density outlet
-            Me.TextBoxA.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityOutlet_Units, DensityOutlet, UnitConversion.UnitKind.Density))
+            Me.tubesideOutletDensityTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(18, DensityOutlet_Units, DensityOutlet, UnitConversion.UnitKind.Density))
 
-            If Not String.IsNullOrEmpty(DensityOutlet_Units) Then Me.LabelE.Text = DensityOutlet_Units
+            If Not String.IsNullOrEmpty(DensityOutlet_Units) Then Me.tubesideOutletDensityUnitsLbl.Text = DensityOutlet_Units
             'tubeside specific heat outlet
-            Me.TextBoxC.Text = CStr(UnitConversion.ConvertUnitValueToName(23, SpecificHeatOutlet_Units, SpecificHeatOutlet, UnitConversion.UnitKind.SpecificHeat))
+            Me.tubesideOutletSpecHeatTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(23, SpecificHeatOutlet_Units, SpecificHeatOutlet, UnitConversion.UnitKind.SpecificHeat))
 
-            If Not String.IsNullOrEmpty(SpecificHeatOutlet_Units) Then Me.LabelC.Text = SpecificHeatOutlet_Units
+            If Not String.IsNullOrEmpty(SpecificHeatOutlet_Units) Then Me.tubesideOutletSpecHeatUnitsLbl.Text = SpecificHeatOutlet_Units
 
             'tubeside viscosity outlet
 
-            Me.TextBoxD.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscosityOutlet_Units, FluidViscosityOutlet, UnitConversion.UnitKind.DynamicViscosity))
+            Me.tubesideOutletFluidViscTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscosityOutlet_Units, FluidViscosityOutlet, UnitConversion.UnitKind.DynamicViscosity))
 
-            If Not String.IsNullOrEmpty(FluidViscosityOutlet_Units) Then Me.LabelB.Text = FluidViscosityOutlet_Units
+            If Not String.IsNullOrEmpty(FluidViscosityOutlet_Units) Then Me.tubesideOutletFluidViscUnitsLbl.Text = FluidViscosityOutlet_Units
             'tubeside conductivity outlet
-            Me.TextBoxB.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity))
+            Me.tubesideOutletConductTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(20, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity))
 
-            If Not String.IsNullOrEmpty(ConductivityOutlet_Units) Then Me.LabelD.Text = ConductivityOutlet_Units
+            If Not String.IsNullOrEmpty(ConductivityOutlet_Units) Then Me.tubesideOutletConductUnitsLbl.Text = ConductivityOutlet_Units
             'wall viscosity inlet
-            Me.TextBoxJ.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscoWallInlet_Units, FluidViscoWallInlet, UnitConversion.UnitKind.DynamicViscosity))
+            Me.fluidViscWallInletTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscoWallInlet_Units, FluidViscoWallInlet, UnitConversion.UnitKind.DynamicViscosity))
 
-            If Not String.IsNullOrEmpty(FluidViscoWallInlet_Units) Then Me.LabelK.Text = FluidViscoWallInlet_Units
+            If Not String.IsNullOrEmpty(FluidViscoWallInlet_Units) Then Me.fluidViscWallInletUnitsLbl.Text = FluidViscoWallInlet_Units
             'wall viscosity outlet
-            Me.TextBoxI.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscoWallOutlet_Units, FluidViscoWallOutlet, UnitConversion.UnitKind.DynamicViscosity))
+            Me.fluidViscWallOutletTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(27, FluidViscoWallOutlet_Units, FluidViscoWallOutlet, UnitConversion.UnitKind.DynamicViscosity))
 
-            If Not String.IsNullOrEmpty(FluidViscoWallOutlet_Units) Then Me.LabelJ.Text = FluidViscoWallOutlet_Units
+            If Not String.IsNullOrEmpty(FluidViscoWallOutlet_Units) Then Me.fluidViscWallOutletUnitsLbl.Text = FluidViscoWallOutlet_Units
             'update fouling tendency
-            Me.ChoiceCombo15.Text = FoulingTendency
+            Me.foulingTendencyCombobox.Text = FoulingTendency
             ' tubeside fouling resistance
-            Me.KeyTextBox14.Text = CStr(UnitConversion.ConvertUnitValueToName(33, FoulingResistTube_Units, FoulingResistTube, UnitConversion.UnitKind.Fouling))
+            Me.foulingResistanceTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(33, FoulingResistTube_Units, FoulingResistTube, UnitConversion.UnitKind.Fouling))
 
-            If Not String.IsNullOrEmpty(FoulingResistTube_Units) Then Me.EventLabel9.Text = FoulingResistTube_Units
+            If Not String.IsNullOrEmpty(FoulingResistTube_Units) Then Me.foulingResistanceUnitsLbl.Text = FoulingResistTube_Units
 
-            Me.ChangeTextBox13.Text = FoulingType
+            Me.foulingTypeTxt.Text = FoulingType
 
             ' Only one button of each pair is set True. Radio buttons sharing a container uncheck
             ' their sibling, so the other is cleared.
             If ProcessOptWalltempProgramSet Then
-                Me.CheckRadio48.Checked = True
+                Me.wallTempProgSetOpt.Checked = True
             Else
-                Me.OptionRadio47.Checked = True
+                Me.wallTempUserSetOpt.Checked = True
             End If
             ' radio buttons
 
             If PropOptWallViscoProgramset Then
-                Me.RadioButtonB.Checked = True
+                Me.wallViscoProgSetOpt.Checked = True
             Else
-                Me.RadioButtonA.Checked = True
+                Me.wallViscoUserSetOpt.Checked = True
             End If
 
             'simply a diplay not input
@@ -255,8 +255,8 @@ Partial Public Class calcform
             ' redo validation
             PerformValidation()
             ' set menu buttons
-            Me.Label18.Text = Me.EventLabel17.Text
-            Me.Label15.Text = Me.EventLabel34.Text
+            Me.TubesideHTCCalcUnitsLbl.Text = Me.tubesideHTCUnitsLbl.Text
+            Me.PressureDropCalcUnitsLbl.Text = Me.allowedPresDropTubesideUnitsLbl.Text
 
             ' The end-of-retrieval message appears only when Utilities.HasRun is True.
             If Utilities.HasRun Then MessageBox.Show("End Retrieval")

@@ -38,13 +38,13 @@ Partial Public Class calcform
 
     Friend ReadOnly Property txbxReynPrandtlNusselt As TextBox
         Get
-            Return txtImportASPI
+            Return hitranpartnumTxt
         End Get
     End Property
 
     Friend ReadOnly Property rbtnSI As CheckBox
         Get
-            Return chkASPI
+            Return RatingModeChk
         End Get
     End Property
 
@@ -62,7 +62,7 @@ Partial Public Class calcform
 
     Friend ReadOnly Property NewTreeView As TreeView
         Get
-            Return TreeViews
+            Return TreeView1
         End Get
     End Property
 
@@ -74,7 +74,7 @@ Partial Public Class calcform
 
     Friend ReadOnly Property GetChartInfoLabel As Button
         Get
-            Return cmdSearch
+            Return ShrinkMenuCmd
         End Get
     End Property
 
@@ -86,121 +86,121 @@ Partial Public Class calcform
 
     Friend ReadOnly Property SpecificationTabControl As TabControl
         Get
-            Return TabControl2
+            Return TabControl1
         End Get
     End Property
 
     Friend ReadOnly Property GetChartHost As TabPage
         Get
-            Return TabPageMolecularSpecies
+            Return CalcTab
         End Get
     End Property
 
     Friend ReadOnly Property HtcUnit As Label
         Get
-            Return Label18
+            Return TubesideHTCCalcUnitsLbl
         End Get
     End Property
 
     Friend ReadOnly Property HtcUnitLabel As Label
         Get
-            Return Label18
+            Return TubesideHTCCalcUnitsLbl
         End Get
     End Property
 
     Friend ReadOnly Property GetResultsTextBox As TextBox
         Get
-            Return Label17
+            Return RecommendationsTxt
         End Get
     End Property
 
     Friend ReadOnly Property PressureUnit As Label
         Get
-            Return Label15
+            Return PressureDropCalcUnitsLbl
         End Get
     End Property
 
     Friend ReadOnly Property PressureUnitLabel As Label
         Get
-            Return Label15
+            Return PressureDropCalcUnitsLbl
         End Get
     End Property
 
     Friend ReadOnly Property ValueMaxPresDrop As ComboBox
         Get
-            Return ComboBoxs7
+            Return MaxDisplayedPresCombo
         End Get
     End Property
 
     Friend ReadOnly Property TextBox_BundleType As ComboBox
         Get
-            Return cmbLineShape7
+            Return BundleTypeCombo
         End Get
     End Property
 
     Friend ReadOnly Property ComboBox_Normal_Total_Tubes_Bundle As TextBox
         Get
-            Return txtStrCont7
+            Return TotalTubesPerBundleTxt
         End Get
     End Property
 
     Friend ReadOnly Property ptc_number_tubes_bundle As TextBox
         Get
-            Return txtStrCont7
+            Return TotalTubesPerBundleTxt
         End Get
     End Property
 
     Friend ReadOnly Property ptc_tube_thk As TextBox
         Get
-            Return txtPress7
+            Return WallThicknessTxt
         End Get
     End Property
 
     Friend ReadOnly Property ptc_tube_length As TextBox
         Get
-            Return txtFactor7
+            Return TubeLengthTxt
         End Get
     End Property
 
     Friend ReadOnly Property NumberComboBox_TubePassBundle As TextBox
         Get
-            Return Label69
+            Return NoTubePassPerBundleTxt
         End Get
     End Property
 
     Friend ReadOnly Property ptc_num_passes As TextBox
         Get
-            Return Label69
+            Return NoTubePassPerBundleTxt
         End Get
     End Property
 
     Friend ReadOnly Property ptc_tube_od As TextBox
         Get
-            Return txtTemper7
+            Return TubeODTxt
         End Get
     End Property
 
     Friend ReadOnly Property TextBox_Shellside_FlowDirection As ComboBox
         Get
-            Return ChoiceCombo25
+            Return shellsideFlowCombobox
         End Get
     End Property
 
     Friend ReadOnly Property ptc_nozzle_pressure_drop As TextBox
         Get
-            Return KeyTextBox38
+            Return nozzlePresDropTubesideTxt
         End Get
     End Property
 
     Friend ReadOnly Property txbxProcessOptOutletWallTemp As TextBox
         Get
-            Return KeyTextBox45
+            Return outletWallTempTxt
         End Get
     End Property
 
     Friend ReadOnly Property ptc_units_tube_od As Label
         Get
-            Return Label77
+            Return TubeODUnitsLbl
         End Get
     End Property
 

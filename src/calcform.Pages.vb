@@ -102,15 +102,15 @@ Partial Public Class calcform
 
     Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PopulateTree()
-        rtbVar.Rtf = Resources2.GetStringTwo()
-        RichTextBoxB.Rtf = Resources2.GetStringThree()
+        HitranRichtextBox.Rtf = Resources2.GetStringTwo()
+        licenseRichtextBox.Rtf = Resources2.GetStringThree()
         InitTabPages()
         ' ShowTab reads the node fields set by PopulateTree and the _tabPages array, so it
         ' must come after both calls.
         ShowTab(StringTable.GetString(-1645770796))
-        cmbLineShape7.Items.Add(StringTable.GetString(-1645764215))
-        cmbLineShape7.Items.Add(StringTable.GetString(-1645764168))
-        With ComboBoxA.Items
+        BundleTypeCombo.Items.Add(StringTable.GetString(-1645764215))
+        BundleTypeCombo.Items.Add(StringTable.GetString(-1645764168))
+        With materialCombobox.Items
             .Add(StringTable.GetString(-1645764171))
             .Add(StringTable.GetString(-1645764191))
             .Add(StringTable.GetString(-1645764131))
@@ -118,12 +118,12 @@ Partial Public Class calcform
             .Add(StringTable.GetString(-1645764157))
             .Add(StringTable.GetString(-1645764110))
         End With
-        With ChoiceCombo25.Items
+        With shellsideFlowCombobox.Items
             .Add(StringTable.GetString(-1645763045))
             .Add(StringTable.GetString(-1645763071))
             .Add(StringTable.GetString(-1645763022))
         End With
-        With ChoiceCombo15.Items
+        With foulingTendencyCombobox.Items
             .Add(StringTable.GetString(-1645763037))
             .Add(StringTable.GetString(-1645762978))
             .Add(StringTable.GetString(-1645763000))
@@ -134,7 +134,7 @@ Partial Public Class calcform
         If Not My.Settings.TreeViewColour.IsEmpty Then Me.NewTreeView.BackColor = My.Settings.TreeViewColour
 
         ' Lower levels grant more. Levels 1 to 3 get the test-run strip, and only level 1 also
-        ' gets ButtonA, an editable TAN box and the calc tool strip.
+        ' gets showGraphCmd, an editable TAN box and the calc tool strip.
         If My.Forms.mainform.DLLAuthorisationLevel <= 3 Then
             TESTRUN_ToolStrip.Visible = True
         Else
@@ -143,13 +143,13 @@ Partial Public Class calcform
 
 
         If My.Forms.mainform.DLLAuthorisationLevel = 1 Then
-            ButtonA.Visible = True
+            showGraphCmd.Visible = True
 
             ' Both branches remove the geometry node, so it never stays in the tree after
             ' load.
             _geometryNode.Remove()
 
-            txtImportASPI.ReadOnly = False
+            hitranpartnumTxt.ReadOnly = False
 
             My.Forms.mainform.CalcToolStrip.Visible = True
 
@@ -157,22 +157,22 @@ Partial Public Class calcform
             Utilities.HasRun = My.Settings.DebuggingMode
 
         Else
-            ButtonA.Visible = False
+            showGraphCmd.Visible = False
 
             _geometryNode.Remove()
 
-            txtImportASPI.ReadOnly = True
+            hitranpartnumTxt.ReadOnly = True
 
             My.Forms.mainform.CalcToolStrip.Visible = False
 
         End If
 
         ' save the current width and height 
-        _normalWidth = Me.GetChart.Width
+        _normalWidth = Me.Pego1.Width
         ' These are captured before the possible maximise below, so they hold the chart's size
         ' and position from before any maximise.
-        _normalHeight = Me.GetChart.Height
-        _dragOrigin = Me.GetChart.Location
+        _normalHeight = Me.Pego1.Height
+        _dragOrigin = Me.Pego1.Location
 
         If Utilities.IsDirty = True Then
             Me.WindowState = FormWindowState.Maximized
@@ -247,7 +247,7 @@ Partial Public Class calcform
         End Set
     End Property
 
-    Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeViews.AfterSelect
+    Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeView1.AfterSelect
         ShowTab(NewTreeView.SelectedNode.Name.ToString)
 
         _selectedNode = e.Node

@@ -12,24 +12,24 @@ Partial Public Class calcform
         Select Case CallByName(sender, StringTable.qa(-1645763293), CallType.Get)
             Case StringTable.qa(-1645771415), StringTable.qa(-1645769781)
                 ShowTab(StringTable.qa(-1645769332))
-                KeyTextBox39.Focus()
+                allowedPresDropTubesideTxt.Focus()
             Case StringTable.qa(-1645771444)
                 ShowTab(StringTable.qa(-1645770432))
-                TextBoxO.Focus()
+                jobNoTxt.Focus()
             Case StringTable.qa(-1645769812)
                 ShowTab(StringTable.qa(-1645769332))
-                KeyTextBox39.Focus()
+                allowedPresDropTubesideTxt.Focus()
             Case StringTable.qa(-1645770147), StringTable.qa(-1645770216)
                 ShowTab(StringTable.qa(-1645769332))
-                KeyTextBox38.Focus()
+                nozzlePresDropTubesideTxt.Focus()
             Case StringTable.qa(-1645771307)
                 ShowTab(StringTable.qa(-1645769332))
-                KeyTextBox39.Focus()
+                allowedPresDropTubesideTxt.Focus()
         End Select
 
     End Sub
 
-    Private Sub SendReportByEmail(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonB.Click
+    Private Sub SendReportByEmail(ByVal sender As Object, ByVal e As System.EventArgs) Handles enquiryButton.Click
 
         'sends the calc results by email as text in the body
         'must be validated for  incompleteness before this can be completed.
@@ -61,9 +61,9 @@ Partial Public Class calcform
                     .Append(StringTable.qa(-1645756506) & My.Forms.mainform.My_DLLCustomerName).AppendLine()
                     .AppendLine()
                     .Append(StringTable.qa(-1645756430) & Format(Now, StringTable.qa(-1645756433))).AppendLine()
-                    .Append(StringTable.qa(-1645757424) & TextBoxL.Text).AppendLine()
-                    .Append(StringTable.qa(-1645757434) & TextBoxK.Text).AppendLine()
-                    .Append(StringTable.qa(-1645757397) & TextBoxM.Text).AppendLine()
+                    .Append(StringTable.qa(-1645757424) & emailAddressTxt.Text).AppendLine()
+                    .Append(StringTable.qa(-1645757434) & contactNameTxt.Text).AppendLine()
+                    .Append(StringTable.qa(-1645757397) & emailCommentsTxt.Text).AppendLine()
                     .AppendLine()
                     .Append(StringTable.qa(-1645757348)).AppendLine()
                     .AppendLine()
@@ -75,8 +75,8 @@ Partial Public Class calcform
 
 
                 Dim res As Boolean
-                ' Fixed recipient, with the customer address from TextBoxL as the copy recipient.
-                res = SendMailWithAttachment(StringTable.qa(-1645757329), TextBoxL.Text, StringTable.qa(-1645757300) & My.Forms.mainform.My_DLLCustomerName, strb.ToString)
+                ' Fixed recipient, with the customer address from emailAddressTxt as the copy recipient.
+                res = SendMailWithAttachment(StringTable.qa(-1645757329), emailAddressTxt.Text, StringTable.qa(-1645757300) & My.Forms.mainform.My_DLLCustomerName, strb.ToString)
                 ' Fallback when direct sending fails. This path gets no attachment path, so the
                 ' notes text goes into the body instead.
                 If res = False Then
@@ -91,9 +91,9 @@ Partial Public Class calcform
                         .Append(StringTable.qa(-1645756506) & My.Forms.mainform.My_DLLCustomerName).AppendLine()
                         .AppendLine()
                         .Append(StringTable.qa(-1645756430) & Format(Now, StringTable.qa(-1645756433))).AppendLine()
-                        .Append(StringTable.qa(-1645757424) & TextBoxL.Text).AppendLine()
-                        .Append(StringTable.qa(-1645757434) & TextBoxK.Text).AppendLine()
-                        .Append(StringTable.qa(-1645757397) & TextBoxM.Text).AppendLine()
+                        .Append(StringTable.qa(-1645757424) & emailAddressTxt.Text).AppendLine()
+                        .Append(StringTable.qa(-1645757434) & contactNameTxt.Text).AppendLine()
+                        .Append(StringTable.qa(-1645757397) & emailCommentsTxt.Text).AppendLine()
                         .AppendLine()
                         .Append(StringTable.qa(-1645757259)).AppendLine()
                         .Append("_"c, 30).Append(StringTable.qa(-1645757278)).Append("_"c, 30).AppendLine()
@@ -101,7 +101,7 @@ Partial Public Class calcform
 
 
                         ' The notes' plain text, read from the box so the user's clipboard is kept.
-                        .Append(RichTextBoxA.Text)
+                        .Append(resultsBoxRTxt.Text)
 
                     End With
 
@@ -180,8 +180,8 @@ Partial Public Class calcform
 
         ' Or does not short-circuit, so every condition is checked. The address box must contain
         ' both required substrings and be at least 4 characters long.
-        If Not TextBoxL.Text.Contains(StringTable.qa(-1645756939)) Or Not TextBoxL.Text.Contains(StringTable.qa(-1645762911)) _
-        Or TextBoxL.Text.Length < 4 Then
+        If Not emailAddressTxt.Text.Contains(StringTable.qa(-1645756939)) Or Not emailAddressTxt.Text.Contains(StringTable.qa(-1645762911)) _
+        Or emailAddressTxt.Text.Length < 4 Then
             cancel = True
             MessageBox.Show(StringTable.qa(-1645756947), StringTable.qa(-1645755843), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
@@ -189,7 +189,7 @@ Partial Public Class calcform
 
 
         ' Both checks always run, so the user may see two warnings before the send is refused.
-        If TextBoxK.Text.Length < 2 Then
+        If contactNameTxt.Text.Length < 2 Then
             cancel = True
             MessageBox.Show(StringTable.qa(-1645755871), StringTable.qa(-1645755843), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
@@ -248,9 +248,9 @@ Partial Public Class calcform
 
             ' write the RTF export..
             If UCase(strExportFile).Contains(StringTable.qa(-1645755666)) Then
-                sw.Write(RichTextBoxA.Rtf)
+                sw.Write(resultsBoxRTxt.Rtf)
             ElseIf UCase(strExportFile).Contains(StringTable.qa(-1645755623)) Then
-                sw.Write(Utilities.ConvertRichTextToMarkup(RichTextBoxA))
+                sw.Write(Utilities.ConvertRichTextToMarkup(resultsBoxRTxt))
             End If
             ' Closing the writer also closes the underlying FileStream.
             sw.Close()
@@ -284,28 +284,28 @@ Partial Public Class calcform
                         StringTable.qa(-1645755400) & StringTable.qa(-1645755464) & MaterialRequired & StringTable.qa(-1645761735) & _
                         StringTable.qa(-1645761735) & StringTable.qa(-1645755423) & StringTable.qa(-1645761735) & _
                         StringTable.qa(-1645769190) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & BundleType & StringTable.qa(-1645761735) & _
-                        StringTable.qa(-1645756399) & txtFactor7.Text & StringTable.qa(-1645756409) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & _
-                        (CSng(txtTemper7.Text) - 2 * CSng(txtPress7.Text)) & StringTable.qa(-1645759219) & txtTemper7.Text & StringTable.qa(-1645761735) & _
-                        StringTable.qa(-1645756376) & txtStrCont7.Text & StringTable.qa(-1645756324) & _
-                        StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & ComboBoxA.Text & StringTable.qa(-1645761735)
+                        StringTable.qa(-1645756399) & TubeLengthTxt.Text & StringTable.qa(-1645756409) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & _
+                        (CSng(TubeODTxt.Text) - 2 * CSng(WallThicknessTxt.Text)) & StringTable.qa(-1645759219) & TubeODTxt.Text & StringTable.qa(-1645761735) & _
+                        StringTable.qa(-1645756376) & TotalTubesPerBundleTxt.Text & StringTable.qa(-1645756324) & _
+                        StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & StringTable.qa(-1645755464) & materialCombobox.Text & StringTable.qa(-1645761735)
 
 
         rptHeading = rptHeading & _
         StringTable.qa(-1645756331) & NumTubePassesBundle & StringTable.qa(-1645756299) & TotalTubesBundle & _
-        StringTable.qa(-1645756275) & FluidName & StringTable.qa(-1645756208) & EventLabel52.Text & StringTable.qa(-1645756161) & KeyTextBox53.Text & _
-        StringTable.qa(-1645756183) & EventLabel34.Text & StringTable.qa(-1645756161) & KeyTextBox39.Text & StringTable.qa(-1645756159) & PressureUnit.Text & _
-        StringTable.qa(-1645756161) & ComboBoxIsoSpeciesStepOpt.Text & StringTable.qa(-1645756072) & EventLabel33.Text & StringTable.qa(-1645756089) & KeyTextBox38.Text & _
-        StringTable.qa(-1645756046) & PressureUnit.Text & StringTable.qa(-1645756161) & _combinedPressureDrop & StringTable.qa(-1645756023) & EventLabel36.Text & _
-        StringTable.qa(-1645756161) & KeyTextBox41.Text & StringTable.qa(-1645755986) & EventLabel35.Text & StringTable.qa(-1645756161) & KeyTextBox40.Text & _
-        StringTable.qa(-1645755964) & HtcUnit.Text & StringTable.qa(-1645756324) & PictureBox6.Text & StringTable.qa(-1645754853) & ChoiceCombo15.Text & _
-        StringTable.qa(-1645754823) & EventLabel9.Text & StringTable.qa(-1645754842) & KeyTextBox14.Text & StringTable.qa(-1645754798) & ChangeTextBox13.Text & _
+        StringTable.qa(-1645756275) & FluidName & StringTable.qa(-1645756208) & totalFlowRateUnitsLbl.Text & StringTable.qa(-1645756161) & totalFlowRateTxt.Text & _
+        StringTable.qa(-1645756183) & allowedPresDropTubesideUnitsLbl.Text & StringTable.qa(-1645756161) & allowedPresDropTubesideTxt.Text & StringTable.qa(-1645756159) & PressureUnit.Text & _
+        StringTable.qa(-1645756161) & PressureDropCalcTxt.Text & StringTable.qa(-1645756072) & nozzlePresDropTubesideUnitsLbl.Text & StringTable.qa(-1645756089) & nozzlePresDropTubesideTxt.Text & _
+        StringTable.qa(-1645756046) & PressureUnit.Text & StringTable.qa(-1645756161) & _combinedPressureDrop & StringTable.qa(-1645756023) & inletTempUnitsLbl.Text & _
+        StringTable.qa(-1645756161) & inletTempTxt.Text & StringTable.qa(-1645755986) & outletTempUnitsLbl.Text & StringTable.qa(-1645756161) & outletTempTxt.Text & _
+        StringTable.qa(-1645755964) & HtcUnit.Text & StringTable.qa(-1645756324) & TubesideHTCCalcTxt.Text & StringTable.qa(-1645754853) & foulingTendencyCombobox.Text & _
+        StringTable.qa(-1645754823) & foulingResistanceUnitsLbl.Text & StringTable.qa(-1645754842) & foulingResistanceTxt.Text & StringTable.qa(-1645754798) & foulingTypeTxt.Text & _
         StringTable.qa(-1645754755)
 
-        rptTextUnits = StringTable.qa(-1645754776) & TextBoxE.Text & StringTable.qa(-1645759249) & LabelI.Text & StringTable.qa(-1645757445) & TextBoxA.Text & StringTable.qa(-1645772729) & LabelE.Text & _
-                        StringTable.qa(-1645754696) & TextBoxF.Text & StringTable.qa(-1645759249) & LabelH.Text & StringTable.qa(-1645757445) & TextBoxB.Text & StringTable.qa(-1645772729) & LabelD.Text & _
-                        StringTable.qa(-1645754662) & TextBoxG.Text & StringTable.qa(-1645759249) & LabelG.Text & StringTable.qa(-1645757445) & TextBoxC.Text & StringTable.qa(-1645772729) & LabelC.Text & _
-                        StringTable.qa(-1645754627) & TextBoxH.Text & StringTable.qa(-1645759249) & LabelF.Text & StringTable.qa(-1645757445) & TextBoxD.Text & StringTable.qa(-1645772729) & LabelB.Text & _
-                        StringTable.qa(-1645754608) & TextBoxJ.Text & StringTable.qa(-1645759249) & LabelK.Text & StringTable.qa(-1645757445) & TextBoxI.Text & StringTable.qa(-1645772729) & LabelJ.Text & _
+        rptTextUnits = StringTable.qa(-1645754776) & tubesideInletDensityTxt.Text & StringTable.qa(-1645759249) & tubesideInletDensityUnitsLbl.Text & StringTable.qa(-1645757445) & tubesideOutletDensityTxt.Text & StringTable.qa(-1645772729) & tubesideOutletDensityUnitsLbl.Text & _
+                        StringTable.qa(-1645754696) & tubesideInletConductTxt.Text & StringTable.qa(-1645759249) & tubesideInletConductUnitsLbl.Text & StringTable.qa(-1645757445) & tubesideOutletConductTxt.Text & StringTable.qa(-1645772729) & tubesideOutletConductUnitsLbl.Text & _
+                        StringTable.qa(-1645754662) & tubesideInletSpecHeatTxt.Text & StringTable.qa(-1645759249) & tubesideInletSpecHeatUnitsLbl.Text & StringTable.qa(-1645757445) & tubesideOutletSpecHeatTxt.Text & StringTable.qa(-1645772729) & tubesideOutletSpecHeatUnitsLbl.Text & _
+                        StringTable.qa(-1645754627) & tubesideInletFluidViscTxt.Text & StringTable.qa(-1645759249) & tubesideInletFluidViscUnitsLbl.Text & StringTable.qa(-1645757445) & tubesideOutletFluidViscTxt.Text & StringTable.qa(-1645772729) & tubesideOutletFluidViscUnitsLbl.Text & _
+                        StringTable.qa(-1645754608) & fluidViscWallInletTxt.Text & StringTable.qa(-1645759249) & fluidViscWallInletUnitsLbl.Text & StringTable.qa(-1645757445) & fluidViscWallOutletTxt.Text & StringTable.qa(-1645772729) & fluidViscWallOutletUnitsLbl.Text & _
                         StringTable.qa(-1645754569)
         Dim U1, U2, U10, U11, U14 As Single
         U1 = (DensityInlet + DensityOutlet) / 2

@@ -39,7 +39,7 @@ Partial Public Class calcform
             End Select
 
             If _displayText.Length > 0 Then
-                RichTextBoxA.Clear() : RichTextBoxA.Rtf = StringTable.GetString(-1645761746) & _displayText & StringTable.GetString(-1645762559) : ShowTab(StringTable.GetString(-1645764911))
+                resultsBoxRTxt.Clear() : resultsBoxRTxt.Rtf = StringTable.GetString(-1645761746) & _displayText & StringTable.GetString(-1645762559) : ShowTab(StringTable.GetString(-1645764911))
                 Exit Sub
             End If
         End If
@@ -112,26 +112,26 @@ Partial Public Class calcform
         Dim FinalMeanShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity)))))
 
         TubesideHTC = GetImageListProvider.GetTubesideHTC()
-        KeyTextBox18.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, EventLabel17.Text, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
+        tubesideHTCTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, tubesideHTCUnitsLbl.Text, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
 
         If Utilities.HasRun = True Then MessageBox.Show(StringTable.GetString(-1645762519), StringTable.GetString(-1645762494), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         ' The text box holds the part number with separators removed, while HitranPartNum keeps it
         ' as returned. RecalculatePressureDrop pads the text box form and passes that on.
-        txtImportASPI.Text = Utilities.RemoveSeparators(GetImageListProvider.GetPartNumber())
+        hitranpartnumTxt.Text = Utilities.RemoveSeparators(GetImageListProvider.GetPartNumber())
         HitranPartNum = GetImageListProvider.GetPartNumber()
 
         TubesideHTChiTRAN = GetImageListProvider.GetTubesideHTC()
-        PictureBox6.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
+        TubesideHTCCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
 
         TotalPresDrophiTRAN = GetImageListProvider.GetTotalPresDrop()
-        ComboBoxIsoSpeciesStepOpt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+        PressureDropCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
         SyncDisplayedUnits()
 
         ' Both drops are treated as kPa and added before conversion. For example, a 12 kPa nozzle
         ' drop plus a 48 kPa bundle drop shows as 60 kPa.
-        txtE3.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+        TotalPDCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
         ' These provider results are passed in fixed pairs as the first arguments below. _fouling,
         ' _outletPressure and _totalPressureDrop feed the inlet, outlet and mean calls to
@@ -215,41 +215,41 @@ Partial Public Class calcform
         headerText = headerText.Replace(StringTable.GetString(-1645759351), RemarksSpec)
         headerText = headerText.Replace(StringTable.GetString(-1645759298), MaterialRequired)
         headerText = headerText.Replace(StringTable.GetString(-1645759268), BundleType)
-        headerText = headerText.Replace(StringTable.GetString(-1645759292), StringTable.GetString(-1645759249) & Label77.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645759292), StringTable.GetString(-1645759249) & TubeODUnitsLbl.Text & StringTable.GetString(-1645772688))
         ' The bore is taken from the text boxes in display units rather than from _DTube. CSng
         ' throws if either box is not numeric.
-        headerText = headerText.Replace(StringTable.GetString(-1645759257), CStr(CSng(txtTemper7.Text) - 2 * CSng(txtPress7.Text)) & StringTable.GetString(-1645759219) & txtTemper7.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645759225), StringTable.GetString(-1645759249) & Label75.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645759196), txtFactor7.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759257), CStr(CSng(TubeODTxt.Text) - 2 * CSng(WallThicknessTxt.Text)) & StringTable.GetString(-1645759219) & TubeODTxt.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759225), StringTable.GetString(-1645759249) & TubeLengthUnitsLbl.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645759196), TubeLengthTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645759156), CStr(NumTubePassesBundle))
         headerText = headerText.Replace(StringTable.GetString(-1645759117), CStr(TotalTubesBundle))
         headerText = headerText.Replace(StringTable.GetString(-1645759087), FluidName)
-        headerText = headerText.Replace(StringTable.GetString(-1645759044), StringTable.GetString(-1645759249) & EventLabel52.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645759065), KeyTextBox53.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645759027), StringTable.GetString(-1645759249) & EventLabel34.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645758996), KeyTextBox39.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759044), StringTable.GetString(-1645759249) & totalFlowRateUnitsLbl.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645759065), totalFlowRateTxt.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645759027), StringTable.GetString(-1645759249) & allowedPresDropTubesideUnitsLbl.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645758996), allowedPresDropTubesideTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757943), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757910), ComboBoxIsoSpeciesStepOpt.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757880), StringTable.GetString(-1645759249) & EventLabel33.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757847), KeyTextBox38.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757910), PressureDropCalcTxt.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757880), StringTable.GetString(-1645759249) & nozzlePresDropTubesideUnitsLbl.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757847), nozzlePresDropTubesideTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757803), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757769), CStr(_combinedPressureDrop))
-        headerText = headerText.Replace(StringTable.GetString(-1645757740), StringTable.GetString(-1645759249) & EventLabel36.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757712), KeyTextBox41.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757721), StringTable.GetString(-1645759249) & EventLabel35.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757692), KeyTextBox40.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757740), StringTable.GetString(-1645759249) & inletTempUnitsLbl.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757712), inletTempTxt.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757721), StringTable.GetString(-1645759249) & outletTempUnitsLbl.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757692), outletTempTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757652), StringTable.GetString(-1645759249) & HtcUnitLabel.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757614), PictureBox6.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757573), ChoiceCombo15.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757544), KeyTextBox14.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757568), StringTable.GetString(-1645759249) & EventLabel9.Text & StringTable.GetString(-1645772688))
-        headerText = headerText.Replace(StringTable.GetString(-1645757523), ChangeTextBox13.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757614), TubesideHTCCalcTxt.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757573), foulingTendencyCombobox.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757544), foulingResistanceTxt.Text)
+        headerText = headerText.Replace(StringTable.GetString(-1645757568), StringTable.GetString(-1645759249) & foulingResistanceUnitsLbl.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757523), foulingTypeTxt.Text)
 
-        detailText = detailText.Replace(StringTable.GetString(-1645757482), TextBoxE.Text & StringTable.GetString(-1645772729) & LabelI.Text & StringTable.GetString(-1645757445) & TextBoxA.Text & StringTable.GetString(-1645772729) & LabelE.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645757450), TextBoxF.Text & StringTable.GetString(-1645772729) & LabelH.Text & StringTable.GetString(-1645757445) & TextBoxB.Text & StringTable.GetString(-1645772729) & LabelD.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645758448), TextBoxG.Text & StringTable.GetString(-1645772729) & LabelG.Text & StringTable.GetString(-1645757445) & TextBoxC.Text & StringTable.GetString(-1645772729) & LabelC.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645758458), TextBoxH.Text & StringTable.GetString(-1645772729) & LabelF.Text & StringTable.GetString(-1645757445) & TextBoxD.Text & StringTable.GetString(-1645772729) & LabelB.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645758432), TextBoxJ.Text & StringTable.GetString(-1645772729) & LabelK.Text & StringTable.GetString(-1645757445) & TextBoxI.Text & StringTable.GetString(-1645772729) & LabelJ.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645757482), tubesideInletDensityTxt.Text & StringTable.GetString(-1645772729) & tubesideInletDensityUnitsLbl.Text & StringTable.GetString(-1645757445) & tubesideOutletDensityTxt.Text & StringTable.GetString(-1645772729) & tubesideOutletDensityUnitsLbl.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645757450), tubesideInletConductTxt.Text & StringTable.GetString(-1645772729) & tubesideInletConductUnitsLbl.Text & StringTable.GetString(-1645757445) & tubesideOutletConductTxt.Text & StringTable.GetString(-1645772729) & tubesideOutletConductUnitsLbl.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758448), tubesideInletSpecHeatTxt.Text & StringTable.GetString(-1645772729) & tubesideInletSpecHeatUnitsLbl.Text & StringTable.GetString(-1645757445) & tubesideOutletSpecHeatTxt.Text & StringTable.GetString(-1645772729) & tubesideOutletSpecHeatUnitsLbl.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758458), tubesideInletFluidViscTxt.Text & StringTable.GetString(-1645772729) & tubesideInletFluidViscUnitsLbl.Text & StringTable.GetString(-1645757445) & tubesideOutletFluidViscTxt.Text & StringTable.GetString(-1645772729) & tubesideOutletFluidViscUnitsLbl.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758432), fluidViscWallInletTxt.Text & StringTable.GetString(-1645772729) & fluidViscWallInletUnitsLbl.Text & StringTable.GetString(-1645757445) & fluidViscWallOutletTxt.Text & StringTable.GetString(-1645772729) & fluidViscWallOutletUnitsLbl.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645758386), CStr(FinalInwardNozzleRounded))
         detailText = detailText.Replace(StringTable.GetString(-1645758359), CStr(FinalOutwardNozzleRounded))
         ' This is the plain average of the inlet and outlet values. It is reported next to the
@@ -284,9 +284,9 @@ Partial Public Class calcform
         ' Only authorisation level 1 sees the detail section. Every level still gets the chart
         ' below.
         If My.Forms.mainform.My_DLLAuthorisationLevel = 1 Then
-            RichTextBoxA.Rtf = headerText & detailText & footerText
+            resultsBoxRTxt.Rtf = headerText & detailText & footerText
         Else
-            RichTextBoxA.Rtf = headerText & footerText
+            resultsBoxRTxt.Rtf = headerText & footerText
         End If
         ShowTab(StringTable.GetString(-1645771552))
 
@@ -294,7 +294,7 @@ Partial Public Class calcform
         Me.RefreshMaxPresDropCombobox()
         UpdateStatusLabel(_entryCount)
 
-        GetChart.Visible = True
+        Pego1.Visible = True
 
         ' Text that is not numeric sends a limit of 0 to the chart.
         Dim MaxPresDrop As Single = 0
@@ -302,7 +302,7 @@ Partial Public Class calcform
             MaxPresDrop = CSng(ValueMaxPresDrop.Text)
         End If
 
-        GetImageListProvider.Calculate(GetChart, MaxPresDrop, HtcUnitLabel.Text, PressureUnitLabel.Text)
+        GetImageListProvider.Calculate(Pego1, MaxPresDrop, HtcUnitLabel.Text, PressureUnitLabel.Text)
 
     End Sub
 
@@ -318,7 +318,7 @@ Partial Public Class calcform
     ''' <summary>
     ''' Fills ValueMaxPresDrop with eight limits scaled from AllowTubesidePresDrop and selects
     ''' either the previously used limit or the fourth entry. The entries are in the pressure unit
-    ''' named by EventLabel34.
+    ''' named by allowedPresDropTubesideUnitsLbl.
     ''' </summary>
     Public Sub RefreshMaxPresDropCombobox()
         'Load the max pres drop combobox with values wrt current allowable pres drop reading
@@ -330,8 +330,8 @@ Partial Public Class calcform
         Dim _maxComboStorage(7) As String
 
         ' AllowTubesidePresDrop is taken to be in kPa and is converted to the unit that
-        ' EventLabel34 names before scaling.
-        _converted = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.KiloPascal, UnitConversion.ParseUnitCode(EventLabel34.Text), AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure)
+        ' allowedPresDropTubesideUnitsLbl names before scaling.
+        _converted = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.KiloPascal, UnitConversion.ParseUnitCode(allowedPresDropTubesideUnitsLbl.Text), AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure)
         Me.ValueMaxPresDrop.Items.Clear()
 
         ' The list is built so that its first entry is 0.1 × the allowable drop and each later
@@ -376,7 +376,7 @@ Partial Public Class calcform
     ''' Validates the inputs and, only when the main form enables calculation, runs the provider
     ''' calculation and then redraws the chart with the chosen limit.
     ''' </summary>
-    Private Sub RecalculatePressureDrop() Handles ComboBoxs7.SelectionChangeCommitted
+    Private Sub RecalculatePressureDrop() Handles MaxDisplayedPresCombo.SelectionChangeCommitted
 
         PerformValidation()
 
@@ -398,7 +398,7 @@ Partial Public Class calcform
 
             ' This call produces the results that the Get methods read in CalculateAndReport, so
             ' it has to run before the report is built.
-            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, chkASPI.Checked, Utilities.PadToFiftyChars(txtImportASPI.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
+            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, RatingModeChk.Checked, Utilities.PadToFiftyChars(hitranpartnumTxt.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
 
             ' Text that is not numeric leaves the previous _accumulator in place, so the chart
             ' keeps its last limit.
@@ -406,7 +406,7 @@ Partial Public Class calcform
                 _accumulator = CSng(ValueMaxPresDrop.Text)
             End If
 
-            GetImageListProvider.Calculate(GetChart, _accumulator, HtcUnitLabel.Text, PressureUnitLabel.Text)
+            GetImageListProvider.Calculate(Pego1, _accumulator, HtcUnitLabel.Text, PressureUnitLabel.Text)
 
         End If
 

@@ -53,99 +53,99 @@ Partial Public Class calcform
             FluidViscoWallOutlet_Units = UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.DynamicViscosity, UnitsPerCalc)
 
             'populate the form fields and controls with the stored values
-            txtImportASPI.Text = Utilities.RemoveSeparators(HitranPartNum)
+            hitranpartnumTxt.Text = Utilities.RemoveSeparators(HitranPartNum)
             ' These plain text fields are copied unconverted and get no parsing step.
-            TextBoxN.Text = CaseDescription
-            ChangeTextBox55.Text = FluidName
-            TextBoxO.Text = JobRunNumber
-            TextBoxP.Text = ItemNumber
-            GetInputBox.Text = RemarksSpec
-            cmbLineShape7.Text = BundleType
-            ComboBoxA.Text = MaterialRequired
+            caseDescTxt.Text = CaseDescription
+            fluidNameTxt.Text = FluidName
+            jobNoTxt.Text = JobRunNumber
+            itemNoTxt.Text = ItemNumber
+            RemarksTxt.Text = RemarksSpec
+            BundleTypeCombo.Text = BundleType
+            materialCombobox.Text = MaterialRequired
 
             ' The source and target unit names are the same field, which was set to the default
             ' symbol just above.
-            KeyTextBox53.Text = CStr(UnitConversion.ConvertUnitValueByNames(TotalFlowRate_Units, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
+            totalFlowRateTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(TotalFlowRate_Units, TotalFlowRate_Units, TotalFlowRate, UnitConversion.UnitKind.Massflow))
             ' An empty symbol leaves the label's current text in place rather than blanking it.
             ' The same rule applies to every value/label pair below.
             If Not String.IsNullOrEmpty(TotalFlowRate_Units) Then
-                EventLabel52.Text = TotalFlowRate_Units
+                totalFlowRateUnitsLbl.Text = TotalFlowRate_Units
             End If
             ' Each value box is followed by its own ParseInputValues call, so that step runs once
             ' per field after the text is set.
-            ParseInputValues(KeyTextBox53)
+            ParseInputValues(totalFlowRateTxt)
 
-            KeyTextBox39.Text = CStr(UnitConversion.ConvertUnitValueByNames(AllowTubesidePresDrop_Units, AllowTubesidePresDrop_Units, AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure))
+            allowedPresDropTubesideTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(AllowTubesidePresDrop_Units, AllowTubesidePresDrop_Units, AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure))
             If Not String.IsNullOrEmpty(AllowTubesidePresDrop_Units) Then
-                EventLabel34.Text = AllowTubesidePresDrop_Units
+                allowedPresDropTubesideUnitsLbl.Text = AllowTubesidePresDrop_Units
             End If
-            ParseInputValues(KeyTextBox39)
+            ParseInputValues(allowedPresDropTubesideTxt)
 
             ptc_nozzle_pressure_drop.Text = UnitConversion.ConvertUnitValueByNames(NozzlePresDrop_Units, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure)
             If Not String.IsNullOrEmpty(NozzlePresDrop_Units) Then
-                EventLabel33.Text = NozzlePresDrop_Units
+                nozzlePresDropTubesideUnitsLbl.Text = NozzlePresDrop_Units
             End If
             ParseInputValues(ptc_nozzle_pressure_drop)
 
-            KeyTextBox32.Text = UnitConversion.ConvertUnitValueByNames(InletTempShellside_Units, InletTempShellside_Units, InletTempShellside, UnitConversion.UnitKind.Temperature)
+            inletTempShellTxt.Text = UnitConversion.ConvertUnitValueByNames(InletTempShellside_Units, InletTempShellside_Units, InletTempShellside, UnitConversion.UnitKind.Temperature)
             If Not String.IsNullOrEmpty(InletTempShellside_Units) Then
-                EventLabel28.Text = InletTempShellside_Units
+                inletTempShellUnitsLbl.Text = InletTempShellside_Units
             End If
-            ParseInputValues(KeyTextBox32)
+            ParseInputValues(inletTempShellTxt)
 
-            KeyTextBox30.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempShellside_Units, OutletTempShellside_Units, OutletTempShellside, UnitConversion.UnitKind.Temperature))
+            outletTempShellTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempShellside_Units, OutletTempShellside_Units, OutletTempShellside, UnitConversion.UnitKind.Temperature))
             If Not String.IsNullOrEmpty(OutletTempShellside_Units) Then
-                EventLabel26.Text = OutletTempShellside_Units
+                outletTempShellUnitsLbl.Text = OutletTempShellside_Units
             End If
-            ParseInputValues(KeyTextBox30)
+            ParseInputValues(outletTempShellTxt)
 
 
-            KeyTextBox41.Text = UnitConversion.ConvertUnitValueByNames(InletTempTubeside_Units, InletTempTubeside_Units, InletTempTubeside, UnitConversion.UnitKind.Temperature)
+            inletTempTxt.Text = UnitConversion.ConvertUnitValueByNames(InletTempTubeside_Units, InletTempTubeside_Units, InletTempTubeside, UnitConversion.UnitKind.Temperature)
             If Not String.IsNullOrEmpty(InletTempTubeside_Units) Then
-                EventLabel36.Text = InletTempTubeside_Units
+                inletTempUnitsLbl.Text = InletTempTubeside_Units
             End If
-            ParseInputValues(KeyTextBox41)
+            ParseInputValues(inletTempTxt)
 
-            KeyTextBox40.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempTubeside_Units, OutletTempTubeside_Units, OutletTempTubeside, UnitConversion.UnitKind.Temperature))
+            outletTempTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempTubeside_Units, OutletTempTubeside_Units, OutletTempTubeside, UnitConversion.UnitKind.Temperature))
             If Not String.IsNullOrEmpty(OutletTempTubeside_Units) Then
-                EventLabel35.Text = OutletTempTubeside_Units
+                outletTempUnitsLbl.Text = OutletTempTubeside_Units
             End If
-            ParseInputValues(KeyTextBox40)
+            ParseInputValues(outletTempTxt)
 
 
-            KeyTextBox46.Text = CStr(UnitConversion.ConvertUnitValueByNames(InletWallTemp_Units, InletWallTemp_Units, InletWallTemp, UnitConversion.UnitKind.Temperature))
+            inletWallTempTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(InletWallTemp_Units, InletWallTemp_Units, InletWallTemp, UnitConversion.UnitKind.Temperature))
             If Not String.IsNullOrEmpty(InletWallTemp_Units) Then
-                EventLabel44.Text = InletWallTemp_Units
+                inletWallTempUnitsLbl.Text = InletWallTemp_Units
             End If
-            ParseInputValues(KeyTextBox46)
+            ParseInputValues(inletWallTempTxt)
 
-            KeyTextBox45.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempWall_Units, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
+            outletWallTempTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(OutletTempWall_Units, OutletTempWall_Units, OutletTempWall, UnitConversion.UnitKind.Temperature))
             If Not String.IsNullOrEmpty(OutletTempWall_Units) Then
-                EventLabel43.Text = OutletTempWall_Units
+                outletWallTempUnitsLbl.Text = OutletTempWall_Units
             End If
-            ParseInputValues(KeyTextBox45)
+            ParseInputValues(outletWallTempTxt)
 
-            KeyTextBox31.Text = CStr(UnitConversion.ConvertUnitValueByNames(ShellsideHTC_Units, ShellsideHTC_Units, ShellsideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
+            shellsideHTCTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(ShellsideHTC_Units, ShellsideHTC_Units, ShellsideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
             If Not String.IsNullOrEmpty(ShellsideHTC_Units) Then
-                EventLabel27.Text = ShellsideHTC_Units
+                shellsideHTCUnitsLbl.Text = ShellsideHTC_Units
             End If
-            ParseInputValues(KeyTextBox31)
+            ParseInputValues(shellsideHTCTxt)
 
-            KeyTextBox18.Text = UnitConversion.ConvertUnitValueByNames(TubesideHTC_Units, TubesideHTC_Units, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient)
+            tubesideHTCTxt.Text = UnitConversion.ConvertUnitValueByNames(TubesideHTC_Units, TubesideHTC_Units, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient)
             If Not String.IsNullOrEmpty(TubesideHTC_Units) Then
-                EventLabel17.Text = TubesideHTC_Units
+                tubesideHTCUnitsLbl.Text = TubesideHTC_Units
             End If
-            ParseInputValues(KeyTextBox18)
+            ParseInputValues(tubesideHTCTxt)
 
-            ChoiceCombo15.Text = FoulingTendency
+            foulingTendencyCombobox.Text = FoulingTendency
 
-            KeyTextBox14.Text = UnitConversion.ConvertUnitValueByNames(FoulingResistTube_Units, FoulingResistTube_Units, FoulingResistTube, UnitConversion.UnitKind.Fouling)
+            foulingResistanceTxt.Text = UnitConversion.ConvertUnitValueByNames(FoulingResistTube_Units, FoulingResistTube_Units, FoulingResistTube, UnitConversion.UnitKind.Fouling)
             If Not String.IsNullOrEmpty(FoulingResistTube_Units) Then
-                EventLabel9.Text = FoulingResistTube_Units
+                foulingResistanceUnitsLbl.Text = FoulingResistTube_Units
             End If
-            ParseInputValues(KeyTextBox14)
+            ParseInputValues(foulingResistanceTxt)
 
-            ChangeTextBox13.Text = FoulingType
+            foulingTypeTxt.Text = FoulingType
 
             ' The integer counts are assigned straight to the text boxes. They get no unit label
             ' and no ParseInputValues call.
@@ -159,7 +159,7 @@ Partial Public Class calcform
 
             ptc_tube_thk.Text = UnitConversion.ConvertUnitValueByNames(WallThickness_Units, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength)
             If Not String.IsNullOrEmpty(WallThickness_Units) Then
-                EventLabel1.Text = WallThickness_Units
+                wallThicknessUnitsLbl.Text = WallThickness_Units
             End If
             ParseInputValues(ptc_tube_thk)
 
@@ -167,85 +167,85 @@ Partial Public Class calcform
 
             ptc_tube_length.Text = UnitConversion.ConvertUnitValueByNames(TubeLength_Units, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength)
             If Not String.IsNullOrEmpty(TubeLength_Units) Then
-                Label75.Text = TubeLength_Units
+                TubeLengthUnitsLbl.Text = TubeLength_Units
             End If
             ParseInputValues(ptc_tube_length)
 
-            TextBoxE.Text = UnitConversion.ConvertUnitValueByNames(DensityInlet_Units, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density)
+            tubesideInletDensityTxt.Text = UnitConversion.ConvertUnitValueByNames(DensityInlet_Units, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density)
             If Not String.IsNullOrEmpty(DensityInlet_Units) Then
-                LabelI.Text = DensityInlet_Units
+                tubesideInletDensityUnitsLbl.Text = DensityInlet_Units
             End If
-            ParseInputValues(TextBoxE)
+            ParseInputValues(tubesideInletDensityTxt)
 
-            TextBoxG.Text = UnitConversion.ConvertUnitValueByNames(SpecificHeatInlet_Units, SpecificHeatInlet_Units, SpecificHeatInlet, UnitConversion.UnitKind.SpecificHeat)
+            tubesideInletSpecHeatTxt.Text = UnitConversion.ConvertUnitValueByNames(SpecificHeatInlet_Units, SpecificHeatInlet_Units, SpecificHeatInlet, UnitConversion.UnitKind.SpecificHeat)
             If Not String.IsNullOrEmpty(SpecificHeatInlet_Units) Then
-                LabelG.Text = SpecificHeatInlet_Units
+                tubesideInletSpecHeatUnitsLbl.Text = SpecificHeatInlet_Units
             End If
-            ParseInputValues(TextBoxG)
+            ParseInputValues(tubesideInletSpecHeatTxt)
 
-            TextBoxH.Text = UnitConversion.ConvertUnitValueByNames(FluidViscosityInlet_Units, FluidViscosityInlet_Units, FluidViscosityInlet, UnitConversion.UnitKind.DynamicViscosity)
+            tubesideInletFluidViscTxt.Text = UnitConversion.ConvertUnitValueByNames(FluidViscosityInlet_Units, FluidViscosityInlet_Units, FluidViscosityInlet, UnitConversion.UnitKind.DynamicViscosity)
             If Not String.IsNullOrEmpty(FluidViscosityInlet_Units) Then
-                LabelF.Text = FluidViscosityInlet_Units
+                tubesideInletFluidViscUnitsLbl.Text = FluidViscosityInlet_Units
             End If
-            ParseInputValues(TextBoxH)
+            ParseInputValues(tubesideInletFluidViscTxt)
 
-            TextBoxF.Text = CStr(UnitConversion.ConvertUnitValueByNames(ConductivityInlet_Units, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
+            tubesideInletConductTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(ConductivityInlet_Units, ConductivityInlet_Units, ConductivityInlet, UnitConversion.UnitKind.Conductivity))
             If Not String.IsNullOrEmpty(ConductivityInlet_Units) Then
-                LabelH.Text = ConductivityInlet_Units
+                tubesideInletConductUnitsLbl.Text = ConductivityInlet_Units
             End If
-            ParseInputValues(TextBoxF)
+            ParseInputValues(tubesideInletConductTxt)
 
-            TextBoxA.Text = UnitConversion.ConvertUnitValueByNames(DensityOutlet_Units, DensityOutlet_Units, DensityOutlet, UnitConversion.UnitKind.Density)
+            tubesideOutletDensityTxt.Text = UnitConversion.ConvertUnitValueByNames(DensityOutlet_Units, DensityOutlet_Units, DensityOutlet, UnitConversion.UnitKind.Density)
             If Not String.IsNullOrEmpty(DensityOutlet_Units) Then
-                LabelE.Text = DensityOutlet_Units
+                tubesideOutletDensityUnitsLbl.Text = DensityOutlet_Units
             End If
-            ParseInputValues(TextBoxA)
+            ParseInputValues(tubesideOutletDensityTxt)
 
-            TextBoxC.Text = UnitConversion.ConvertUnitValueByNames(SpecificHeatOutlet_Units, SpecificHeatOutlet_Units, SpecificHeatOutlet, UnitConversion.UnitKind.SpecificHeat)
+            tubesideOutletSpecHeatTxt.Text = UnitConversion.ConvertUnitValueByNames(SpecificHeatOutlet_Units, SpecificHeatOutlet_Units, SpecificHeatOutlet, UnitConversion.UnitKind.SpecificHeat)
             If Not String.IsNullOrEmpty(SpecificHeatOutlet_Units) Then
-                LabelC.Text = SpecificHeatOutlet_Units
+                tubesideOutletSpecHeatUnitsLbl.Text = SpecificHeatOutlet_Units
             End If
-            ParseInputValues(TextBoxC)
+            ParseInputValues(tubesideOutletSpecHeatTxt)
 
-            TextBoxD.Text = UnitConversion.ConvertUnitValueByNames(FluidViscosityOutlet_Units, FluidViscosityOutlet_Units, FluidViscosityOutlet, UnitConversion.UnitKind.DynamicViscosity)
+            tubesideOutletFluidViscTxt.Text = UnitConversion.ConvertUnitValueByNames(FluidViscosityOutlet_Units, FluidViscosityOutlet_Units, FluidViscosityOutlet, UnitConversion.UnitKind.DynamicViscosity)
             If Not String.IsNullOrEmpty(FluidViscosityOutlet_Units) Then
-                LabelB.Text = FluidViscosityOutlet_Units
+                tubesideOutletFluidViscUnitsLbl.Text = FluidViscosityOutlet_Units
             End If
-            ParseInputValues(TextBoxD)
+            ParseInputValues(tubesideOutletFluidViscTxt)
 
-            TextBoxB.Text = UnitConversion.ConvertUnitValueByNames(ConductivityOutlet_Units, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity)
+            tubesideOutletConductTxt.Text = UnitConversion.ConvertUnitValueByNames(ConductivityOutlet_Units, ConductivityOutlet_Units, ConductivityOutlet, UnitConversion.UnitKind.Conductivity)
             If Not String.IsNullOrEmpty(ConductivityOutlet_Units) Then
-                LabelD.Text = ConductivityOutlet_Units
+                tubesideOutletConductUnitsLbl.Text = ConductivityOutlet_Units
             End If
-            ParseInputValues(TextBoxB)
+            ParseInputValues(tubesideOutletConductTxt)
 
 
-            TextBoxJ.Text = UnitConversion.ConvertUnitValueByNames(FluidViscoWallInlet_Units, FluidViscoWallInlet_Units, FluidViscoWallInlet, UnitConversion.UnitKind.DynamicViscosity)
+            fluidViscWallInletTxt.Text = UnitConversion.ConvertUnitValueByNames(FluidViscoWallInlet_Units, FluidViscoWallInlet_Units, FluidViscoWallInlet, UnitConversion.UnitKind.DynamicViscosity)
             If Not String.IsNullOrEmpty(FluidViscoWallInlet_Units) Then
-                LabelK.Text = FluidViscoWallInlet_Units
+                fluidViscWallInletUnitsLbl.Text = FluidViscoWallInlet_Units
             End If
-            ParseInputValues(TextBoxJ)
+            ParseInputValues(fluidViscWallInletTxt)
 
 
-            TextBoxI.Text = CStr(UnitConversion.ConvertUnitValueByNames(FluidViscoWallOutlet_Units, FluidViscoWallOutlet_Units, FluidViscoWallOutlet, UnitConversion.UnitKind.DynamicViscosity))
+            fluidViscWallOutletTxt.Text = CStr(UnitConversion.ConvertUnitValueByNames(FluidViscoWallOutlet_Units, FluidViscoWallOutlet_Units, FluidViscoWallOutlet, UnitConversion.UnitKind.DynamicViscosity))
             If Not String.IsNullOrEmpty(FluidViscoWallOutlet_Units) Then
-                LabelJ.Text = FluidViscoWallOutlet_Units
+                fluidViscWallOutletUnitsLbl.Text = FluidViscoWallOutlet_Units
             End If
-            ParseInputValues(TextBoxI)
+            ParseInputValues(fluidViscWallOutletTxt)
 
 
             ' Exactly one button of each radio pair is checked, and the stored flag picks which
             ' one.
             If ProcessOptWalltempProgramSet Then
-                CheckRadio48.Checked = True
+                wallTempProgSetOpt.Checked = True
             Else
-                OptionRadio47.Checked = True
+                wallTempUserSetOpt.Checked = True
             End If
 
             If PropOptWallViscoProgramset Then
-                RadioButtonB.Checked = True
+                wallViscoProgSetOpt.Checked = True
             Else
-                RadioButtonA.Checked = True
+                wallViscoUserSetOpt.Checked = True
             End If
 
             ' SyncDisplayedUnits copies text from controls filled above, so it must run after all
@@ -273,19 +273,19 @@ Partial Public Class calcform
     ''' content in those boxes is lost.
     ''' </summary>
     Private Sub SyncDisplayedUnits()
-        lblMaxPercent.Text = EventLabel34.Text
-        txtMaxP2.Text = KeyTextBox39.Text
-        TextBox1.Text = ptc_num_passes.Text
-        Label15.Text = EventLabel34.Text
-        txtQ3.Text = ptc_nozzle_pressure_drop.Text
-        Label27.Text = EventLabel33.Text
-        Label36.Text = EventLabel34.Text
+        AllowPresDropCalcUnitsLbl.Text = allowedPresDropTubesideUnitsLbl.Text
+        AllowPresDropCalcTxt.Text = allowedPresDropTubesideTxt.Text
+        PassesPerBundleCalcTxt.Text = ptc_num_passes.Text
+        PressureDropCalcUnitsLbl.Text = allowedPresDropTubesideUnitsLbl.Text
+        NozzlePDCalcTxt.Text = ptc_nozzle_pressure_drop.Text
+        NozzlePDCalcUnitsLbl.Text = nozzlePresDropTubesideUnitsLbl.Text
+        TotalPDCalcUnitsLbl.Text = allowedPresDropTubesideUnitsLbl.Text
     End Sub
 
     ''' <summary>
     ''' This is the reverse of the label mapping in RetrieveFieldsUnits_OldHITFile. Each unit field
     ''' must read back from the same label it was written to there, for example
-    ''' AllowTubesidePresDrop_Units and EventLabel34. If a pair changes in one place, it must change
+    ''' AllowTubesidePresDrop_Units and allowedPresDropTubesideUnitsLbl. If a pair changes in one place, it must change
     ''' in the other.
     ''' </summary>
     Public Sub StoreAllUnitFields()
@@ -294,30 +294,30 @@ Partial Public Class calcform
             ' Label text is stored as it stands, with no empty check. Whatever a label shows,
             ' including its designer text, becomes the stored unit.
             TubeOD_Units = ptc_units_tube_od.Text
-            WallThickness_Units = EventLabel1.Text
-            TubeLength_Units = Label75.Text
-            TotalFlowRate_Units = EventLabel52.Text
-            TubesideHTC_Units = EventLabel17.Text
-            ShellsideHTC_Units = EventLabel27.Text
-            InletTempShellside_Units = EventLabel28.Text
-            OutletTempShellside_Units = EventLabel26.Text
-            InletTempTubeside_Units = EventLabel36.Text
-            OutletTempTubeside_Units = EventLabel35.Text
-            InletWallTemp_Units = EventLabel44.Text
-            OutletTempWall_Units = EventLabel43.Text
-            AllowTubesidePresDrop_Units = EventLabel34.Text
-            NozzlePresDrop_Units = EventLabel33.Text
-            DensityInlet_Units = LabelI.Text
-            ConductivityInlet_Units = LabelH.Text
-            SpecificHeatInlet_Units = LabelG.Text
-            FluidViscosityInlet_Units = LabelF.Text
-            FluidViscoWallInlet_Units = LabelK.Text
-            DensityOutlet_Units = LabelE.Text
-            ConductivityOutlet_Units = LabelD.Text
-            SpecificHeatOutlet_Units = LabelC.Text
-            FluidViscosityOutlet_Units = LabelB.Text
-            FluidViscoWallOutlet_Units = LabelJ.Text
-            FoulingResistTube_Units = EventLabel9.Text
+            WallThickness_Units = wallThicknessUnitsLbl.Text
+            TubeLength_Units = TubeLengthUnitsLbl.Text
+            TotalFlowRate_Units = totalFlowRateUnitsLbl.Text
+            TubesideHTC_Units = tubesideHTCUnitsLbl.Text
+            ShellsideHTC_Units = shellsideHTCUnitsLbl.Text
+            InletTempShellside_Units = inletTempShellUnitsLbl.Text
+            OutletTempShellside_Units = outletTempShellUnitsLbl.Text
+            InletTempTubeside_Units = inletTempUnitsLbl.Text
+            OutletTempTubeside_Units = outletTempUnitsLbl.Text
+            InletWallTemp_Units = inletWallTempUnitsLbl.Text
+            OutletTempWall_Units = outletWallTempUnitsLbl.Text
+            AllowTubesidePresDrop_Units = allowedPresDropTubesideUnitsLbl.Text
+            NozzlePresDrop_Units = nozzlePresDropTubesideUnitsLbl.Text
+            DensityInlet_Units = tubesideInletDensityUnitsLbl.Text
+            ConductivityInlet_Units = tubesideInletConductUnitsLbl.Text
+            SpecificHeatInlet_Units = tubesideInletSpecHeatUnitsLbl.Text
+            FluidViscosityInlet_Units = tubesideInletFluidViscUnitsLbl.Text
+            FluidViscoWallInlet_Units = fluidViscWallInletUnitsLbl.Text
+            DensityOutlet_Units = tubesideOutletDensityUnitsLbl.Text
+            ConductivityOutlet_Units = tubesideOutletConductUnitsLbl.Text
+            SpecificHeatOutlet_Units = tubesideOutletSpecHeatUnitsLbl.Text
+            FluidViscosityOutlet_Units = tubesideOutletFluidViscUnitsLbl.Text
+            FluidViscoWallOutlet_Units = fluidViscWallOutletUnitsLbl.Text
+            FoulingResistTube_Units = foulingResistanceUnitsLbl.Text
 
         Catch ex As Exception
             ' Any failure stops the copy partway through. Unit fields already assigned keep their
@@ -334,7 +334,7 @@ Partial Public Class calcform
     ''' The signature matches a KeyPress handler. Both flags are set together on every key press,
     ''' including keys that do not change the text.
     ''' </summary>
-    Private Sub MarkChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTemper7.KeyPress, txtPress7.KeyPress, txtFactor7.KeyPress, KeyTextBox53.KeyPress, KeyTextBox18.KeyPress, KeyTextBox31.KeyPress, KeyTextBox41.KeyPress, KeyTextBox46.KeyPress, KeyTextBox32.KeyPress, KeyTextBox40.KeyPress, KeyTextBox45.KeyPress, KeyTextBox30.KeyPress, KeyTextBox39.KeyPress, KeyTextBox38.KeyPress, TextBoxE.KeyPress, TextBoxA.KeyPress, TextBoxF.KeyPress, TextBoxB.KeyPress, TextBoxG.KeyPress, TextBoxC.KeyPress, TextBoxH.KeyPress, TextBoxD.KeyPress, TextBoxJ.KeyPress, TextBoxI.KeyPress, KeyTextBox14.KeyPress, TextBoxN.KeyPress, TextBoxO.KeyPress, TextBoxP.KeyPress, GetInputBox.KeyPress, Label69.KeyPress, txtStrCont7.KeyPress, ChangeTextBox55.KeyPress, ComboBoxA.KeyPress, ChangeTextBox13.KeyPress
+    Private Sub MarkChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TubeODTxt.KeyPress, WallThicknessTxt.KeyPress, TubeLengthTxt.KeyPress, totalFlowRateTxt.KeyPress, tubesideHTCTxt.KeyPress, shellsideHTCTxt.KeyPress, inletTempTxt.KeyPress, inletWallTempTxt.KeyPress, inletTempShellTxt.KeyPress, outletTempTxt.KeyPress, outletWallTempTxt.KeyPress, outletTempShellTxt.KeyPress, allowedPresDropTubesideTxt.KeyPress, nozzlePresDropTubesideTxt.KeyPress, tubesideInletDensityTxt.KeyPress, tubesideOutletDensityTxt.KeyPress, tubesideInletConductTxt.KeyPress, tubesideOutletConductTxt.KeyPress, tubesideInletSpecHeatTxt.KeyPress, tubesideOutletSpecHeatTxt.KeyPress, tubesideInletFluidViscTxt.KeyPress, tubesideOutletFluidViscTxt.KeyPress, fluidViscWallInletTxt.KeyPress, fluidViscWallOutletTxt.KeyPress, foulingResistanceTxt.KeyPress, caseDescTxt.KeyPress, jobNoTxt.KeyPress, itemNoTxt.KeyPress, RemarksTxt.KeyPress, NoTubePassPerBundleTxt.KeyPress, TotalTubesPerBundleTxt.KeyPress, fluidNameTxt.KeyPress, materialCombobox.KeyPress, foulingTypeTxt.KeyPress
         _changesMade = True
         _isDirty = True
     End Sub
@@ -362,7 +362,7 @@ Partial Public Class calcform
 
         ' A failed check only sets the flag and the remaining checks still run, so every invalid
         ' control on this page gets its error provider mark at once instead of only the first one.
-        If Not Utilities.ValidateAboveZero(cmbLineShape7, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(BundleTypeCombo, ptc_error_provider) Then failure = True
 
         ' These are the 6 mm and 42 mm tube OD limits, converted into whatever unit the tube OD
         ' label shows. With millimetres selected they stay 6 and 42.
@@ -402,7 +402,7 @@ Partial Public Class calcform
 
         ' The material selection is checked last but counts toward the same failure flag as the
         ' tube inputs.
-        If Not Utilities.ValidateAboveZero(ComboBoxA, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(materialCombobox, ptc_error_provider) Then failure = True
 
         ' The node image reflects only this function's checks. The tubeside and fluid property
         ' validators do not change it here.

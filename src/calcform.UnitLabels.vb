@@ -1,38 +1,38 @@
 Partial Public Class calcform
     Inherits System.Windows.Forms.Form
 
-    Private Sub ToggleInputFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckRadio48.CheckedChanged
-        ' With the option on, the Group16 fields become editable and the two load fields
+    Private Sub ToggleInputFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wallTempProgSetOpt.CheckedChanged
+        ' With the option on, the wallTempPanel1 fields become editable and the two load fields
         ' read-only. With it off, the reverse holds.
-        If Me.CheckRadio48.Checked = True Then
-            Me.Group16.Enabled = True
-            Me.Group20.Enabled = True
-            Me.KeyTextBox18.Focus()
-            Me.KeyTextBox46.ReadOnly = True
-            Me.KeyTextBox45.ReadOnly = True
+        If Me.wallTempProgSetOpt.Checked = True Then
+            Me.wallTempPanel1.Enabled = True
+            Me.wallTempPanel2.Enabled = True
+            Me.tubesideHTCTxt.Focus()
+            Me.inletWallTempTxt.ReadOnly = True
+            Me.outletWallTempTxt.ReadOnly = True
         Else
-            Me.Group16.Enabled = False
-            Me.Group20.Enabled = False
-            Me.KeyTextBox46.ReadOnly = False
-            Me.KeyTextBox45.ReadOnly = False
+            Me.wallTempPanel1.Enabled = False
+            Me.wallTempPanel2.Enabled = False
+            Me.inletWallTempTxt.ReadOnly = False
+            Me.outletWallTempTxt.ReadOnly = False
         End If
         _isDirty = True
     End Sub
     Private Sub InitTabPages()
         ' This gives slots 0 to 9, and slot 0 is left Nothing so pages are addressed from 1.
         ReDim _tabPages(9)
-        _tabPages(1) = TabPage1
-        _tabPages(2) = TabPageAdvFilters
-        _tabPages(3) = TabPageMolecularSpecies
-        _tabPages(4) = TabPageAbsCoef
-        _tabPages(5) = Tab6
-        _tabPages(6) = TabPageA
-        _tabPages(7) = TabPageB
-        _tabPages(8) = TabPageC
-        _tabPages(9) = TabPageD
+        _tabPages(1) = HitranTab
+        _tabPages(2) = RevampTab
+        _tabPages(3) = CalcTab
+        _tabPages(4) = GeometryTab
+        _tabPages(5) = processTab
+        _tabPages(6) = propertiesTab
+        _tabPages(7) = resultsTab
+        _tabPages(8) = enquiryTab
+        _tabPages(9) = licenseTab
 
     End Sub
-    Private Sub EditLabelValue(ByVal e As Object, ByVal args As System.EventArgs) Handles Label77.Click, EventLabel1.Click, Label75.Click, EventLabel52.Click, EventLabel17.Click, EventLabel27.Click, EventLabel36.Click, EventLabel44.Click, EventLabel28.Click, EventLabel35.Click, EventLabel43.Click, EventLabel26.Click, EventLabel34.Click, EventLabel33.Click, LabelI.Click, LabelE.Click, LabelH.Click, LabelD.Click, LabelG.Click, LabelC.Click, LabelF.Click, LabelB.Click, LabelK.Click, LabelJ.Click, EventLabel9.Click, Label18.Click, Label15.Click, lblMaxPercent.Click
+    Private Sub EditLabelValue(ByVal e As Object, ByVal args As System.EventArgs) Handles TubeODUnitsLbl.Click, wallThicknessUnitsLbl.Click, TubeLengthUnitsLbl.Click, totalFlowRateUnitsLbl.Click, tubesideHTCUnitsLbl.Click, shellsideHTCUnitsLbl.Click, inletTempUnitsLbl.Click, inletWallTempUnitsLbl.Click, inletTempShellUnitsLbl.Click, outletTempUnitsLbl.Click, outletWallTempUnitsLbl.Click, outletTempShellUnitsLbl.Click, allowedPresDropTubesideUnitsLbl.Click, nozzlePresDropTubesideUnitsLbl.Click, tubesideInletDensityUnitsLbl.Click, tubesideOutletDensityUnitsLbl.Click, tubesideInletConductUnitsLbl.Click, tubesideOutletConductUnitsLbl.Click, tubesideInletSpecHeatUnitsLbl.Click, tubesideOutletSpecHeatUnitsLbl.Click, tubesideInletFluidViscUnitsLbl.Click, tubesideOutletFluidViscUnitsLbl.Click, fluidViscWallInletUnitsLbl.Click, fluidViscWallOutletUnitsLbl.Click, foulingResistanceUnitsLbl.Click, TubesideHTCCalcUnitsLbl.Click, PressureDropCalcUnitsLbl.Click, AllowPresDropCalcUnitsLbl.Click
         Dim sender As Label = CType(e, Label)
         Dim ClickedOneName As String
         Dim clickedOne As Control
@@ -171,7 +171,7 @@ Partial Public Class calcform
 
     Private Sub OnControlAdded(ByVal e As Object, ByVal args As System.Windows.Forms.ControlEventArgs)
     End Sub
-    Private Sub OnBeforeNodeSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TreeViews.BeforeSelect
+    Private Sub OnBeforeNodeSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewCancelEventArgs) Handles TreeView1.BeforeSelect
         ' Validation runs before the selection changes, except when no node has been selected yet.
         If _selectedNode IsNot Nothing Then
             PerformValidation()
@@ -197,7 +197,7 @@ Partial Public Class calcform
             Me.Text = System.IO.Path.GetFileNameWithoutExtension(_attachmentPath)
         End Set
     End Property
-    Private Sub OnValueKeyUp(ByVal e As Object, ByVal args As System.Windows.Forms.KeyEventArgs) Handles txtTemper7.KeyUp, txtPress7.KeyUp, txtFactor7.KeyUp, KeyTextBox53.KeyUp, KeyTextBox18.KeyUp, KeyTextBox31.KeyUp, KeyTextBox41.KeyUp, KeyTextBox46.KeyUp, KeyTextBox32.KeyUp, KeyTextBox40.KeyUp, KeyTextBox45.KeyUp, KeyTextBox30.KeyUp, KeyTextBox39.KeyUp, KeyTextBox38.KeyUp, TextBoxE.KeyUp, TextBoxA.KeyUp, TextBoxF.KeyUp, TextBoxB.KeyUp, TextBoxG.KeyUp, TextBoxC.KeyUp, TextBoxH.KeyUp, TextBoxD.KeyUp, TextBoxJ.KeyUp, TextBoxI.KeyUp, KeyTextBox14.KeyUp
+    Private Sub OnValueKeyUp(ByVal e As Object, ByVal args As System.Windows.Forms.KeyEventArgs) Handles TubeODTxt.KeyUp, WallThicknessTxt.KeyUp, TubeLengthTxt.KeyUp, totalFlowRateTxt.KeyUp, tubesideHTCTxt.KeyUp, shellsideHTCTxt.KeyUp, inletTempTxt.KeyUp, inletWallTempTxt.KeyUp, inletTempShellTxt.KeyUp, outletTempTxt.KeyUp, outletWallTempTxt.KeyUp, outletTempShellTxt.KeyUp, allowedPresDropTubesideTxt.KeyUp, nozzlePresDropTubesideTxt.KeyUp, tubesideInletDensityTxt.KeyUp, tubesideOutletDensityTxt.KeyUp, tubesideInletConductTxt.KeyUp, tubesideOutletConductTxt.KeyUp, tubesideInletSpecHeatTxt.KeyUp, tubesideOutletSpecHeatTxt.KeyUp, tubesideInletFluidViscTxt.KeyUp, tubesideOutletFluidViscTxt.KeyUp, fluidViscWallInletTxt.KeyUp, fluidViscWallOutletTxt.KeyUp, foulingResistanceTxt.KeyUp
         ' Clearing the flag lets the next field leave re-parse its value. Parsing comes before the
         ' unit sync and validation so both see the new value.
         _awaitingOperand = False
@@ -205,7 +205,7 @@ Partial Public Class calcform
         SyncDisplayedUnits()
         PerformValidation()
     End Sub
-    Private Sub OnFieldLeave(ByVal e As Object, ByVal args As System.EventArgs) Handles txtTemper7.Leave, txtPress7.Leave, txtFactor7.Leave, KeyTextBox53.Leave, KeyTextBox18.Leave, KeyTextBox31.Leave, KeyTextBox41.Leave, KeyTextBox46.Leave, KeyTextBox32.Leave, KeyTextBox40.Leave, KeyTextBox45.Leave, KeyTextBox30.Leave, KeyTextBox39.Leave, KeyTextBox38.Leave, TextBoxE.Leave, TextBoxA.Leave, TextBoxF.Leave, TextBoxB.Leave, TextBoxG.Leave, TextBoxC.Leave, TextBoxH.Leave, TextBoxD.Leave, TextBoxJ.Leave, TextBoxI.Leave, KeyTextBox14.Leave
+    Private Sub OnFieldLeave(ByVal e As Object, ByVal args As System.EventArgs) Handles TubeODTxt.Leave, WallThicknessTxt.Leave, TubeLengthTxt.Leave, totalFlowRateTxt.Leave, tubesideHTCTxt.Leave, shellsideHTCTxt.Leave, inletTempTxt.Leave, inletWallTempTxt.Leave, inletTempShellTxt.Leave, outletTempTxt.Leave, outletWallTempTxt.Leave, outletTempShellTxt.Leave, allowedPresDropTubesideTxt.Leave, nozzlePresDropTubesideTxt.Leave, tubesideInletDensityTxt.Leave, tubesideOutletDensityTxt.Leave, tubesideInletConductTxt.Leave, tubesideOutletConductTxt.Leave, tubesideInletSpecHeatTxt.Leave, tubesideOutletSpecHeatTxt.Leave, tubesideInletFluidViscTxt.Leave, tubesideOutletFluidViscTxt.Leave, fluidViscWallInletTxt.Leave, fluidViscWallOutletTxt.Leave, foulingResistanceTxt.Leave
         If Not _awaitingOperand Then
             Dim namefindform As String = e.Name.Replace(Prefix, String.Empty) & "_"
             Dim constant_ As Control = FindControlByName(namefindform, Me)

@@ -47,7 +47,7 @@ Partial Public Class calcform
     Friend WithEvents NozzlePDCalcUnitsLbl As System.Windows.Forms.Label
     Friend WithEvents Label18 As System.Windows.Forms.Label
     Friend WithEvents NozzlePDCalcTxt As System.Windows.Forms.TextBox
-    Friend WithEvents Label17 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents TotalPDCalcTxt As System.Windows.Forms.TextBox
 
     Friend WithEvents TubesideHTCCalcUnitsLbl As System.Windows.Forms.Label

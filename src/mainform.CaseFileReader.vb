@@ -213,10 +213,10 @@ Partial Public Class mainform
                             ' always unticks it. Non-integer text throws.
                             If CInt(reader.ReadString) = 1 Then
                                 If My_DLLAuthorisationLevel > 0 And My_DLLAuthorisationLevel <= 3 Then
-                                    calcform.chkASPI.Checked = True
+                                    calcform.RatingModeChk.Checked = True
                                 End If
                             Else
-                                calcform.chkASPI.Checked = False
+                                calcform.RatingModeChk.Checked = False
                             End If
 
 

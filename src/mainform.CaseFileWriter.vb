@@ -176,7 +176,7 @@ Partial Public Class mainform
 
             ' Exactly one control option is written. If pi1radio is not checked, the option is
             ' always the viscosity one.
-            If calcform_.CheckRadio48.Checked = True Then
+            If calcform_.wallTempProgSetOpt.Checked = True Then
                 writeelement(writer, "Wall_Temp_Calc_Control_OptionType", "Inlet_Wall_Temp_programed", String.Empty)
             Else
                 writeelement(writer, "Wall_Temp_Calc_Control_OptionType", "Tube_Wall_Viscosity_At_Wall", String.Empty)

@@ -11,8 +11,8 @@ Public Class CalcWindowTests
     Public Sub FileNewOpensACalculationWindowOnItsIntroductionPage()
         Using closer As New DialogCloser()
             Dim calc = NewCalculation(closer)
-            Assert.Equal("-1645770796", calc.TabControl2.SelectedTab.Name)
-            Assert.Single(calc.TabControl2.TabPages)
+            Assert.Equal("-1645770796", calc.TabControl1.SelectedTab.Name)
+            Assert.Single(calc.TabControl1.TabPages)
             calc.Close()
         End Using
     End Sub
@@ -21,17 +21,17 @@ Public Class CalcWindowTests
     Public Sub NextAndPreviousWalkThePagesInOrder()
         Using closer As New DialogCloser()
             Dim calc = NewCalculation(closer)
-            Dim nextButtons = {calc.GetOpenButton, calc.SetPasteButton, calc.SetImportButton, calc.GetUndoButton, calc.GetPrintButton, calc.GetHelpButton}
-            Dim previousButtons = {calc.SetCopyButton, calc.GetExportButton, calc.GetClearButton, calc.SetSaveButton, calc.GetRedoButton, calc.GetCloseButton}
-            Dim pages = {calc.TabPage1, calc.TabPageAbsCoef, calc.Tab6, calc.TabPageA, calc.TabPageMolecularSpecies, calc.TabPageB, calc.TabPageC}
+            Dim nextButtons = {calc.NextHitranBtn, calc.NextGeometryBtn, calc.NextProcessBtn, calc.NextPropertiesBtn, calc.NextCalcBtn, calc.NextResultsBtn}
+            Dim previousButtons = {calc.PrevGeometryBtn, calc.PrevProcessBtn, calc.PrevPropertiesBtn, calc.PrevCalcBtn, calc.PrevResultsBtn, calc.PrevEnquiryBtn}
+            Dim pages = {calc.HitranTab, calc.GeometryTab, calc.processTab, calc.propertiesTab, calc.CalcTab, calc.resultsTab, calc.enquiryTab}
             For i = 0 To nextButtons.Length - 1
-                Assert.Same(pages(i), calc.TabControl2.SelectedTab)
+                Assert.Same(pages(i), calc.TabControl1.SelectedTab)
                 nextButtons(i).PerformClick()
             Next
-            Assert.Same(pages(6), calc.TabControl2.SelectedTab)
+            Assert.Same(pages(6), calc.TabControl1.SelectedTab)
             For i = previousButtons.Length - 1 To 0 Step -1
                 previousButtons(i).PerformClick()
-                Assert.Same(pages(i), calc.TabControl2.SelectedTab)
+                Assert.Same(pages(i), calc.TabControl1.SelectedTab)
             Next
             calc.Close()
         End Using
@@ -48,7 +48,7 @@ Public Class CalcWindowTests
             Assert.Empty(closer.Texts)
 
             ' A key typed into a value box marks the case changed (MarkChanged).
-            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edited.txtTemper7, {New KeyPressEventArgs("7"c)})
+            GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(edited.TubeODTxt, {New KeyPressEventArgs("7"c)})
             hitransp.My.MyProject.Forms.mainform.CalculationButtonsEnabled = True
             edited.Close()
             ' The closer answers the save question with Cancel, which keeps the window open and

@@ -21,14 +21,14 @@ Public Class CalculationTests
         main.ToolStripMenuItem08.PerformClick()
         Dim calc = DirectCast(main.ActiveMdiChild, hitransp.calcform)
         With calc
-            .txtTemper7.Text = CStr(TubeOD) : .txtPress7.Text = CStr(Wall) : .txtFactor7.Text = CStr(TubeLength)
-            TypeIgnoringValidation(.Label69, CStr(Passes)) : TypeIgnoringValidation(.txtStrCont7, CStr(Tubes)) : .KeyTextBox53.Text = CStr(Flow)
-            .KeyTextBox39.Text = CStr(Allowed) : .KeyTextBox38.Text = CStr(Nozzle)
-            .KeyTextBox41.Text = CStr(InletTemp) : .KeyTextBox40.Text = CStr(OutletTemp)
-            .KeyTextBox46.Text = CStr(InletWallTemp) : .KeyTextBox45.Text = CStr(OutletWallTemp)
-            .TextBoxE.Text = CStr(DensityIn) : .TextBoxA.Text = CStr(DensityOut) : .TextBoxG.Text = CStr(CpIn) : .TextBoxC.Text = CStr(CpOut)
-            .TextBoxF.Text = CStr(KIn) : .TextBoxB.Text = CStr(KOut) : .TextBoxH.Text = CStr(inletViscosity) : .TextBoxD.Text = CStr(MuOut)
-            .TextBoxJ.Text = CStr(MuWallIn) : .TextBoxI.Text = CStr(MuWallOut)
+            .TubeODTxt.Text = CStr(TubeOD) : .WallThicknessTxt.Text = CStr(Wall) : .TubeLengthTxt.Text = CStr(TubeLength)
+            TypeIgnoringValidation(.NoTubePassPerBundleTxt, CStr(Passes)) : TypeIgnoringValidation(.TotalTubesPerBundleTxt, CStr(Tubes)) : .totalFlowRateTxt.Text = CStr(Flow)
+            .allowedPresDropTubesideTxt.Text = CStr(Allowed) : .nozzlePresDropTubesideTxt.Text = CStr(Nozzle)
+            .inletTempTxt.Text = CStr(InletTemp) : .outletTempTxt.Text = CStr(OutletTemp)
+            .inletWallTempTxt.Text = CStr(InletWallTemp) : .outletWallTempTxt.Text = CStr(OutletWallTemp)
+            .tubesideInletDensityTxt.Text = CStr(DensityIn) : .tubesideOutletDensityTxt.Text = CStr(DensityOut) : .tubesideInletSpecHeatTxt.Text = CStr(CpIn) : .tubesideOutletSpecHeatTxt.Text = CStr(CpOut)
+            .tubesideInletConductTxt.Text = CStr(KIn) : .tubesideOutletConductTxt.Text = CStr(KOut) : .tubesideInletFluidViscTxt.Text = CStr(inletViscosity) : .tubesideOutletFluidViscTxt.Text = CStr(MuOut)
+            .fluidViscWallInletTxt.Text = CStr(MuWallIn) : .fluidViscWallOutletTxt.Text = CStr(MuWallOut)
             .TubeOD = TubeOD : .WallThickness = Wall : .TubeLength = TubeLength
             .NumTubePassesBundle = Passes : .TotalTubesBundle = Tubes : .TotalFlowRate = Flow
             .AllowTubesidePresDrop = Allowed : .NozzlePresDrop = Nozzle
@@ -86,21 +86,21 @@ Public Class CalculationTests
             Dim presDrop = f * TubeLength * Passes / bore * rho * velocity ^ 2 / 2 / phi / 1000
             Assert.InRange(re, 10000, 100000)
 
-            Assert.Same(calc.TabPageMolecularSpecies, calc.TabControl2.SelectedTab)
-            AssertClose(htc, calc.PictureBox6.Text)
-            AssertClose(htc, calc.KeyTextBox18.Text)
-            AssertClose(presDrop, calc.ComboBoxIsoSpeciesStepOpt.Text)
-            AssertClose(presDrop + Nozzle, calc.txtE3.Text)
+            Assert.Same(calc.CalcTab, calc.TabControl1.SelectedTab)
+            AssertClose(htc, calc.TubesideHTCCalcTxt.Text)
+            AssertClose(htc, calc.tubesideHTCTxt.Text)
+            AssertClose(presDrop, calc.PressureDropCalcTxt.Text)
+            AssertClose(presDrop + Nozzle, calc.TotalPDCalcTxt.Text)
             ' The status text of a complete run, and eight ΔP limits from 0.1 of the allowed drop
             ' up by 2.3 each, the fourth chosen.
-            Assert.Equal(Drawing.Color.Green, calc.Label17.ForeColor)
-            Assert.NotEmpty(calc.Label17.Text)
-            Assert.Equal(8, calc.ComboBoxs7.Items.Count)
-            Assert.Equal("5", calc.ComboBoxs7.Items(0))
-            Assert.Equal(calc.ComboBoxs7.Items(3), calc.ComboBoxs7.Text)
+            Assert.Equal(Drawing.Color.Green, calc.RecommendationsTxt.ForeColor)
+            Assert.NotEmpty(calc.RecommendationsTxt.Text)
+            Assert.Equal(8, calc.MaxDisplayedPresCombo.Items.Count)
+            Assert.Equal("5", calc.MaxDisplayedPresCombo.Items(0))
+            Assert.Equal(calc.MaxDisplayedPresCombo.Items(3), calc.MaxDisplayedPresCombo.Text)
             ' The report is written, from the template whose placeholders are hidden strings, so
             ' with the stand-in string table it holds the template's key texts and none of the values.
-            Assert.StartsWith(hitransp.StringTable.GetString(-1645762434), calc.RichTextBoxA.Text)
+            Assert.StartsWith(hitransp.StringTable.GetString(-1645762434), calc.resultsBoxRTxt.Text)
         End Using
     End Sub
 
@@ -111,7 +111,7 @@ Public Class CalculationTests
         Using closer As New DialogCloser()
             Dim calc = NewCase(main, MuIn)
             main.ToolStripMenuItem15.PerformClick()
-            Dim chart = calc.GetChart
+            Dim chart = calc.Pego1
             Assert.True(chart.Visible)
             Assert.Equal(20, chart.PeData.Points)
 
@@ -134,10 +134,10 @@ Public Class CalculationTests
             main.ToolStripMenuItem15.PerformClick()
 
             Assert.Equal(4, calc.GetImageListProvider.HiPerfCheckMissingViscosities())
-            Assert.Same(calc.TabPageB, calc.TabControl2.SelectedTab)
-            Assert.Contains("Inlet Height", calc.RichTextBoxA.Text)
-            Assert.Equal(String.Empty, calc.PictureBox6.Text)
-            Assert.Equal(0, calc.ComboBoxs7.Items.Count)
+            Assert.Same(calc.resultsTab, calc.TabControl1.SelectedTab)
+            Assert.Contains("Inlet Height", calc.resultsBoxRTxt.Text)
+            Assert.Equal(String.Empty, calc.TubesideHTCCalcTxt.Text)
+            Assert.Equal(0, calc.MaxDisplayedPresCombo.Items.Count)
         End Using
     End Sub
 
@@ -184,15 +184,15 @@ Public Class CalculationTests
             Dim calc = NewCase(main, MuIn)
             main.ToolStripMenuItem15.PerformClick()
             ' Next from the results page, then from the report page, to the enquiry page.
-            calc.GetPrintButton.PerformClick()
-            calc.GetHelpButton.PerformClick()
-            Assert.Same(calc.TabPageC, calc.TabControl2.SelectedTab)
-            calc.TextBoxK.Text = "Jo Bloggs"
+            calc.NextCalcBtn.PerformClick()
+            calc.NextResultsBtn.PerformClick()
+            Assert.Same(calc.enquiryTab, calc.TabControl1.SelectedTab)
+            calc.contactNameTxt.Text = "Jo Bloggs"
             ' The address check looks for two hidden strings; with the stand-in string table an
             ' address passes when it holds their key texts.
-            calc.TextBoxL.Text = "jo-1645756939example-1645762911org"
+            calc.emailAddressTxt.Text = "jo-1645756939example-1645762911org"
             Dim shown = closer.Texts.Count
-            calc.ButtonB.PerformClick()
+            calc.enquiryButton.PerformClick()
 
             ' The notice that the case is saved first (its texts are hidden strings), then the save
             ' dialog, which the closer cancels; with no file the enquiry is not sent.
@@ -206,7 +206,7 @@ Public Class CalculationTests
             Dim file = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
             IO.File.WriteAllText(file, "case")
             calc.SavedFilename = file
-            calc.ButtonB.PerformClick()
+            calc.enquiryButton.PerformClick()
             Assert.DoesNotContain(closer.Texts, Function(t) t.StartsWith("-1645757061"))
             Assert.Equal(Cursors.Default, calc.Cursor)
         End Using

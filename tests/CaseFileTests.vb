@@ -43,7 +43,7 @@ Public Class CaseFileTests
                 .FluidViscoWallInlet = 2.2 : .FluidViscoWallOutlet = 0.9
                 .UnitsPerCalc = "(SI)" : .ProcessOptWalltempProgramSet = True : .PropOptWallViscoProgramset = True
                 ' Each unit is stored from its label as the case is saved; two viscosity labels differ.
-                .LabelB.Text = "cP" : .LabelJ.Text = "Pa s"
+                .tubesideOutletFluidViscUnitsLbl.Text = "cP" : .fluidViscWallOutletUnitsLbl.Text = "Pa s"
             End With
             SaveAndClose(main, calc, file)
 

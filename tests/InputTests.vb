@@ -79,12 +79,12 @@ Public Class InputTests
         Assert.False(calc.ChangesMadeSinceSaved)
 
         ' Each key-up stores the value first; the validation after it stops at the hidden name.
-        Assert.IsType(Of MissingMemberException)(TypeInto(calc.txtTemper7, "1"))
-        TypeInto(calc.txtFactor7, "10")
-        TypeInto(calc.KeyTextBox41, "212")
-        TypeInto(calc.KeyTextBox39, "14.5")
-        TypeInto(calc.KeyTextBox14, "0.001")
-        Assert.Throws(Of MissingMemberException)(Sub() calc.TextBoxN.Text = "Case A")
+        Assert.IsType(Of MissingMemberException)(TypeInto(calc.TubeODTxt, "1"))
+        TypeInto(calc.TubeLengthTxt, "10")
+        TypeInto(calc.inletTempTxt, "212")
+        TypeInto(calc.allowedPresDropTubesideTxt, "14.5")
+        TypeInto(calc.foulingResistanceTxt, "0.001")
+        Assert.Throws(Of MissingMemberException)(Sub() calc.caseDescTxt.Text = "Case A")
 
         Assert.Equal(25.4, CDbl(calc.TubeOD), 2)
         Assert.Equal(3.048, CDbl(calc.TubeLength), 3)
@@ -105,9 +105,9 @@ Public Class InputTests
 
         ' 100 mm is above the tube OD limit of 42 mm, and the wall thickness stays empty. The first
         ' check of PerformValidation throws, so no field is marked and Calculate keeps its state.
-        Assert.IsType(Of MissingMemberException)(TypeInto(calc.txtTemper7, "100"))
-        Assert.Equal(String.Empty, calc.ErrorProvider1.GetError(calc.txtTemper7))
-        Assert.Equal(String.Empty, calc.ErrorProvider1.GetError(calc.txtPress7))
+        Assert.IsType(Of MissingMemberException)(TypeInto(calc.TubeODTxt, "100"))
+        Assert.Equal(String.Empty, calc.ErrorProvider1.GetError(calc.TubeODTxt))
+        Assert.Equal(String.Empty, calc.ErrorProvider1.GetError(calc.WallThicknessTxt))
         Assert.False(Main.CalculationButtonsEnabled)
     End Sub
 
@@ -116,30 +116,30 @@ Public Class InputTests
     <Fact>
     Public Sub ClickingAUnitLabelFindsNoValueBoxAndLeavesTheField()
         Dim calc = NewCalc()
-        TypeInto(calc.txtTemper7, "25")
-        Dim unitShown = calc.Label77.Text
+        TypeInto(calc.TubeODTxt, "25")
+        Dim unitShown = calc.TubeODUnitsLbl.Text
 
         ' EditLabelValue looks for a box named as the label less Prefix plus "_"; the value boxes
         ' carry the names ParseInputValues compares, so the pairing finds none.
         Using closer As New DialogCloser()
-            Raise(calc.Label77, "OnClick", EventArgs.Empty)
+            Raise(calc.TubeODUnitsLbl, "OnClick", EventArgs.Empty)
             ' The missing-component message alone: the click ends there.
             Assert.Single(closer.Texts)
         End Using
-        Assert.Equal("25", calc.txtTemper7.Text)
-        Assert.Equal(unitShown, calc.Label77.Text)
+        Assert.Equal("25", calc.TubeODTxt.Text)
+        Assert.Equal(unitShown, calc.TubeODUnitsLbl.Text)
         Assert.Equal(25.0, CDbl(calc.TubeOD), 3)
     End Sub
 
     <Fact>
     Public Sub TheUnitDialogConvertsTheStoredKilopascalsToThePickedUnit()
         Dim calc = NewCalc()
-        TypeInto(calc.KeyTextBox39, "250")
+        TypeInto(calc.allowedPresDropTubesideTxt, "250")
         Dim dialog As New hitransp.UnitConverterDialog(calc)
 
         ' As EditLabelValue calls it, with the box name under which ReadCalcFormValue knows the
         ' allowable pressure drop.
-        dialog.InitializeUnits(hitransp.StringTable.GetString(-1645766963), calc.EventLabel34.Text, CStr(calc.EventLabel34.Tag), 250)
+        dialog.InitializeUnits(hitransp.StringTable.GetString(-1645766963), calc.allowedPresDropTubesideUnitsLbl.Text, CStr(calc.allowedPresDropTubesideUnitsLbl.Tag), 250)
         dialog.ComboBox1.Text = hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.SI_bar)
         Raise(dialog.ConvertButtonCmd, "OnClick", EventArgs.Empty)
 
@@ -157,16 +157,16 @@ Public Class InputTests
         Assert.IsType(Of MissingMemberException)(ChooseUnits(Main.FullTtMenuItem, "Reset values", texts))
 
         Assert.Equal(hitransp.UnitConversion.UnitSystemNames(1), calc.UnitsPerCalc)
-        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_in), calc.Label77.Text)
-        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_ft), calc.Label75.Text)
-        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_F), calc.EventLabel36.Text)
-        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_psi), calc.EventLabel34.Text)
+        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_in), calc.TubeODUnitsLbl.Text)
+        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_ft), calc.TubeLengthUnitsLbl.Text)
+        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_F), calc.inletTempUnitsLbl.Text)
+        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.ENG_psi), calc.allowedPresDropTubesideUnitsLbl.Text)
     End Sub
 
     <Fact>
     Public Sub ConvertingTheUnitSystemKeepsEachValuesSizeButCannotRewriteTheFields()
         Dim calc = NewCalc()
-        TypeInto(calc.txtTemper7, "25")
+        TypeInto(calc.TubeODTxt, "25")
         Dim texts As New List(Of String)
 
         Assert.IsType(Of MissingMemberException)(ChooseUnits(Main.ToolStripMenuItem24, "Convert values", texts))
@@ -177,8 +177,8 @@ Public Class InputTests
         ' none: each group of labels ends in an error message, and box and label stay in millimetres.
         Assert.NotEmpty(texts)
         Assert.All(texts, Sub(t) Assert.StartsWith("Error!", t))
-        Assert.Equal("25", calc.txtTemper7.Text)
-        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.SI_mm), calc.Label77.Text)
+        Assert.Equal("25", calc.TubeODTxt.Text)
+        Assert.Equal(hitransp.UnitConversion.UnitCodeToName(hitransp.UnitConversion.UnitCode.SI_mm), calc.TubeODUnitsLbl.Text)
     End Sub
 
     ' Wall temperature and wall viscosity
@@ -187,18 +187,18 @@ Public Class InputTests
     Public Sub TheOptionsSwitchTheWallFieldsBetweenUserAndProgramValues()
         Dim calc = NewCalc()
 
-        Assert.Throws(Of MissingMemberException)(Sub() calc.CheckRadio48.PerformClick())
+        Assert.Throws(Of MissingMemberException)(Sub() calc.wallTempProgSetOpt.PerformClick())
         Assert.True(calc.ProcessOptWalltempProgramSet)
-        Assert.True(calc.Group16.Enabled)
-        Assert.True(calc.Group20.Enabled)
-        Assert.True(calc.KeyTextBox46.ReadOnly)
-        Assert.True(calc.KeyTextBox45.ReadOnly)
+        Assert.True(calc.wallTempPanel1.Enabled)
+        Assert.True(calc.wallTempPanel2.Enabled)
+        Assert.True(calc.inletWallTempTxt.ReadOnly)
+        Assert.True(calc.outletWallTempTxt.ReadOnly)
         ' ValidateAndComputeTubeside would fill in the wall temperatures, but it stops at its first check.
-        Assert.Equal(String.Empty, calc.KeyTextBox46.Text)
+        Assert.Equal(String.Empty, calc.inletWallTempTxt.Text)
 
-        Assert.Throws(Of MissingMemberException)(Sub() calc.RadioButtonA.PerformClick())
+        Assert.Throws(Of MissingMemberException)(Sub() calc.wallViscoUserSetOpt.PerformClick())
         Assert.False(calc.PropOptWallViscoProgramset)
-        Assert.False(calc.TextBoxJ.ReadOnly)
-        Assert.False(calc.TextBoxI.ReadOnly)
+        Assert.False(calc.fluidViscWallInletTxt.ReadOnly)
+        Assert.False(calc.fluidViscWallOutletTxt.ReadOnly)
     End Sub
 End Class

@@ -81,16 +81,16 @@ Public Class MainWindowTests
             For page = 1 To 6
                 calc.MoveNextTab()
             Next
-            Assert.True(calc.TextBoxK.Focus())
-            calc.TextBoxK.Text = "Case A"
-            calc.TextBoxK.SelectAll()
+            Assert.True(calc.contactNameTxt.Focus())
+            calc.contactNameTxt.Text = "Case A"
+            calc.contactNameTxt.SelectAll()
 
             main.ToolStripMenuItem20.PerformClick()
             Assert.Equal("Case A", Clipboard.GetText())
             main.ToolStripMenuItem19.PerformClick()
-            Assert.Equal("", calc.TextBoxK.Text)
+            Assert.Equal("", calc.contactNameTxt.Text)
             main.ToolStripMenuItem21.PerformClick()
-            Assert.Equal("Case A", calc.TextBoxK.Text)
+            Assert.Equal("Case A", calc.contactNameTxt.Text)
         End Using
     End Sub
 
