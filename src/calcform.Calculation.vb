@@ -30,60 +30,60 @@ Partial Public Class calcform
 
         ' Every check runs even after one fails, so each bad box gets its own error mark. The flag
         ' only collects the result.
-        If Utilities.ValidateAboveZero(Me.fluidNameTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.fluidNameTxt, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.totalFlowRateTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.totalFlowRateTxt, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.totalFlowRateTxt, Me.TotalFlowRate, Me.ErrProvInputData) = False Then
-            flagGeometryWrongData = True
-        End If
-
-        If Utilities.ValidateAboveZero(Me.inletTempTxt, Me.ErrProvInputData) = False Then
-            flagGeometryWrongData = True
-        End If
-        If Utilities.ValidateNumeric(Me.inletTempTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.totalFlowRateTxt, Me.TotalFlowRate, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
 
-        If Utilities.ValidateAboveZero(Me.outletTempTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.inletTempTxt, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidateNumeric(Me.outletTempTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateNumeric(Me.inletTempTxt, Me.ErrorProvider1) = False Then
+            flagGeometryWrongData = True
+        End If
+
+        If Utilities.ValidateAboveZero(Me.outletTempTxt, Me.ErrorProvider1) = False Then
+            flagGeometryWrongData = True
+        End If
+        If Utilities.ValidateNumeric(Me.outletTempTxt, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
 
         If ProcessOptWalltempProgramSet = True Then
-            If Utilities.ValidateAboveZero(Me.tubesideHTCTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.tubesideHTCTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidatePositive(Me.tubesideHTCTxt, Me.TubesideHTC, Me.ErrProvInputData) = False Then
-                flagGeometryWrongData = True
-            End If
-
-            If Utilities.ValidateAboveZero(Me.shellsideHTCTxt, Me.ErrProvInputData) = False Then
-                flagGeometryWrongData = True
-            End If
-            If Utilities.ValidatePositive(Me.shellsideHTCTxt, Me.ShellsideHTC, Me.ErrProvInputData) = False Then
+            If Utilities.ValidatePositive(Me.tubesideHTCTxt, Me.TubesideHTC, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.foulingResistanceTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.shellsideHTCTxt, Me.ErrorProvider1) = False Then
+                flagGeometryWrongData = True
+            End If
+            If Utilities.ValidatePositive(Me.shellsideHTCTxt, Me.ShellsideHTC, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.inletTempShellTxt, Me.ErrProvInputData) = False Then
-                flagGeometryWrongData = True
-            End If
-            If Utilities.ValidateNumeric(Me.inletTempShellTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.foulingResistanceTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.outletTempShellTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.inletTempShellTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidateNumeric(Me.outletTempShellTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateNumeric(Me.inletTempShellTxt, Me.ErrorProvider1) = False Then
+                flagGeometryWrongData = True
+            End If
+
+            If Utilities.ValidateAboveZero(Me.outletTempShellTxt, Me.ErrorProvider1) = False Then
+                flagGeometryWrongData = True
+            End If
+            If Utilities.ValidateNumeric(Me.outletTempShellTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
 
@@ -99,18 +99,18 @@ Partial Public Class calcform
                         ' The boxes are the hand-off: the wallTempUserSetOpt checks further down
                         ' validate these same two boxes, so this must come before them.
                         Me.inletWallTempTxt.Text = CStr(walltempinlet)
-                        Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
+                        Me.outletWallTempTxt.Text = CStr(walltempoutlet)
                         ParseInputValues(Me.inletWallTempTxt)
-                        ParseInputValues(Me.txbxProcessOptOutletWallTemp)
+                        ParseInputValues(Me.outletWallTempTxt)
                     Case "Counter-Current Flow"
                         Dim walltempinlet As Single
                         walltempinlet = CSng(Utilities.GetPropertyAt(Me.InletTempTubeside, Me.OutletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.inletWallTempUnitsLbl.Text)))
                         Dim walltempoutlet As Single
                         walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, Me.InletTempShellside, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.outletWallTempUnitsLbl.Text)))
                         Me.inletWallTempTxt.Text = CStr(walltempinlet)
-                        Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
+                        Me.outletWallTempTxt.Text = CStr(walltempoutlet)
                         ParseInputValues(Me.inletWallTempTxt)
-                        ParseInputValues(Me.txbxProcessOptOutletWallTemp)
+                        ParseInputValues(Me.outletWallTempTxt)
                     Case "Crossflow"
                         Dim temp As Single
                         ' Crossflow uses the mean shellside temperature at both ends: 80 and 60
@@ -121,9 +121,9 @@ Partial Public Class calcform
                         Dim walltempoutlet As Single
                         walltempoutlet = CSng(Utilities.GetPropertyAt(Me.OutletTempTubeside, temp, Me.TubesideHTC, Me.ShellsideHTC, UnitConversion.ParseUnitCode(Me.outletWallTempUnitsLbl.Text)))
                         Me.inletWallTempTxt.Text = CStr(walltempinlet)
-                        Me.txbxProcessOptOutletWallTemp.Text = CStr(walltempoutlet)
+                        Me.outletWallTempTxt.Text = CStr(walltempoutlet)
                         ParseInputValues(Me.inletWallTempTxt)
-                        ParseInputValues(Me.txbxProcessOptOutletWallTemp)
+                        ParseInputValues(Me.outletWallTempTxt)
                     ' An unrecognised flow direction leaves both wall temperature boxes as they
                     ' were.
                     Case Else
@@ -133,48 +133,48 @@ Partial Public Class calcform
                 ' Clear the boxes rather than keep wall temperatures worked out from earlier
                 ' inputs.
                 Me.inletWallTempTxt.Text = Nothing
-                Me.txbxProcessOptOutletWallTemp.Text = Nothing
+                Me.outletWallTempTxt.Text = Nothing
                 ParseInputValues(Me.inletWallTempTxt)
-                ParseInputValues(Me.txbxProcessOptOutletWallTemp)
+                ParseInputValues(Me.outletWallTempTxt)
             End If
         Else
             ' These five inputs only feed the wall temperature calculation, so error marks from an
             ' earlier program-set pass are cleared.
-            Me.ErrProvInputData.SetError(tubesideHTCTxt, String.Empty)
-            Me.ErrProvInputData.SetError(shellsideHTCTxt, String.Empty)
-            Me.ErrProvInputData.SetError(foulingResistanceTxt, String.Empty)
-            Me.ErrProvInputData.SetError(inletTempShellTxt, String.Empty)
-            Me.ErrProvInputData.SetError(outletTempShellTxt, String.Empty)
+            Me.ErrorProvider1.SetError(tubesideHTCTxt, String.Empty)
+            Me.ErrorProvider1.SetError(shellsideHTCTxt, String.Empty)
+            Me.ErrorProvider1.SetError(foulingResistanceTxt, String.Empty)
+            Me.ErrorProvider1.SetError(inletTempShellTxt, String.Empty)
+            Me.ErrorProvider1.SetError(outletTempShellTxt, String.Empty)
         End If
 
         ' Wall temperatures are checked only when wallTempUserSetOpt is selected; otherwise their error
         ' marks are cleared.
         If Me.wallTempUserSetOpt.Checked = True Then
-            If Utilities.ValidateAboveZero(Me.inletWallTempTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.inletWallTempTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidateNumeric(Me.inletWallTempTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateNumeric(Me.inletWallTempTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidateAboveZero(Me.txbxProcessOptOutletWallTemp, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.outletWallTempTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
-            If Utilities.ValidateNumeric(Me.txbxProcessOptOutletWallTemp, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateNumeric(Me.outletWallTempTxt, Me.ErrorProvider1) = False Then
                 flagGeometryWrongData = True
             End If
         Else
-            ErrProvInputData.SetError(inletWallTempTxt, String.Empty)
-            ErrProvInputData.SetError(txbxProcessOptOutletWallTemp, String.Empty)
+            ErrorProvider1.SetError(inletWallTempTxt, String.Empty)
+            ErrorProvider1.SetError(outletWallTempTxt, String.Empty)
         End If
 
-        If Utilities.ValidateAboveZero(Me.allowedPresDropTubesideTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.allowedPresDropTubesideTxt, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.allowedPresDropTubesideTxt, Me.AllowTubesidePresDrop, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.allowedPresDropTubesideTxt, Me.AllowTubesidePresDrop, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
 
-        If Utilities.ValidateAboveZero(Me.foulingTendencyCombobox, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.foulingTendencyCombobox, Me.ErrorProvider1) = False Then
             flagGeometryWrongData = True
         End If
 
@@ -197,52 +197,52 @@ Partial Public Class calcform
     Private Function ValidateFluidProperties() As Boolean
         '---------------------------------------------------------------------
         Dim flagPhysicalWrongData As Boolean = False
-        If Utilities.ValidateAboveZero(Me.tubesideInletDensityTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletDensityTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideInletDensityTxt, Me.DensityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletDensityTxt, Me.DensityInlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.tubesideInletConductTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletConductTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideInletConductTxt, Me.ConductivityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletConductTxt, Me.ConductivityInlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.tubesideInletSpecHeatTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletSpecHeatTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideInletSpecHeatTxt, Me.SpecificHeatInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletSpecHeatTxt, Me.SpecificHeatInlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.tubesideInletFluidViscTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideInletFluidViscTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideInletFluidViscTxt, Me.FluidViscosityInlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideInletFluidViscTxt, Me.FluidViscosityInlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.tubesideOutletDensityTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletDensityTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideOutletDensityTxt, Me.DensityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletDensityTxt, Me.DensityOutlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.tubesideOutletConductTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletConductTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideOutletConductTxt, Me.ConductivityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletConductTxt, Me.ConductivityOutlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.tubesideOutletSpecHeatTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletSpecHeatTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideOutletSpecHeatTxt, Me.SpecificHeatOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletSpecHeatTxt, Me.SpecificHeatOutlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidateAboveZero(Me.tubesideOutletFluidViscTxt, Me.ErrProvInputData) = False Then
+        If Utilities.ValidateAboveZero(Me.tubesideOutletFluidViscTxt, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
-        If Utilities.ValidatePositive(Me.tubesideOutletFluidViscTxt, Me.FluidViscosityOutlet, Me.ErrProvInputData) = False Then
+        If Utilities.ValidatePositive(Me.tubesideOutletFluidViscTxt, Me.FluidViscosityOutlet, Me.ErrorProvider1) = False Then
             flagPhysicalWrongData = True
         End If
         ' Wall viscosities are computed only when all eight property checks passed and both wall
@@ -250,7 +250,7 @@ Partial Public Class calcform
         If Me.PropOptWallViscoProgramset = True Then
             ' The numeric test is on the box text, but the call reads InletWallTemp and
             ' OutletTempWall. Those fields need to hold the same values as the boxes.
-            If flagPhysicalWrongData = False And IsNumeric(Me.inletWallTempTxt.Text) And IsNumeric(Me.txbxProcessOptOutletWallTemp.Text) Then
+            If flagPhysicalWrongData = False And IsNumeric(Me.inletWallTempTxt.Text) And IsNumeric(Me.outletWallTempTxt.Text) Then
                 Me.fluidViscWallInletTxt.Text = CStr(Utilities.GetViscosityByFluidCode(Me.FluidViscosityInlet, Me.FluidViscosityOutlet, Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, fluidViscWallInletUnitsLbl.Text))
 
                 Me.fluidViscWallOutletTxt.Text = CStr(Utilities.GetViscosityByFluidCode(Me.FluidViscosityInlet, Me.FluidViscosityOutlet, Me.InletTempTubeside, Me.OutletTempTubeside, Me.OutletTempWall, fluidViscWallOutletUnitsLbl.Text))
@@ -264,22 +264,22 @@ Partial Public Class calcform
         ' Typed wall viscosities are checked; computed ones are not, and their error marks are
         ' cleared instead.
         If Me.PropOptWallViscoProgramset = False Then
-            If Utilities.ValidateAboveZero(Me.fluidViscWallInletTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.fluidViscWallInletTxt, Me.ErrorProvider1) = False Then
                 flagPhysicalWrongData = True
             End If
-            If Utilities.ValidatePositive(Me.fluidViscWallInletTxt, Me.FluidViscoWallInlet, Me.ErrProvInputData) = False Then
+            If Utilities.ValidatePositive(Me.fluidViscWallInletTxt, Me.FluidViscoWallInlet, Me.ErrorProvider1) = False Then
                 flagPhysicalWrongData = True
             End If
 
-            If Utilities.ValidateAboveZero(Me.fluidViscWallOutletTxt, Me.ErrProvInputData) = False Then
+            If Utilities.ValidateAboveZero(Me.fluidViscWallOutletTxt, Me.ErrorProvider1) = False Then
                 flagPhysicalWrongData = True
             End If
-            If Utilities.ValidatePositive(Me.fluidViscWallOutletTxt, Me.FluidViscoWallOutlet, Me.ErrProvInputData) = False Then
+            If Utilities.ValidatePositive(Me.fluidViscWallOutletTxt, Me.FluidViscoWallOutlet, Me.ErrorProvider1) = False Then
                 flagPhysicalWrongData = True
             End If
         Else
-            Me.ErrProvInputData.SetError(fluidViscWallInletTxt, String.Empty)
-            Me.ErrProvInputData.SetError(fluidViscWallOutletTxt, String.Empty)
+            Me.ErrorProvider1.SetError(fluidViscWallInletTxt, String.Empty)
+            Me.ErrorProvider1.SetError(fluidViscWallOutletTxt, String.Empty)
         End If
 
         ' The license tree node shows the same pass or fail state as the return value.
@@ -335,7 +335,7 @@ Partial Public Class calcform
                         Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube,
                         U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet,
                         Me.ConductivityOutlet, Me.NozzlePresDrop,
-                        Me.rbtnSI.Checked, Me.txbxReynPrandtlNusselt.Text,
+                        Me.RatingModeChk.Checked, Me.hitranpartnumTxt.Text,
                         Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
             Me.GetImageListProvider.ShowResults()
 
@@ -375,7 +375,7 @@ Partial Public Class calcform
                 Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube,
                 U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet,
                 Me.ConductivityOutlet, Me.NozzlePresDrop,
-                Me.rbtnSI.Checked, Utilities.PadToFiftyChars(Me.txbxReynPrandtlNusselt.Text),
+                Me.RatingModeChk.Checked, Utilities.PadToFiftyChars(Me.hitranpartnumTxt.Text),
                 Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
         Me.GetImageListProvider.UpdateResults()
 
@@ -386,7 +386,7 @@ Partial Public Class calcform
             Dim flagindexcheckinput As Integer = 1
             While flagindexcheckinput <= 2
                 ValidateAndComputeTubeside()
-                Me.GetImageListProvider.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop, Me.TotalFlowRate, U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet, Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube, U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet, Me.ConductivityOutlet, Me.NozzlePresDrop, Me.rbtnSI.Checked, Utilities.PadToFiftyChars(Me.txbxReynPrandtlNusselt.Text), Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
+                Me.GetImageListProvider.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop, Me.TotalFlowRate, U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet, Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube, U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet, Me.ConductivityOutlet, Me.NozzlePresDrop, Me.RatingModeChk.Checked, Utilities.PadToFiftyChars(Me.hitranpartnumTxt.Text), Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
                 Me.GetImageListProvider.UpdateResults()
                 flagindexcheckinput = flagindexcheckinput + 1
             End While

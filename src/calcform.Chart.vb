@@ -58,18 +58,18 @@ Partial Public Class calcform
             message &= vbLf & targetText
             message &= vbLf & shortRunText
             message &= vbLf & noDeletedText
-            GetResultsTextBox().ForeColor = Color.Red
+            RecommendationsTxt().ForeColor = Color.Red
         ElseIf status = 52 Then
             message = freeBoardText & vbLf
             message &= vbLf & depthText
-            GetResultsTextBox().ForeColor = Color.Red
+            RecommendationsTxt().ForeColor = Color.Red
         ElseIf status = 0 Then
             message = integrityText & vbLf
             message &= vbLf & blankText
-            GetResultsTextBox().ForeColor = Color.Green
+            RecommendationsTxt().ForeColor = Color.Green
         End If
         ' This is always written, so each call replaces the previous status text.
-        GetResultsTextBox().Text = message
+        RecommendationsTxt().Text = message
 
     End Sub
 
@@ -135,20 +135,20 @@ Partial Public Class calcform
 
                 ' The tooltip is only set when the text changes, so repeated moves over the same
                 ' spot leave it as it is.
-                If GetChartToolTip().GetToolTip(Pego1()) <> tipText Then
-                    GetChartToolTip().SetToolTip(Pego1(), tipText)
+                If ToolTip1().GetToolTip(Pego1()) <> tipText Then
+                    ToolTip1().SetToolTip(Pego1(), tipText)
                 End If
 
             ElseIf hotSpotKind = 1 Then
                 tipText = "Subset Label: " & CType(Pego1().PeString, TextItems).SubsetLabels(CInt(data1))
-                GetChartToolTip().SetToolTip(Pego1(), tipText)
+                ToolTip1().SetToolTip(Pego1(), tipText)
 
             ElseIf hotSpotKind = 2 Then
                 tipText = "Point Label: " & CType(Pego1().PeString, TextItems).PointLabels(CInt(data1))
-                GetChartToolTip().SetToolTip(Pego1(), tipText)
+                ToolTip1().SetToolTip(Pego1(), tipText)
             Else
                 'If no text area popup then remove all Tooltips from the graph
-                GetChartToolTip().RemoveAll()
+                ToolTip1().RemoveAll()
             End If
         Catch ex As Exception
             ' Any exception from the chart calls is shown in a modal box instead of leaving the
@@ -246,8 +246,8 @@ Partial Public Class calcform
                     ' The form is maximized before the host is measured, so the chart takes the
                     ' host's size after the state change. The chart keeps a 30 px vertical and 15
                     ' px horizontal margin, so an 800x600 host gives a 785x570 chart.
-                    Pego1().Height = GetChartHost().Height - 30
-                    Pego1().Width = GetChartHost().Width - 15
+                    Pego1().Height = CalcTab().Height - 30
+                    Pego1().Width = CalcTab().Width - 15
                     Pego1().Location = New Point(0, 0)
                     Pego1().PeFont.FontSize = FontSize.Large
                 Else
@@ -263,8 +263,8 @@ Partial Public Class calcform
                 'Sets the form to the maximized window state
                 Me.WindowState = FormWindowState.Maximized
                 'Sets the graph height and width
-                Pego1().Height = GetChartHost().Height - 30
-                Pego1().Width = GetChartHost().Width - 15
+                Pego1().Height = CalcTab().Height - 30
+                Pego1().Width = CalcTab().Width - 15
                 Pego1().Location = New Point(0, 0)
                 Pego1().PeFont.FontSize = FontSize.Large
             ' Restoring never changes WindowState, so the form stays maximized and only the chart
@@ -306,18 +306,18 @@ Partial Public Class calcform
         ' False and True, and exactly one runs.
         Dim collapsedState As Boolean = True
 
-        Select Case GetChartSplitter().Panel1Collapsed
+        Select Case SplitContainer1().Panel1Collapsed
             Case False
-                GetChartInfoLabel().Text = "Background charts were deselected"
-                GetChartSplitter().Panel1Collapsed = True
+                ShrinkMenuCmd().Text = "Background charts were deselected"
+                SplitContainer1().Panel1Collapsed = True
                 ' The label is brought to the front only when collapsing, so it is not hidden
                 ' behind the remaining panel.
-                GetChartInfoLabel().BringToFront()
+                ShrinkMenuCmd().BringToFront()
                 Exit Sub
 
             Case collapsedState
-                GetChartInfoLabel().Text = "Background charts were selected"
-                GetChartSplitter().Panel1Collapsed = False
+                ShrinkMenuCmd().Text = "Background charts were selected"
+                SplitContainer1().Panel1Collapsed = False
 
                 Exit Sub
         End Select

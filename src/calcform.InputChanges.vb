@@ -32,26 +32,26 @@ Partial Public Class calcform
             Case "TextBox_HitNum_RemarksSpec"
                 RemarksSpec = Me.RemarksTxt.Text
             Case "TextBox_BundleType"
-                BundleType = Me.TextBox_BundleType.Text
+                BundleType = Me.BundleTypeCombo.Text
                 'numeric variable case checking update
             Case "NumberComboBox_TubePassBundle"
                 ' IsNumeric accepts forms like "2.5" or "1e3". CInt then rounds half to even, so
                 ' "2.5" gives 2 and "1e3" gives 1000. Text beyond the Integer range passes
                 ' IsNumeric but makes CInt throw.
-                If IsNumeric(Me.NumberComboBox_TubePassBundle.Text) Then
-                    NumTubePassesBundle = CInt(Me.NumberComboBox_TubePassBundle.Text)
+                If IsNumeric(Me.NoTubePassPerBundleTxt.Text) Then
+                    NumTubePassesBundle = CInt(Me.NoTubePassPerBundleTxt.Text)
                 Else
                     ' Empty or non-numeric text stores 0 rather than keeping the previous count.
                     NumTubePassesBundle = 0
                 End If
                 ' This copies the raw combo text, not the parsed value. An entry such as "abc"
                 ' appears as typed in the nozzle-detail box while NumTubePassesBundle holds 0.
-                Me.PassesPerBundleCalcTxt.Text = Me.NumberComboBox_TubePassBundle.Text
+                Me.PassesPerBundleCalcTxt.Text = Me.NoTubePassPerBundleTxt.Text
             Case "ComboBox_Normal_Total_Tubes_Bundle"
                 ' This follows the same rule as the tube passes: CInt for numeric text, 0
                 ' otherwise.
-                If IsNumeric(Me.ComboBox_Normal_Total_Tubes_Bundle.Text) Then
-                    TotalTubesBundle = CInt(Me.ComboBox_Normal_Total_Tubes_Bundle.Text)
+                If IsNumeric(Me.TotalTubesPerBundleTxt.Text) Then
+                    TotalTubesBundle = CInt(Me.TotalTubesPerBundleTxt.Text)
                 Else
                     TotalTubesBundle = 0
                 End If
@@ -61,7 +61,7 @@ Partial Public Class calcform
             Case "TextBox_MaterialRequired"
                 MaterialRequired = Me.materialCombobox.Text
             Case "TextBox_Shellside_FlowDirection"
-                ShellsideFlowDirection = Me.TextBox_Shellside_FlowDirection.Text
+                ShellsideFlowDirection = Me.shellsideFlowCombobox.Text
             Case "TextBox_Fouling_Tendency"
                 FoulingTendency = Me.foulingTendencyCombobox.Text
             Case "TextBox_FoulingType"
@@ -115,7 +115,7 @@ Partial Public Class calcform
 
             Me.RemarksTxt.Text = RemarksSpec
 
-            Me.TextBox_BundleType.Text = BundleType
+            Me.BundleTypeCombo.Text = BundleType
 
             Me.materialCombobox.Text = MaterialRequired
 
@@ -159,7 +159,7 @@ Partial Public Class calcform
 
             If Not String.IsNullOrEmpty(OutletTempWall_Units) Then Me.outletWallTempUnitsLbl.Text = OutletTempWall_Units
             'flow direction 
-            Me.TextBox_Shellside_FlowDirection.Text = ShellsideFlowDirection
+            Me.shellsideFlowCombobox.Text = ShellsideFlowDirection
             ' shell side htc
             Me.shellsideHTCTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(30, ShellsideHTC_Units, ShellsideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
 
@@ -169,7 +169,7 @@ Partial Public Class calcform
 
             If Not String.IsNullOrEmpty(TubesideHTC_Units) Then Me.tubesideHTCUnitsLbl.Text = TubesideHTC_Units
             ' tubepasses bundle
-            Me.NumberComboBox_TubePassBundle.Text = CStr(NumTubePassesBundle)
+            Me.NoTubePassPerBundleTxt.Text = CStr(NumTubePassesBundle)
             'tube od
             Me.TubeODTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(1, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength))
 
@@ -179,7 +179,7 @@ Partial Public Class calcform
 
             If Not String.IsNullOrEmpty(WallThickness_Units) Then Me.wallThicknessUnitsLbl.Text = WallThickness_Units
             'total tubes bundle
-            Me.ComboBox_Normal_Total_Tubes_Bundle.Text = CStr(TotalTubesBundle)
+            Me.TotalTubesPerBundleTxt.Text = CStr(TotalTubesBundle)
             'tubes lengths
             Me.TubeLengthTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(4, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength))
 

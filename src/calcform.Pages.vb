@@ -18,10 +18,10 @@ Partial Public Class calcform
 
         ' The image list is assigned before any nodes are added. Each node uses the same index
         ' for normal and selected images, so its icon does not change when it is selected.
-        NewTreeView.ImageList = ImageList1
-        NewTreeView.Nodes.Clear()
+        TreeView1.ImageList = ImageList1
+        TreeView1.Nodes.Clear()
 
-        With NewTreeView.Nodes
+        With TreeView1.Nodes
             ' The first argument is the node key, which becomes the node's Name. ShowTab and
             ' the help lookup match against these keys, so changing a key here means changing
             ' them there too.
@@ -45,7 +45,7 @@ Partial Public Class calcform
             _wallTempNode = .Add(StringTable.GetString(-1645764647), StringTable.GetString(-1645764055), 10, 10)
             _fluidNode = .Add(StringTable.GetString(-1645765271), StringTable.GetString(-1645765222), 12, 12)
         End With
-        NewTreeView.ExpandAll()
+        TreeView1.ExpandAll()
 
     End Sub
 
@@ -76,7 +76,7 @@ Partial Public Class calcform
         ' A node whose name has no case here, such as the fluid node, gets no help. The
         ' results node shares the properties topic, and the process node shares the calc
         ' topic.
-        Select Case NewTreeView.SelectedNode.Name
+        Select Case TreeView1.SelectedNode.Name
             Case StringTable.GetString(-1645770796)
                 Help.ShowHelp(Me.ActiveControl, StringTable.GetString(-1645763946))
             Case StringTable.GetString(-1645764096)
@@ -131,7 +131,7 @@ Partial Public Class calcform
 
         ' An empty Color means no colour was saved, so the designer colour is kept.
         If Not My.Settings.FormColour.IsEmpty Then Me.BackColor = My.Settings.FormColour
-        If Not My.Settings.TreeViewColour.IsEmpty Then Me.NewTreeView.BackColor = My.Settings.TreeViewColour
+        If Not My.Settings.TreeViewColour.IsEmpty Then Me.TreeView1.BackColor = My.Settings.TreeViewColour
 
         ' Lower levels grant more. Levels 1 to 3 get the test-run strip, and only level 1 also
         ' gets showGraphCmd, an editable TAN box and the calc tool strip.
@@ -202,15 +202,15 @@ Partial Public Class calcform
 
         ' The tab control is hidden while pages are cleared and re-added, so the rebuild is
         ' not seen page by page.
-        SpecificationTabControl.Visible = False
+        TabControl1.Visible = False
         ' All pages are added so that the formatting walk below reaches every page's controls.
         ' ShowTab then cuts the control back to the one page.
         AddTabPages()
-        LocalizeControls(Me.SpecificationTabControl)
+        LocalizeControls(Me.TabControl1)
 
         ShowTab(tstr)
 
-        SpecificationTabControl.Visible = True
+        TabControl1.Visible = True
 
     End Sub
 
@@ -220,14 +220,14 @@ Partial Public Class calcform
 
         Dim tstr = GetLastTabName()
 
-        SpecificationTabControl.Visible = False
+        TabControl1.Visible = False
         AddTabPages()
 
-        FormatTaggedControls(Me.SpecificationTabControl)
+        FormatTaggedControls(Me.TabControl1)
 
         ShowTab(tstr)
 
-        SpecificationTabControl.Visible = True
+        TabControl1.Visible = True
 
     End Sub
     Public Property SavedYet As Boolean
@@ -248,11 +248,11 @@ Partial Public Class calcform
     End Property
 
     Private Sub OnTreeNodeSelected(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeView1.AfterSelect
-        ShowTab(NewTreeView.SelectedNode.Name.ToString)
+        ShowTab(TreeView1.SelectedNode.Name.ToString)
 
         _selectedNode = e.Node
         ' Focus goes back to the tree after the page swap.
-        NewTreeView.Focus()
+        TreeView1.Focus()
 
     End Sub
 
@@ -270,8 +270,8 @@ Partial Public Class calcform
 
         Dim currenttext As String = String.Empty
         Dim j As Integer = 0
-        While j <= SpecificationTabControl.TabPages.Count - 1
-            currenttext = SpecificationTabControl.TabPages(j).Name
+        While j <= TabControl1.TabPages.Count - 1
+            currenttext = TabControl1.TabPages(j).Name
             j = j + 1
         End While
         GetLastTabName = currenttext
@@ -300,7 +300,7 @@ Partial Public Class calcform
 
     Public Sub MoveNextTab()
 
-        Dim currentTab = SpecificationTabControl.SelectedTab.Name
+        Dim currentTab = TabControl1.SelectedTab.Name
         Dim j As Integer
         ' FindTabIndex has no return type, so it returns Object, and this comparison is late
         ' bound. A found index of 0 compares equal to Nothing and is skipped, which is
@@ -321,7 +321,7 @@ Partial Public Class calcform
 
     Public Sub MovePreviousTab()
 
-        Dim currentTab = SpecificationTabControl.SelectedTab.Name
+        Dim currentTab = TabControl1.SelectedTab.Name
         Dim j As Integer
         If FindTabIndex(currentTab) <> Nothing Then
             j = FindTabIndex(currentTab)
@@ -343,22 +343,22 @@ Partial Public Class calcform
                     ' Each case clears the control first, so only one page is shown at a time.
                     ' If the Add throws after the Clear, the catch below runs and the control
                     ' is left with no page.
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(1))
-                    NewTreeView.SelectedNode = _rootNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(1))
+                    TreeView1.SelectedNode = _rootNode
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(False)
 
                 Case StringTable.GetString(-1645771704)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(2))
-                    NewTreeView.SelectedNode = _geometryNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(2))
+                    TreeView1.SelectedNode = _geometryNode
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(False)
 
 
                 Case StringTable.GetString(-1645771552)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(3))
-                    NewTreeView.SelectedNode = _processNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(3))
+                    TreeView1.SelectedNode = _processNode
                     ' Opening the process or hitran page with pending changes, while
                     ' calculation buttons are enabled, shows a warning and then recalculates
                     ' before the page is used.
@@ -369,30 +369,30 @@ Partial Public Class calcform
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(False)
 
                 Case StringTable.GetString(-1645770432)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(4))
-                    NewTreeView.SelectedNode = _resultsNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(4))
+                    TreeView1.SelectedNode = _resultsNode
                     ' The helper process is switched on for the results, enquiry, license and
                     ' wall-temperature pages. The other pages switch it off. Both only happen
                     ' when HasChecked is set.
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(True)
 
                 Case StringTable.GetString(-1645769332)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(5))
-                    NewTreeView.SelectedNode = _enquiryNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(5))
+                    TreeView1.SelectedNode = _enquiryNode
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(True)
 
                 Case StringTable.GetString(-1645767291)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(6))
-                    NewTreeView.SelectedNode = _licenseNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(6))
+                    TreeView1.SelectedNode = _licenseNode
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(True)
 
                 Case StringTable.GetString(-1645764911)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(7))
-                    NewTreeView.SelectedNode = _hitranNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(7))
+                    TreeView1.SelectedNode = _hitranNode
                     If _isDirty And My.Forms.mainform.CalculationButtonsEnabled Then
                         MessageBox.Show(StringTable.GetString(-1645762869), StringTable.GetString(-1645762753), MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         RunCalculation()
@@ -400,15 +400,15 @@ Partial Public Class calcform
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(False)
 
                 Case StringTable.GetString(-1645764647)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(8))
-                    NewTreeView.SelectedNode = _wallTempNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(8))
+                    TreeView1.SelectedNode = _wallTempNode
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(True)
 
                 Case StringTable.GetString(-1645765271)
-                    SpecificationTabControl.TabPages.Clear()
-                    SpecificationTabControl.TabPages.Add(_tabPages(9))
-                    NewTreeView.SelectedNode = _fluidNode
+                    TabControl1.TabPages.Clear()
+                    TabControl1.TabPages.Add(_tabPages(9))
+                    TreeView1.SelectedNode = _fluidNode
                     If Utilities.HasChecked = True Then ProcessMonitor.ToggleHelperProcess(False)
 
 
@@ -424,12 +424,12 @@ Partial Public Class calcform
 
     Private Sub AddTabPages()
         Try
-            SpecificationTabControl.TabPages.Clear()
+            TabControl1.TabPages.Clear()
 
             Dim intj As Integer
             ' Index 0 of _tabPages is skipped. Pages 1 to 9 are the ones ShowTab uses.
             For intj = 1 To _tabPages.Length - 1
-                SpecificationTabControl.TabPages.Add(_tabPages(intj))
+                TabControl1.TabPages.Add(_tabPages(intj))
             Next
 
 

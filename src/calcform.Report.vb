@@ -293,11 +293,11 @@ Partial Public Class calcform
         rptHeading = rptHeading & _
         StringTable.qa(-1645756331) & NumTubePassesBundle & StringTable.qa(-1645756299) & TotalTubesBundle & _
         StringTable.qa(-1645756275) & FluidName & StringTable.qa(-1645756208) & totalFlowRateUnitsLbl.Text & StringTable.qa(-1645756161) & totalFlowRateTxt.Text & _
-        StringTable.qa(-1645756183) & allowedPresDropTubesideUnitsLbl.Text & StringTable.qa(-1645756161) & allowedPresDropTubesideTxt.Text & StringTable.qa(-1645756159) & PressureUnit.Text & _
+        StringTable.qa(-1645756183) & allowedPresDropTubesideUnitsLbl.Text & StringTable.qa(-1645756161) & allowedPresDropTubesideTxt.Text & StringTable.qa(-1645756159) & PressureDropCalcUnitsLbl.Text & _
         StringTable.qa(-1645756161) & PressureDropCalcTxt.Text & StringTable.qa(-1645756072) & nozzlePresDropTubesideUnitsLbl.Text & StringTable.qa(-1645756089) & nozzlePresDropTubesideTxt.Text & _
-        StringTable.qa(-1645756046) & PressureUnit.Text & StringTable.qa(-1645756161) & _combinedPressureDrop & StringTable.qa(-1645756023) & inletTempUnitsLbl.Text & _
+        StringTable.qa(-1645756046) & PressureDropCalcUnitsLbl.Text & StringTable.qa(-1645756161) & _combinedPressureDrop & StringTable.qa(-1645756023) & inletTempUnitsLbl.Text & _
         StringTable.qa(-1645756161) & inletTempTxt.Text & StringTable.qa(-1645755986) & outletTempUnitsLbl.Text & StringTable.qa(-1645756161) & outletTempTxt.Text & _
-        StringTable.qa(-1645755964) & HtcUnit.Text & StringTable.qa(-1645756324) & TubesideHTCCalcTxt.Text & StringTable.qa(-1645754853) & foulingTendencyCombobox.Text & _
+        StringTable.qa(-1645755964) & TubesideHTCCalcUnitsLbl.Text & StringTable.qa(-1645756324) & TubesideHTCCalcTxt.Text & StringTable.qa(-1645754853) & foulingTendencyCombobox.Text & _
         StringTable.qa(-1645754823) & foulingResistanceUnitsLbl.Text & StringTable.qa(-1645754842) & foulingResistanceTxt.Text & StringTable.qa(-1645754798) & foulingTypeTxt.Text & _
         StringTable.qa(-1645754755)
 
@@ -374,15 +374,15 @@ Partial Public Class calcform
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & CUH14 & StringTable.qa(-1645761735)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645754442) & _passCount & StringTable.qa(-1645759219) & _reynoldsValue & StringTable.qa(-1645759219) & _columnCount & StringTable.qa(-1645761735)
         ' Stored pressures are converted from the symbol looked up for the stored value into the
-        ' unit selected in PressureUnit. The HTC rows below do the same with HtcUnit.
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645754429) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _fouling, UnitConversion.UnitKind.Pressure)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _outletPressure, UnitConversion.UnitKind.Pressure)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureUnit.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & PressureUnit.Text & StringTable.qa(-1645755370)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645755392) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), HtcUnit.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & HtcUnit.Text & StringTable.qa(-1645755370)
+        ' unit selected in PressureDropCalcUnitsLbl. The HTC rows below do the same with TubesideHTCCalcUnitsLbl.
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754429) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _fouling, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _outletPressure, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & PressureDropCalcUnitsLbl.Text & StringTable.qa(-1645755370)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755392) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & TubesideHTCCalcUnitsLbl.Text & StringTable.qa(-1645755370)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645755298) & CC1 & StringTable.qa(-1645759219) & CC2 & StringTable.qa(-1645759219) & CC3 & StringTable.qa(-1645761735)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645755288) & CH1 & StringTable.qa(-1645759219) & CH2 & StringTable.qa(-1645759219) & CH3 & StringTable.qa(-1645754755)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645755262)

@@ -122,16 +122,16 @@ Partial Public Class calcform
         HitranPartNum = GetImageListProvider.GetPartNumber()
 
         TubesideHTChiTRAN = GetImageListProvider.GetTubesideHTC()
-        TubesideHTCCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
+        TubesideHTCCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
 
         TotalPresDrophiTRAN = GetImageListProvider.GetTotalPresDrop()
-        PressureDropCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+        PressureDropCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureDropCalcUnitsLbl.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
         SyncDisplayedUnits()
 
         ' Both drops are treated as kPa and added before conversion. For example, a 12 kPa nozzle
         ' drop plus a 48 kPa bundle drop shows as 60 kPa.
-        TotalPDCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureUnitLabel.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
+        TotalPDCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureDropCalcUnitsLbl.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
         ' These provider results are passed in fixed pairs as the first arguments below. _fouling,
         ' _outletPressure and _totalPressureDrop feed the inlet, outlet and mean calls to
@@ -146,7 +146,7 @@ Partial Public Class calcform
         _totalPressureDrop = GetImageListProvider.GetTotalPresDrop()
         _inletCoefficient = GetImageListProvider.GetInletCoefficient()
         _conductDelta = GetImageListProvider.GetConductDelta()
-        _combinedPressureDrop = UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, TotalPresDrophiTRAN + NozzlePresDrop, UnitConversion.UnitKind.Pressure)
+        _combinedPressureDrop = UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, TotalPresDrophiTRAN + NozzlePresDrop, UnitConversion.UnitKind.Pressure)
 
         Dim FinalInwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_fouling, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
         FinalInwardTube = CSng(Math.Round(FinalInwardTube, Utilities.GetDecimalPlaceCode(FinalInwardTube)))
@@ -228,17 +228,17 @@ Partial Public Class calcform
         headerText = headerText.Replace(StringTable.GetString(-1645759065), totalFlowRateTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645759027), StringTable.GetString(-1645759249) & allowedPresDropTubesideUnitsLbl.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645758996), allowedPresDropTubesideTxt.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757943), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757943), StringTable.GetString(-1645759249) & PressureDropCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757910), PressureDropCalcTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757880), StringTable.GetString(-1645759249) & nozzlePresDropTubesideUnitsLbl.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757847), nozzlePresDropTubesideTxt.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757803), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757803), StringTable.GetString(-1645759249) & PressureDropCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757769), CStr(_combinedPressureDrop))
         headerText = headerText.Replace(StringTable.GetString(-1645757740), StringTable.GetString(-1645759249) & inletTempUnitsLbl.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757712), inletTempTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757721), StringTable.GetString(-1645759249) & outletTempUnitsLbl.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757692), outletTempTxt.Text)
-        headerText = headerText.Replace(StringTable.GetString(-1645757652), StringTable.GetString(-1645759249) & HtcUnitLabel.Text & StringTable.GetString(-1645772688))
+        headerText = headerText.Replace(StringTable.GetString(-1645757652), StringTable.GetString(-1645759249) & TubesideHTCCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
         headerText = headerText.Replace(StringTable.GetString(-1645757614), TubesideHTCCalcTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757573), foulingTendencyCombobox.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645757544), foulingResistanceTxt.Text)
@@ -264,14 +264,14 @@ Partial Public Class calcform
         detailText = detailText.Replace(StringTable.GetString(-1645758154), CStr(_passCount))
         detailText = detailText.Replace(StringTable.GetString(-1645758114), CStr(_reynoldsValue))
         detailText = detailText.Replace(StringTable.GetString(-1645758137), CStr(_columnCount))
-        detailText = detailText.Replace(StringTable.GetString(-1645758099), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, _fouling, UnitConversion.UnitKind.Pressure)))
-        detailText = detailText.Replace(StringTable.GetString(-1645758062), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, _outletPressure, UnitConversion.UnitKind.Pressure)))
-        detailText = detailText.Replace(StringTable.GetString(-1645758024), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureUnitLabel.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)))
-        detailText = detailText.Replace(StringTable.GetString(-1645758037), StringTable.GetString(-1645759249) & PressureUnitLabel.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645757996), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), HtcUnitLabel.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)))
-        detailText = detailText.Replace(StringTable.GetString(-1645757958), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), HtcUnitLabel.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)))
-        detailText = detailText.Replace(StringTable.GetString(-1645757983), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), HtcUnitLabel.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)))
-        detailText = detailText.Replace(StringTable.GetString(-1645756907), StringTable.GetString(-1645759249) & HtcUnitLabel.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645758099), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _fouling, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758062), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _outletPressure, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758024), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758037), StringTable.GetString(-1645759249) & PressureDropCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
+        detailText = detailText.Replace(StringTable.GetString(-1645757996), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)))
+        detailText = detailText.Replace(StringTable.GetString(-1645757958), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)))
+        detailText = detailText.Replace(StringTable.GetString(-1645757983), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)))
+        detailText = detailText.Replace(StringTable.GetString(-1645756907), StringTable.GetString(-1645759249) & TubesideHTCCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645756865), CStr(FinalInwardTube))
         detailText = detailText.Replace(StringTable.GetString(-1645756892), CStr(FinalOutwardTube))
         detailText = detailText.Replace(StringTable.GetString(-1645756854), CStr(FinalMeanTube))
@@ -298,11 +298,11 @@ Partial Public Class calcform
 
         ' Text that is not numeric sends a limit of 0 to the chart.
         Dim MaxPresDrop As Single = 0
-        If IsNumeric(ValueMaxPresDrop.Text) Then
-            MaxPresDrop = CSng(ValueMaxPresDrop.Text)
+        If IsNumeric(MaxDisplayedPresCombo.Text) Then
+            MaxPresDrop = CSng(MaxDisplayedPresCombo.Text)
         End If
 
-        GetImageListProvider.Calculate(Pego1, MaxPresDrop, HtcUnitLabel.Text, PressureUnitLabel.Text)
+        GetImageListProvider.Calculate(Pego1, MaxPresDrop, TubesideHTCCalcUnitsLbl.Text, PressureDropCalcUnitsLbl.Text)
 
     End Sub
 
@@ -316,7 +316,7 @@ Partial Public Class calcform
     End Sub
 
     ''' <summary>
-    ''' Fills ValueMaxPresDrop with eight limits scaled from AllowTubesidePresDrop and selects
+    ''' Fills MaxDisplayedPresCombo with eight limits scaled from AllowTubesidePresDrop and selects
     ''' either the previously used limit or the fourth entry. The entries are in the pressure unit
     ''' named by allowedPresDropTubesideUnitsLbl.
     ''' </summary>
@@ -332,7 +332,7 @@ Partial Public Class calcform
         ' AllowTubesidePresDrop is taken to be in kPa and is converted to the unit that
         ' allowedPresDropTubesideUnitsLbl names before scaling.
         _converted = UnitConversion.ConvertUnitValueByCodes(UnitConversion.UnitCode.KiloPascal, UnitConversion.ParseUnitCode(allowedPresDropTubesideUnitsLbl.Text), AllowTubesidePresDrop, UnitConversion.UnitKind.Pressure)
-        Me.ValueMaxPresDrop.Items.Clear()
+        Me.MaxDisplayedPresCombo.Items.Clear()
 
         ' The list is built so that its first entry is 0.1 × the allowable drop and each later
         ' entry is 2.3 times the one before. Dividing by 2.3 here cancels the multiply that
@@ -360,14 +360,14 @@ Partial Public Class calcform
             End If
         Next
 
-        Me.ValueMaxPresDrop.Items.AddRange(_maxComboStorage)
+        Me.MaxDisplayedPresCombo.Items.AddRange(_maxComboStorage)
 
         ' When _accumulator is 0 no match can count, because of the > 0 test, so a fresh form
         ' always starts from the default entry.
         If matchValue > 0 Then
-            Me.ValueMaxPresDrop.Text = CStr(matchValue)
+            Me.MaxDisplayedPresCombo.Text = CStr(matchValue)
         Else
-            Me.ValueMaxPresDrop.Text = CStr(baseloop)
+            Me.MaxDisplayedPresCombo.Text = CStr(baseloop)
         End If
 
     End Sub
@@ -402,11 +402,11 @@ Partial Public Class calcform
 
             ' Text that is not numeric leaves the previous _accumulator in place, so the chart
             ' keeps its last limit.
-            If IsNumeric(ValueMaxPresDrop.Text) Then
-                _accumulator = CSng(ValueMaxPresDrop.Text)
+            If IsNumeric(MaxDisplayedPresCombo.Text) Then
+                _accumulator = CSng(MaxDisplayedPresCombo.Text)
             End If
 
-            GetImageListProvider.Calculate(Pego1, _accumulator, HtcUnitLabel.Text, PressureUnitLabel.Text)
+            GetImageListProvider.Calculate(Pego1, _accumulator, TubesideHTCCalcUnitsLbl.Text, PressureDropCalcUnitsLbl.Text)
 
         End If
 

@@ -81,11 +81,11 @@ Partial Public Class calcform
             End If
             ParseInputValues(allowedPresDropTubesideTxt)
 
-            ptc_nozzle_pressure_drop.Text = UnitConversion.ConvertUnitValueByNames(NozzlePresDrop_Units, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure)
+            nozzlePresDropTubesideTxt.Text = UnitConversion.ConvertUnitValueByNames(NozzlePresDrop_Units, NozzlePresDrop_Units, NozzlePresDrop, UnitConversion.UnitKind.Pressure)
             If Not String.IsNullOrEmpty(NozzlePresDrop_Units) Then
                 nozzlePresDropTubesideUnitsLbl.Text = NozzlePresDrop_Units
             End If
-            ParseInputValues(ptc_nozzle_pressure_drop)
+            ParseInputValues(nozzlePresDropTubesideTxt)
 
             inletTempShellTxt.Text = UnitConversion.ConvertUnitValueByNames(InletTempShellside_Units, InletTempShellside_Units, InletTempShellside, UnitConversion.UnitKind.Temperature)
             If Not String.IsNullOrEmpty(InletTempShellside_Units) Then
@@ -149,27 +149,27 @@ Partial Public Class calcform
 
             ' The integer counts are assigned straight to the text boxes. They get no unit label
             ' and no ParseInputValues call.
-            ptc_num_passes.Text = NumTubePassesBundle
+            NoTubePassPerBundleTxt.Text = NumTubePassesBundle
 
-            ptc_tube_od.Text = UnitConversion.ConvertUnitValueByNames(TubeOD_Units, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength)
+            TubeODTxt.Text = UnitConversion.ConvertUnitValueByNames(TubeOD_Units, TubeOD_Units, TubeOD, UnitConversion.UnitKind.ShortLength)
             If Not String.IsNullOrEmpty(TubeOD_Units) Then
-                ptc_units_tube_od.Text = TubeOD_Units
+                TubeODUnitsLbl.Text = TubeOD_Units
             End If
-            ParseInputValues(ptc_tube_od)
+            ParseInputValues(TubeODTxt)
 
-            ptc_tube_thk.Text = UnitConversion.ConvertUnitValueByNames(WallThickness_Units, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength)
+            WallThicknessTxt.Text = UnitConversion.ConvertUnitValueByNames(WallThickness_Units, WallThickness_Units, WallThickness, UnitConversion.UnitKind.ShortLength)
             If Not String.IsNullOrEmpty(WallThickness_Units) Then
                 wallThicknessUnitsLbl.Text = WallThickness_Units
             End If
-            ParseInputValues(ptc_tube_thk)
+            ParseInputValues(WallThicknessTxt)
 
-            ptc_number_tubes_bundle.Text = TotalTubesBundle
+            TotalTubesPerBundleTxt.Text = TotalTubesBundle
 
-            ptc_tube_length.Text = UnitConversion.ConvertUnitValueByNames(TubeLength_Units, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength)
+            TubeLengthTxt.Text = UnitConversion.ConvertUnitValueByNames(TubeLength_Units, TubeLength_Units, TubeLength, UnitConversion.UnitKind.LongLength)
             If Not String.IsNullOrEmpty(TubeLength_Units) Then
                 TubeLengthUnitsLbl.Text = TubeLength_Units
             End If
-            ParseInputValues(ptc_tube_length)
+            ParseInputValues(TubeLengthTxt)
 
             tubesideInletDensityTxt.Text = UnitConversion.ConvertUnitValueByNames(DensityInlet_Units, DensityInlet_Units, DensityInlet, UnitConversion.UnitKind.Density)
             If Not String.IsNullOrEmpty(DensityInlet_Units) Then
@@ -275,9 +275,9 @@ Partial Public Class calcform
     Private Sub SyncDisplayedUnits()
         AllowPresDropCalcUnitsLbl.Text = allowedPresDropTubesideUnitsLbl.Text
         AllowPresDropCalcTxt.Text = allowedPresDropTubesideTxt.Text
-        PassesPerBundleCalcTxt.Text = ptc_num_passes.Text
+        PassesPerBundleCalcTxt.Text = NoTubePassPerBundleTxt.Text
         PressureDropCalcUnitsLbl.Text = allowedPresDropTubesideUnitsLbl.Text
-        NozzlePDCalcTxt.Text = ptc_nozzle_pressure_drop.Text
+        NozzlePDCalcTxt.Text = nozzlePresDropTubesideTxt.Text
         NozzlePDCalcUnitsLbl.Text = nozzlePresDropTubesideUnitsLbl.Text
         TotalPDCalcUnitsLbl.Text = allowedPresDropTubesideUnitsLbl.Text
     End Sub
@@ -293,7 +293,7 @@ Partial Public Class calcform
 
             ' Label text is stored as it stands, with no empty check. Whatever a label shows,
             ' including its designer text, becomes the stored unit.
-            TubeOD_Units = ptc_units_tube_od.Text
+            TubeOD_Units = TubeODUnitsLbl.Text
             WallThickness_Units = wallThicknessUnitsLbl.Text
             TubeLength_Units = TubeLengthUnitsLbl.Text
             TotalFlowRate_Units = totalFlowRateUnitsLbl.Text
@@ -362,14 +362,14 @@ Partial Public Class calcform
 
         ' A failed check only sets the flag and the remaining checks still run, so every invalid
         ' control on this page gets its error provider mark at once instead of only the first one.
-        If Not Utilities.ValidateAboveZero(BundleTypeCombo, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(BundleTypeCombo, ErrorProvider1) Then failure = True
 
         ' These are the 6 mm and 42 mm tube OD limits, converted into whatever unit the tube OD
         ' label shows. With millimetres selected they stay 6 and 42.
-        ODmin = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(ptc_units_tube_od.Text), 6.0F, UnitConversion.UnitKind.ShortLength)
-        ODmax = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(ptc_units_tube_od.Text), 42.0F, UnitConversion.UnitKind.ShortLength)
+        ODmin = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(TubeODUnitsLbl.Text), 6.0F, UnitConversion.UnitKind.ShortLength)
+        ODmax = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(TubeODUnitsLbl.Text), 42.0F, UnitConversion.UnitKind.ShortLength)
 
-        If Not Utilities.ValidateAboveZero(ptc_tube_od, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(TubeODTxt, ErrorProvider1) Then failure = True
 
         ' This is the bore, taken as outside diameter minus two walls. For example, 25.4 - 2 *
         ' 2.11 = 21.18. It uses the stored TubeOD and WallThickness fields, not the text currently
@@ -377,32 +377,32 @@ Partial Public Class calcform
         shellidlower = TubeOD - 2 * WallThickness
         ' This goes through the same millimetre-to-label conversion as the OD limits above, so the
         ' bore is handed to the range check along with them.
-        shellidlower = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(ptc_units_tube_od.Text), shellidlower, UnitConversion.UnitKind.ShortLength)
+        shellidlower = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(TubeODUnitsLbl.Text), shellidlower, UnitConversion.UnitKind.ShortLength)
 
         ' This must come after the bore and both limits are computed, because all three are passed
         ' into this single range check.
-        If Not Utilities.ValidateRange(ptc_tube_od, shellidlower, ODmin, ODmax, ptc_units_tube_od.Text, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateRange(TubeODTxt, shellidlower, ODmin, ODmax, TubeODUnitsLbl.Text, ErrorProvider1) Then failure = True
 
-        If Not Utilities.ValidateAboveZero(ptc_tube_thk, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(WallThicknessTxt, ErrorProvider1) Then failure = True
         ' The thickness is checked both for being above zero and for being numeric. The results
         ' are combined into the same failure flag.
-        If Not Utilities.ValidateNumeric(ptc_tube_thk, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateNumeric(WallThicknessTxt, ErrorProvider1) Then failure = True
 
-        If Not Utilities.ValidateAboveZero(ptc_tube_length, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(TubeLengthTxt, ErrorProvider1) Then failure = True
         ' This check is given the stored TubeLength field as well as the text box, so it can
         ' reject a value even when the box text passes the check above. The same pattern is used
         ' for the pass and tube counts below.
-        If Not Utilities.ValidatePositive(ptc_tube_length, TubeLength, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidatePositive(TubeLengthTxt, TubeLength, ErrorProvider1) Then failure = True
 
-        If Not Utilities.ValidateAboveZero(ptc_num_passes, ptc_error_provider) Then failure = True
-        If Not Utilities.ValidatePositive(ptc_num_passes, NumTubePassesBundle, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(NoTubePassPerBundleTxt, ErrorProvider1) Then failure = True
+        If Not Utilities.ValidatePositive(NoTubePassPerBundleTxt, NumTubePassesBundle, ErrorProvider1) Then failure = True
 
-        If Not Utilities.ValidateAboveZero(ptc_number_tubes_bundle, ptc_error_provider) Then failure = True
-        If Not Utilities.ValidatePositive(ptc_number_tubes_bundle, TotalTubesBundle, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(TotalTubesPerBundleTxt, ErrorProvider1) Then failure = True
+        If Not Utilities.ValidatePositive(TotalTubesPerBundleTxt, TotalTubesBundle, ErrorProvider1) Then failure = True
 
         ' The material selection is checked last but counts toward the same failure flag as the
         ' tube inputs.
-        If Not Utilities.ValidateAboveZero(materialCombobox, ptc_error_provider) Then failure = True
+        If Not Utilities.ValidateAboveZero(materialCombobox, ErrorProvider1) Then failure = True
 
         ' The node image reflects only this function's checks. The tubeside and fluid property
         ' validators do not change it here.
