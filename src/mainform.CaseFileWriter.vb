@@ -174,7 +174,7 @@ Partial Public Class mainform
             End If
             writer.WriteEndElement()    'end second proc opt combo
 
-            ' Exactly one control option is written. If pi1radio is not checked, the option is
+            ' Exactly one control option is written. If wallTempProgSetOpt is not checked, the option is
             ' always the viscosity one.
             If calcform_.wallTempProgSetOpt.Checked = True Then
                 writeelement(writer, "Wall_Temp_Calc_Control_OptionType", "Inlet_Wall_Temp_programed", String.Empty)
