@@ -329,7 +329,7 @@ Partial Public Class calcform
 
             ' Unlike RunCalculation, the text goes through unpadded, HeatingOrCoolingCase is not
             ' refreshed, and ShowResults is called instead of UpdateResults.
-            Me.GetImageListProvider.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop,
+            Me.CalculationEngine.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop,
                         Me.TotalFlowRate,
                         U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet,
                         Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube,
@@ -337,7 +337,7 @@ Partial Public Class calcform
                         Me.ConductivityOutlet, Me.NozzlePresDrop,
                         Me.RatingModeChk.Checked, Me.hitranpartnumTxt.Text,
                         Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
-            Me.GetImageListProvider.ShowResults()
+            Me.CalculationEngine.ShowResults()
 
         Else
             MessageBox.Show("Calculation not allowed due to Error" & vbNewLine &
@@ -369,7 +369,7 @@ Partial Public Class calcform
         Else
             HeatingOrCoolingCase = "T equalizer"
         End If
-        Me.GetImageListProvider.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop,
+        Me.CalculationEngine.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop,
                 Me.TotalFlowRate,
                 U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet,
                 Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube,
@@ -377,7 +377,7 @@ Partial Public Class calcform
                 Me.ConductivityOutlet, Me.NozzlePresDrop,
                 Me.RatingModeChk.Checked, Utilities.PadToFiftyChars(Me.hitranpartnumTxt.Text),
                 Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
-        Me.GetImageListProvider.UpdateResults()
+        Me.CalculationEngine.UpdateResults()
 
         ' With wallTempProgSetOpt set, the case is run two more times. Each pass recomputes the wall
         ' temperatures through ValidateAndComputeTubeside and submits again. Both passes submit
@@ -386,8 +386,8 @@ Partial Public Class calcform
             Dim flagindexcheckinput As Integer = 1
             While flagindexcheckinput <= 2
                 ValidateAndComputeTubeside()
-                Me.GetImageListProvider.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop, Me.TotalFlowRate, U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet, Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube, U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet, Me.ConductivityOutlet, Me.NozzlePresDrop, Me.RatingModeChk.Checked, Utilities.PadToFiftyChars(Me.hitranpartnumTxt.Text), Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
-                Me.GetImageListProvider.UpdateResults()
+                Me.CalculationEngine.SetInputData(Me.TotalTubesBundle, Me.NumTubePassesBundle, Me.TubeLength, UsedTubeOD, UsedAllowTubesidePresDrop, Me.TotalFlowRate, U_FluidViscosityInlet, U_FluidViscosityOutlet, U_FluidViscoWallInlet, U_FluidViscoWallOutlet, Me.DensityInlet, Me.DensityOutlet, Me.FoulingResistTube, U_SpecificHeatInlet, U_SpecificHeatOutlet, Me.ConductivityInlet, Me.ConductivityOutlet, Me.NozzlePresDrop, Me.RatingModeChk.Checked, Utilities.PadToFiftyChars(Me.hitranpartnumTxt.Text), Me.InletTempTubeside, Me.OutletTempTubeside, Me.InletWallTemp, Me.OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, Me.BundleType)
+                Me.CalculationEngine.UpdateResults()
                 flagindexcheckinput = flagindexcheckinput + 1
             End While
 

@@ -8,8 +8,8 @@ Partial Public Class calcform
     <System.Diagnostics.DebuggerNonUserCode()> _
     Public Sub New()
         InitializeComponent()
-        calc = ImageListProvider
-        mycalc = ImageListProvider
+        calc = CalculationEngine
+        mycalc = CalculationEngine
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -35,7 +35,7 @@ Partial Public Class calcform
     ''' Created before InitializeComponent runs, since field initializers precede the constructor
     ''' body.
     ''' </summary>
-    Friend WithEvents ImageListProvider As New ImageListProvider()
+    Friend WithEvents CalculationEngine As New TubesideEngine()
 
 #End Region
 

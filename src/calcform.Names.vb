@@ -26,15 +26,6 @@ Partial Public Class calcform
     Private ReadOnly ProcessMonitor As New HelperProcessSwitch()
 
     ''' <summary>
-    ''' The window's calculation engine; ImageListProvider, calc and mycalc are this one instance.
-    ''' </summary>
-    Friend ReadOnly Property GetImageListProvider As ImageListProvider
-        Get
-            Return ImageListProvider
-        End Get
-    End Property
-
-    ''' <summary>
     ''' Switches the helper process on and off as the pages ask.
     ''' </summary>
     Private NotInheritable Class HelperProcessSwitch

@@ -11,7 +11,7 @@ Partial Public Class calcform
     Inherits System.Windows.Forms.Form
 
 #Region "Class Level Variables"
-    Private WithEvents calc As ImageListProvider
+    Private WithEvents calc As TubesideEngine
 #End Region
 
     Private Sub PopulateTree()

@@ -15,12 +15,12 @@ Partial Public Class calcform
     ''' and 8 stop the run with a message-only report. Any other nonzero code still produces the
     ''' full report, with its status text placed in the footer.
     ''' </summary>
-    Private Sub CalculateAndReport(ByVal noteText As String) Handles ImageListProvider.CalculationDone
+    Private Sub CalculateAndReport(ByVal noteText As String) Handles CalculationEngine.CalculationDone
 
         'Checking for missing viscosities. If missing then this is fatal to calculations so exit.
-        _errorCode = GetImageListProvider.HiPerfCheckMissingViscosities()
+        _errorCode = CalculationEngine.HiPerfCheckMissingViscosities()
 
-        _entryCount = GetImageListProvider.HiPerfCheckOutletTempsPresence()
+        _entryCount = CalculationEngine.HiPerfCheckOutletTempsPresence()
 
         If Utilities.HasRun = True Then
             MessageBox.Show(StringTable.GetString(-1645761841) & _errorCode & StringTable.GetString(-1645761804) & _entryCount, StringTable.GetString(-1645761771), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -111,20 +111,20 @@ Partial Public Class calcform
         Dim FinalOutwardShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatForNozzleCalc, OutletConductivityNozzleCalc), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatForNozzleCalc, OutletConductivityNozzleCalc)))))
         Dim FinalMeanShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity)))))
 
-        TubesideHTC = GetImageListProvider.GetTubesideHTC()
+        TubesideHTC = CalculationEngine.GetTubesideHTC()
         tubesideHTCTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, tubesideHTCUnitsLbl.Text, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
 
         If Utilities.HasRun = True Then MessageBox.Show(StringTable.GetString(-1645762519), StringTable.GetString(-1645762494), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
         ' The text box holds the part number with separators removed, while HitranPartNum keeps it
         ' as returned. RecalculatePressureDrop pads the text box form and passes that on.
-        hitranpartnumTxt.Text = Utilities.RemoveSeparators(GetImageListProvider.GetPartNumber())
-        HitranPartNum = GetImageListProvider.GetPartNumber()
+        hitranpartnumTxt.Text = Utilities.RemoveSeparators(CalculationEngine.GetPartNumber())
+        HitranPartNum = CalculationEngine.GetPartNumber()
 
-        TubesideHTChiTRAN = GetImageListProvider.GetTubesideHTC()
+        TubesideHTChiTRAN = CalculationEngine.GetTubesideHTC()
         TubesideHTCCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient))
 
-        TotalPresDrophiTRAN = GetImageListProvider.GetTotalPresDrop()
+        TotalPresDrophiTRAN = CalculationEngine.GetTotalPresDrop()
         PressureDropCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureDropCalcUnitsLbl.Text, TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
         SyncDisplayedUnits()
@@ -138,14 +138,14 @@ Partial Public Class calcform
         ' CalculateHeatTransferCoefficient. _inletCoefficient, _conductDelta and TubesideHTC feed
         ' the same three calls to CalculateFactorByType. Keep that pairing if any of these reads
         ' change.
-        _passCount = GetImageListProvider.GetPassCount()
-        _reynoldsValue = GetImageListProvider.GetReynoldsValue()
-        _columnCount = GetImageListProvider.GetColumnCount()
-        _fouling = GetImageListProvider.GetFouling()
-        _outletPressure = GetImageListProvider.GetOutletPressure()
-        _totalPressureDrop = GetImageListProvider.GetTotalPresDrop()
-        _inletCoefficient = GetImageListProvider.GetInletCoefficient()
-        _conductDelta = GetImageListProvider.GetConductDelta()
+        _passCount = CalculationEngine.GetPassCount()
+        _reynoldsValue = CalculationEngine.GetReynoldsValue()
+        _columnCount = CalculationEngine.GetColumnCount()
+        _fouling = CalculationEngine.GetFouling()
+        _outletPressure = CalculationEngine.GetOutletPressure()
+        _totalPressureDrop = CalculationEngine.GetTotalPresDrop()
+        _inletCoefficient = CalculationEngine.GetInletCoefficient()
+        _conductDelta = CalculationEngine.GetConductDelta()
         _combinedPressureDrop = UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, TotalPresDrophiTRAN + NozzlePresDrop, UnitConversion.UnitKind.Pressure)
 
         Dim FinalInwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_fouling, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
@@ -302,14 +302,14 @@ Partial Public Class calcform
             MaxPresDrop = CSng(MaxDisplayedPresCombo.Text)
         End If
 
-        GetImageListProvider.Calculate(Pego1, MaxPresDrop, TubesideHTCCalcUnitsLbl.Text, PressureDropCalcUnitsLbl.Text)
+        CalculationEngine.Calculate(Pego1, MaxPresDrop, TubesideHTCCalcUnitsLbl.Text, PressureDropCalcUnitsLbl.Text)
 
     End Sub
 
     ''' <summary>
     ''' Shows the error number and the message in one exclamation dialog.
     ''' </summary>
-    Private Sub ShowError(ByVal errorNumber As Integer, ByVal message As String) Handles ImageListProvider.CalculationFailed
+    Private Sub ShowError(ByVal errorNumber As Integer, ByVal message As String) Handles CalculationEngine.CalculationFailed
 
         MessageBox.Show(StringTable.GetString(-1645756765) & errorNumber & StringTable.GetString(-1645761735) & message, StringTable.GetString(-1645762597), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
@@ -398,7 +398,7 @@ Partial Public Class calcform
 
             ' This call produces the results that the Get methods read in CalculateAndReport, so
             ' it has to run before the report is built.
-            GetImageListProvider.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, RatingModeChk.Checked, Utilities.PadToFiftyChars(hitranpartnumTxt.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
+            CalculationEngine.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, RatingModeChk.Checked, Utilities.PadToFiftyChars(hitranpartnumTxt.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
 
             ' Text that is not numeric leaves the previous _accumulator in place, so the chart
             ' keeps its last limit.
@@ -406,7 +406,7 @@ Partial Public Class calcform
                 _accumulator = CSng(MaxDisplayedPresCombo.Text)
             End If
 
-            GetImageListProvider.Calculate(Pego1, _accumulator, TubesideHTCCalcUnitsLbl.Text, PressureDropCalcUnitsLbl.Text)
+            CalculationEngine.Calculate(Pego1, _accumulator, TubesideHTCCalcUnitsLbl.Text, PressureDropCalcUnitsLbl.Text)
 
         End If
 

@@ -282,6 +282,6 @@ Partial Public Class calcform
     ''' <summary>
     ''' Declared WithEvents so its events can be bound with Handles clauses in this class.
     ''' </summary>
-    Friend WithEvents mycalc As ImageListProvider
+    Friend WithEvents mycalc As TubesideEngine
 
 End Class

@@ -133,7 +133,7 @@ Public Class CalculationTests
             Dim calc = NewCase(main, 0)
             main.RunCalculationToolStripMenuItem.PerformClick()
 
-            Assert.Equal(4, calc.GetImageListProvider.HiPerfCheckMissingViscosities())
+            Assert.Equal(4, calc.CalculationEngine.HiPerfCheckMissingViscosities())
             Assert.Same(calc.resultsTab, calc.TabControl1.SelectedTab)
             Assert.Contains("Inlet Height", calc.resultsBoxRTxt.Text)
             Assert.Equal(String.Empty, calc.TubesideHTCCalcTxt.Text)

@@ -1,4 +1,4 @@
-' Stand-in for the tube-side calculation engine (ImageListProvider), which can't be had. It holds no
+' Stand-in for the tube-side calculation engine (TubesideEngine), which can't be had. It holds no
 ' insert data, so it rates the plain tube, with published correlations:
 '   Re = 4·ṁ·n/(π·D·μ·N) per pass, Pr = μ·cp/k, velocity from ṁ, ρ and the flow area of one pass;
 '   laminar (Re <= 2300): Sieder–Tate Nu = 1.86·(Re·Pr·D/L)^(1/3), at least 3.66;
@@ -10,7 +10,7 @@
 ' Results at inlet, outlet and mean conditions; mean density, cp and k are the inlet/outlet averages,
 ' mean viscosities are read at the mean temperature with ln μ linear in 1/T. Fouling, nozzle drop,
 ' authorisation level, the data-values setting and the bundle type are taken and not used.
-Public Class ImageListProvider
+Public Class TubesideEngine
 
     Public Event CalculationDone(ByVal noteText As String)
     Public Event CalculationFailed(ByVal errorNumber As Integer, ByVal message As String)
