@@ -49,7 +49,7 @@ Partial Public Class calcform
 
     End Sub
 
-    Private Sub OnChartDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub OnActivated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
     End Sub
 
@@ -102,8 +102,8 @@ Partial Public Class calcform
 
     Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PopulateTree()
-        HitranRichtextBox.Rtf = Resources2.GetStringTwo()
-        licenseRichtextBox.Rtf = Resources2.GetStringThree()
+        HitranRichtextBox.Rtf = CalcformResources.GetIntroductionRtf()
+        licenseRichtextBox.Rtf = CalcformResources.GetLicenceRtf()
         InitTabPages()
         ' ShowTab reads the node fields set by PopulateTree and the _tabPages array, so it
         ' must come after both calls.

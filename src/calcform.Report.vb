@@ -425,8 +425,8 @@ Partial Public Class calcform
                 .DrawRectangle(Pens.Black, contentRect)
                 ' Logos are placed 10 units below the frame's top, one 10 units inside its left
                 ' edge and one 100 units inside its right edge.
-                .DrawImage(Resources2.GetBitmapOne(), New Point(leftMargin + 10, topMargin + 10))
-                .DrawImage(Resources2.GetBitmapThree(), New Point(leftMargin + contentWidth - 100, topMargin + 10))
+                .DrawImage(CalcformResources.GetReportLeftLogo(), New Point(leftMargin + 10, topMargin + 10))
+                .DrawImage(CalcformResources.GetReportRightLogo(), New Point(leftMargin + contentWidth - 100, topMargin + 10))
                 .DrawString(StringTable.qa(-1645754999), printFontBold, Brushes.DarkBlue, New Point(275, topMargin + 25))
                 .DrawLine(Pens.Black, leftMargin, topMargin + 70, contentWidth + leftMargin, topMargin + 70)
 
