@@ -348,9 +348,9 @@ Partial Public Class calcform
         ' The first argument of each column is the same field printed for that column in the
         ' pressure row below. Column one uses inlet properties, column two outlet properties and
         ' column three mean values.
-        CC1 = Utilities.CalculateHeatTransferCoefficient(_fouling, U2, DensityInlet, TubeLength, NumTubePassesBundle, CUU1, U10, U14)
+        CC1 = Utilities.CalculateHeatTransferCoefficient(_inletPresDrop, U2, DensityInlet, TubeLength, NumTubePassesBundle, CUU1, U10, U14)
         CC1 = CDbl(Math.Round(CC1, Utilities.GetDecimalPlaceCode(CC1)))
-        CC2 = Utilities.CalculateHeatTransferCoefficient(_outletPressure, U2, DensityOutlet, TubeLength, NumTubePassesBundle, CUU2, U11, UH15)
+        CC2 = Utilities.CalculateHeatTransferCoefficient(_outletPresDrop, U2, DensityOutlet, TubeLength, NumTubePassesBundle, CUU2, U11, UH15)
         CC2 = CDbl(Math.Round(CC2, Utilities.GetDecimalPlaceCode(CC2)))
         CC3 = Utilities.CalculateHeatTransferCoefficient(_totalPressureDrop, U2, U1, TubeLength, NumTubePassesBundle, CUU3, UH18, UH19)
         CC3 = CDbl(Math.Round(CC3, Utilities.GetDecimalPlaceCode(CC3)))
@@ -361,7 +361,7 @@ Partial Public Class calcform
         ' cooling case selects the variant.
         CH1 = Utilities.CalculateFactorByType(_inletCoefficient, U2, ConductivityInlet, CUH10, U10, U14, HeatingOrCoolingCase)
         CH1 = CDbl(Math.Round(CH1, Utilities.GetDecimalPlaceCode(CH1)))
-        CH2 = Utilities.CalculateFactorByType(_conductDelta, U2, ConductivityOutlet, CUH11, U11, UH15, HeatingOrCoolingCase)
+        CH2 = Utilities.CalculateFactorByType(_outletCoefficient, U2, ConductivityOutlet, CUH11, U11, UH15, HeatingOrCoolingCase)
         CH2 = CDbl(Math.Round(CH2, Utilities.GetDecimalPlaceCode(CH2)))
         CH3 = Utilities.CalculateFactorByType(TubesideHTChiTRAN, U2, UH16, CUH14, UH18, UH19, HeatingOrCoolingCase)
         CH3 = CDbl(Math.Round(CH3, Utilities.GetDecimalPlaceCode(CH3)))
@@ -372,15 +372,15 @@ Partial Public Class calcform
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & CUU3 & StringTable.qa(-1645761735)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645754467) & CUH10 & StringTable.qa(-1645759219) & CUH11
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & CUH14 & StringTable.qa(-1645761735)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645754442) & _passCount & StringTable.qa(-1645759219) & _reynoldsValue & StringTable.qa(-1645759219) & _columnCount & StringTable.qa(-1645761735)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754442) & _inletReynolds & StringTable.qa(-1645759219) & _outletReynolds & StringTable.qa(-1645759219) & _meanReynolds & StringTable.qa(-1645761735)
         ' Stored pressures are converted from the symbol looked up for the stored value into the
         ' unit selected in PressureDropCalcUnitsLbl. The HTC rows below do the same with TubesideHTCCalcUnitsLbl.
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645754429) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _fouling, UnitConversion.UnitKind.Pressure)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _outletPressure, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754429) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _inletPresDrop, UnitConversion.UnitKind.Pressure)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _outletPresDrop, UnitConversion.UnitKind.Pressure)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.qa(-1645763389)), PressureDropCalcUnitsLbl.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & PressureDropCalcUnitsLbl.Text & StringTable.qa(-1645755370)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645755392) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _outletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & TubesideHTCCalcUnitsLbl.Text & StringTable.qa(-1645755370)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645755298) & CC1 & StringTable.qa(-1645759219) & CC2 & StringTable.qa(-1645759219) & CC3 & StringTable.qa(-1645761735)

@@ -10,7 +10,7 @@ Partial Public Class calcform
 #End Region
 
     ''' <summary>
-    ''' Builds the RTF report from the provider's last results together with the report values
+    ''' Builds the RTF report from the engine's last results together with the report values
     ''' worked out here, then refreshes the pressure-drop limit list and the chart. Error codes 4
     ''' and 8 stop the run with a message-only report. Any other nonzero code still produces the
     ''' full report, with its status text placed in the footer.
@@ -133,31 +133,31 @@ Partial Public Class calcform
         ' drop plus a 48 kPa bundle drop shows as 60 kPa.
         TotalPDCalcTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.KiloPascal, PressureDropCalcUnitsLbl.Text, NozzlePresDrop + TotalPresDrophiTRAN, UnitConversion.UnitKind.Pressure))
 
-        ' These provider results are passed in fixed pairs as the first arguments below. _fouling,
-        ' _outletPressure and _totalPressureDrop feed the inlet, outlet and mean calls to
-        ' CalculateHeatTransferCoefficient. _inletCoefficient, _conductDelta and TubesideHTC feed
+        ' These engine results are passed in fixed pairs as the first arguments below. _inletPresDrop,
+        ' _outletPresDrop and _totalPressureDrop feed the inlet, outlet and mean calls to
+        ' CalculateHeatTransferCoefficient. _inletCoefficient, _outletCoefficient and TubesideHTC feed
         ' the same three calls to CalculateFactorByType. Keep that pairing if any of these reads
         ' change.
-        _passCount = CalculationEngine.GetPassCount()
-        _reynoldsValue = CalculationEngine.GetReynoldsValue()
-        _columnCount = CalculationEngine.GetColumnCount()
-        _fouling = CalculationEngine.GetFouling()
-        _outletPressure = CalculationEngine.GetOutletPressure()
+        _inletReynolds = CalculationEngine.GetInletReynolds()
+        _outletReynolds = CalculationEngine.GetOutletReynolds()
+        _meanReynolds = CalculationEngine.GetMeanReynolds()
+        _inletPresDrop = CalculationEngine.GetInletPresDrop()
+        _outletPresDrop = CalculationEngine.GetOutletPresDrop()
         _totalPressureDrop = CalculationEngine.GetTotalPresDrop()
         _inletCoefficient = CalculationEngine.GetInletCoefficient()
-        _conductDelta = CalculationEngine.GetConductDelta()
+        _outletCoefficient = CalculationEngine.GetOutletCoefficient()
         _combinedPressureDrop = UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, TotalPresDrophiTRAN + NozzlePresDrop, UnitConversion.UnitKind.Pressure)
 
-        Dim FinalInwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_fouling, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
+        Dim FinalInwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_inletPresDrop, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
         FinalInwardTube = CSng(Math.Round(FinalInwardTube, Utilities.GetDecimalPlaceCode(FinalInwardTube)))
-        Dim FinalOutwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_outletPressure, _DTube, DensityOutlet, TubeLength, NumTubePassesBundle, FinalOutwardNozzleRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed)
+        Dim FinalOutwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_outletPresDrop, _DTube, DensityOutlet, TubeLength, NumTubePassesBundle, FinalOutwardNozzleRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed)
         FinalOutwardTube = CSng(Math.Round(FinalOutwardTube, Utilities.GetDecimalPlaceCode(FinalOutwardTube)))
         Dim FinalMeanTube As Single = Utilities.CalculateHeatTransferCoefficient(_totalPressureDrop, _DTube, AvgDensity, TubeLength, NumTubePassesBundle, FinalMeanNozzleRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc)
         FinalMeanTube = CSng(Math.Round(FinalMeanTube, Utilities.GetDecimalPlaceCode(FinalMeanTube)))
 
         Dim FinalInwardWall As Single = Utilities.CalculateFactorByType(_inletCoefficient, _DTube, ConductivityInlet, FinalInwardShellRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed, HeatingOrCoolingCase)
         FinalInwardWall = CSng(Math.Round(FinalInwardWall, Utilities.GetDecimalPlaceCode(FinalInwardWall)))
-        Dim FinalOutwardWall As Single = Utilities.CalculateFactorByType(_conductDelta, _DTube, ConductivityOutlet, FinalOutwardShellRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed, HeatingOrCoolingCase)
+        Dim FinalOutwardWall As Single = Utilities.CalculateFactorByType(_outletCoefficient, _DTube, ConductivityOutlet, FinalOutwardShellRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed, HeatingOrCoolingCase)
         FinalOutwardWall = CSng(Math.Round(FinalOutwardWall, Utilities.GetDecimalPlaceCode(FinalOutwardWall)))
         Dim FinalMeanWall As Single = Utilities.CalculateFactorByType(TubesideHTC, _DTube, AvgThermConductivity, FinalMeanShellRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc, HeatingOrCoolingCase)
         FinalMeanWall = CSng(Math.Round(FinalMeanWall, Utilities.GetDecimalPlaceCode(FinalMeanWall)))
@@ -261,15 +261,15 @@ Partial Public Class calcform
         ' This is the same plain inlet/outlet average, reported beside the mean-property value.
         detailText = detailText.Replace(StringTable.GetString(-1645758239), CStr((FinalInwardShellRounded + FinalOutwardShellRounded) / 2))
         detailText = detailText.Replace(StringTable.GetString(-1645758194), CStr(FinalMeanShellRounded))
-        detailText = detailText.Replace(StringTable.GetString(-1645758154), CStr(_passCount))
-        detailText = detailText.Replace(StringTable.GetString(-1645758114), CStr(_reynoldsValue))
-        detailText = detailText.Replace(StringTable.GetString(-1645758137), CStr(_columnCount))
-        detailText = detailText.Replace(StringTable.GetString(-1645758099), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _fouling, UnitConversion.UnitKind.Pressure)))
-        detailText = detailText.Replace(StringTable.GetString(-1645758062), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _outletPressure, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758154), CStr(_inletReynolds))
+        detailText = detailText.Replace(StringTable.GetString(-1645758114), CStr(_outletReynolds))
+        detailText = detailText.Replace(StringTable.GetString(-1645758137), CStr(_meanReynolds))
+        detailText = detailText.Replace(StringTable.GetString(-1645758099), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _inletPresDrop, UnitConversion.UnitKind.Pressure)))
+        detailText = detailText.Replace(StringTable.GetString(-1645758062), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _outletPresDrop, UnitConversion.UnitKind.Pressure)))
         detailText = detailText.Replace(StringTable.GetString(-1645758024), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, _totalPressureDrop, UnitConversion.UnitKind.Pressure)))
         detailText = detailText.Replace(StringTable.GetString(-1645758037), StringTable.GetString(-1645759249) & PressureDropCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645757996), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _inletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)))
-        detailText = detailText.Replace(StringTable.GetString(-1645757958), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _conductDelta, UnitConversion.UnitKind.HeatTransferCoefficient)))
+        detailText = detailText.Replace(StringTable.GetString(-1645757958), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _outletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)))
         detailText = detailText.Replace(StringTable.GetString(-1645757983), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)))
         detailText = detailText.Replace(StringTable.GetString(-1645756907), StringTable.GetString(-1645759249) & TubesideHTCCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645756865), CStr(FinalInwardTube))
@@ -373,7 +373,7 @@ Partial Public Class calcform
     End Sub
 
     ''' <summary>
-    ''' Validates the inputs and, only when the main form enables calculation, runs the provider
+    ''' Validates the inputs and, only when the main form enables calculation, runs the engine
     ''' calculation and then redraws the chart with the chosen limit.
     ''' </summary>
     Private Sub RecalculatePressureDrop() Handles MaxDisplayedPresCombo.SelectionChangeCommitted

@@ -251,18 +251,18 @@ Partial Public Class calcform
     Public TotalPresDrophiTRAN As Single
     Public HeatingOrCoolingCase As String
 
-    Private _passCount As Integer
+    Private _inletReynolds As Integer
     ''' <summary>
     ''' Unlike the public Reynolds fields, this one is an Integer and holds whole numbers only. Any
     ''' fractional value converted into it loses its fractional part.
     ''' </summary>
-    Private _reynoldsValue As Integer
-    Private _columnCount As Integer
-    Private _fouling As Single
-    Private _outletPressure As Single
+    Private _outletReynolds As Integer
+    Private _meanReynolds As Integer
+    Private _inletPresDrop As Single
+    Private _outletPresDrop As Single
     Private _totalPressureDrop As Single
     Private _nozzlePressureDrop As Single
-    Private _conductDelta As Single
+    Private _outletCoefficient As Single
     Private _combinedPressureDrop As Single
     ''' <summary>
     ''' A TreeNode reference only. Holding it does not keep the node attached to TreeView1 if the

@@ -152,7 +152,7 @@ Public Class TubesideEngine
         Return CSng(_htc(0))
     End Function
 
-    Public Function GetConductDelta() As Single
+    Public Function GetOutletCoefficient() As Single
         Return CSng(_htc(1))
     End Function
 
@@ -160,23 +160,23 @@ Public Class TubesideEngine
         Return CSng(_presDrop(2))
     End Function
 
-    Public Function GetFouling() As Single
+    Public Function GetInletPresDrop() As Single
         Return CSng(_presDrop(0))
     End Function
 
-    Public Function GetOutletPressure() As Single
+    Public Function GetOutletPresDrop() As Single
         Return CSng(_presDrop(1))
     End Function
 
-    Public Function GetPassCount() As Integer
+    Public Function GetInletReynolds() As Integer
         Return CInt(_reynolds(0))
     End Function
 
-    Public Function GetReynoldsValue() As Integer
+    Public Function GetOutletReynolds() As Integer
         Return CInt(_reynolds(1))
     End Function
 
-    Public Function GetColumnCount() As Integer
+    Public Function GetMeanReynolds() As Integer
         Return CInt(_reynolds(2))
     End Function
 
