@@ -526,12 +526,12 @@ Module Utilities
 
     End Function
 
-    Public Function CalculateHeatTransferCoefficient(ByVal value As Single, ByVal diameter As Single, ByVal density As Single, ByVal length As Single, ByVal count As Integer, _
+    Public Function CalculateFrictionFactor(ByVal presDrop As Single, ByVal diameter As Single, ByVal density As Single, ByVal length As Single, ByVal passes As Integer, _
                        ByVal reynolds As Single, ByVal viscosity As Single, ByVal wallViscosity As Single) As Single
 
         Dim result As Single
         Dim exponent As Single
-        value *= 1000
+        presDrop *= 1000
         If reynolds <= 200 Then
             exponent = 0.0007 * reynolds - 0.14
         Else
@@ -540,7 +540,7 @@ Module Utilities
 
         ' The viscosity-ratio exponent is 0.0007·Re − 0.14 up to Re = 200. It reaches 0 exactly at
         ' 200, so it joins the constant 0 above. A Reynolds number of 0 divides by zero.
-        result = value * diameter ^ 3 * density / (length * count * reynolds ^ 2 * viscosity ^ 2) * (viscosity / wallViscosity) ^ exponent
+        result = presDrop * diameter ^ 3 * density / (length * passes * reynolds ^ 2 * viscosity ^ 2) * (viscosity / wallViscosity) ^ exponent
         Return result
 
     End Function

@@ -348,11 +348,11 @@ Partial Public Class calcform
         ' The first argument of each column is the same field printed for that column in the
         ' pressure row below. Column one uses inlet properties, column two outlet properties and
         ' column three mean values.
-        CC1 = Utilities.CalculateHeatTransferCoefficient(_inletPresDrop, U2, DensityInlet, TubeLength, NumTubePassesBundle, CUU1, U10, U14)
+        CC1 = Utilities.CalculateFrictionFactor(_inletPresDrop, U2, DensityInlet, TubeLength, NumTubePassesBundle, CUU1, U10, U14)
         CC1 = CDbl(Math.Round(CC1, Utilities.GetDecimalPlaceCode(CC1)))
-        CC2 = Utilities.CalculateHeatTransferCoefficient(_outletPresDrop, U2, DensityOutlet, TubeLength, NumTubePassesBundle, CUU2, U11, UH15)
+        CC2 = Utilities.CalculateFrictionFactor(_outletPresDrop, U2, DensityOutlet, TubeLength, NumTubePassesBundle, CUU2, U11, UH15)
         CC2 = CDbl(Math.Round(CC2, Utilities.GetDecimalPlaceCode(CC2)))
-        CC3 = Utilities.CalculateHeatTransferCoefficient(_totalPressureDrop, U2, U1, TubeLength, NumTubePassesBundle, CUU3, UH18, UH19)
+        CC3 = Utilities.CalculateFrictionFactor(_totalPressureDrop, U2, U1, TubeLength, NumTubePassesBundle, CUU3, UH18, UH19)
         CC3 = CDbl(Math.Round(CC3, Utilities.GetDecimalPlaceCode(CC3)))
 
         Dim CH1, CH2, CH3 As Single

@@ -135,7 +135,7 @@ Partial Public Class calcform
 
         ' These engine results are passed in fixed pairs as the first arguments below. _inletPresDrop,
         ' _outletPresDrop and _totalPressureDrop feed the inlet, outlet and mean calls to
-        ' CalculateHeatTransferCoefficient. _inletCoefficient, _outletCoefficient and TubesideHTC feed
+        ' CalculateFrictionFactor. _inletCoefficient, _outletCoefficient and TubesideHTC feed
         ' the same three calls to CalculateFactorByType. Keep that pairing if any of these reads
         ' change.
         _inletReynolds = CalculationEngine.GetInletReynolds()
@@ -148,11 +148,11 @@ Partial Public Class calcform
         _outletCoefficient = CalculationEngine.GetOutletCoefficient()
         _combinedPressureDrop = UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, TotalPresDrophiTRAN + NozzlePresDrop, UnitConversion.UnitKind.Pressure)
 
-        Dim FinalInwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_inletPresDrop, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
+        Dim FinalInwardTube As Single = Utilities.CalculateFrictionFactor(_inletPresDrop, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
         FinalInwardTube = CSng(Math.Round(FinalInwardTube, Utilities.GetDecimalPlaceCode(FinalInwardTube)))
-        Dim FinalOutwardTube As Single = Utilities.CalculateHeatTransferCoefficient(_outletPresDrop, _DTube, DensityOutlet, TubeLength, NumTubePassesBundle, FinalOutwardNozzleRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed)
+        Dim FinalOutwardTube As Single = Utilities.CalculateFrictionFactor(_outletPresDrop, _DTube, DensityOutlet, TubeLength, NumTubePassesBundle, FinalOutwardNozzleRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed)
         FinalOutwardTube = CSng(Math.Round(FinalOutwardTube, Utilities.GetDecimalPlaceCode(FinalOutwardTube)))
-        Dim FinalMeanTube As Single = Utilities.CalculateHeatTransferCoefficient(_totalPressureDrop, _DTube, AvgDensity, TubeLength, NumTubePassesBundle, FinalMeanNozzleRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc)
+        Dim FinalMeanTube As Single = Utilities.CalculateFrictionFactor(_totalPressureDrop, _DTube, AvgDensity, TubeLength, NumTubePassesBundle, FinalMeanNozzleRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc)
         FinalMeanTube = CSng(Math.Round(FinalMeanTube, Utilities.GetDecimalPlaceCode(FinalMeanTube)))
 
         Dim FinalInwardWall As Single = Utilities.CalculateFactorByType(_inletCoefficient, _DTube, ConductivityInlet, FinalInwardShellRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed, HeatingOrCoolingCase)
