@@ -9,7 +9,7 @@ Partial Public Class mainform
     Public Sub read_htri_import_file(ByVal CurrentCalcForm As calcform)
         ' function to read the imported exchanger data into calcform
         Try
-            Dim i, entryIndex As Integer
+            Dim i, outputDataSet As Integer
             Dim datatype, outtype As Double
             Dim caseName, Company As String
             Dim unit_type, num_shells_series, num_parallel_shells As Integer
@@ -39,10 +39,10 @@ Partial Public Class mainform
             Dim WallThickness As Double
 
             ' This one argument is passed to every read below, so all imported values come from
-            ' the same entry.
-            entryIndex = 1
+            ' the same data set, the output data.
+            outputDataSet = DataSetKind.OutputData
             outtype = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, DataSetKind.OutputData, ProcessKey.Process_OutletY, StringTable.qa(-1645743998)))
-            datatype = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, ProcessKey.Process_InletY, StringTable.qa(-1645743998)))
+            datatype = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, ProcessKey.Process_InletY, StringTable.qa(-1645743998)))
             ' The import stops when the two flags add to something strictly between 0 and 2. For
             ' example 1 + 0 = 1 stops it, while 0 + 0 = 0 and 1 + 1 = 2 both go on.
             If datatype + outtype > 0 And datatype + outtype < 2 Then
@@ -51,7 +51,7 @@ Partial Public Class mainform
                 ' method. The same applies to the other early exits.
                 Exit Sub
             End If
-            Dim units_type As Integer = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, HxNetKey.HxNet_DataUnits, String.Empty))
+            Dim units_type As Integer = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, HxNetKey.HxNet_DataUnits, String.Empty))
             ' If no code matches, UnitsPerCalc keeps its previous value. InitializeDefaultUnits
             ' still runs with that value.
             If units_type = CInt(StringTable.qa(-1645744455)) Then
@@ -63,7 +63,7 @@ Partial Public Class mainform
             End If
             CurrentCalcForm.InitializeDefaultUnits()
             'get unit type separately
-            unit_type = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, HxUnitKey.HxUnit_UnitType, 0))
+            unit_type = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, HxUnitKey.HxUnit_UnitType, 0))
             ' The imported unit type is collapsed to two values: 1 becomes 11 and anything else
             ' becomes 0. The branches below test only for 11.
             If unit_type = 1 Then ' first item in drop down list on htri import unit is condenser
@@ -72,22 +72,22 @@ Partial Public Class mainform
                 unit_type = 0
                 ' The series shell count is read only on the non-condenser path. For a condenser
                 ' it stays 0 and is written to NumShellsSeries as 0.
-                num_shells_series = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, UnitKey.Unit_NumberShellsInSeries, 0))
+                num_shells_series = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, UnitKey.Unit_NumberShellsInSeries, 0))
                 ' Only single-shell-in-series cases are imported. Any count above 1 shows a
                 ' message and stops before the form is filled.
                 If num_shells_series > 1 Then
                     MessageBox.Show(StringTable.qa(-1645743834), StringTable.qa(-1645762597), MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
-                num_parallel_shells = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, UnitKey.Unit_NumberShellsInParallel, 0))
+                num_parallel_shells = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, UnitKey.Unit_NumberShellsInParallel, 0))
             End If
 
 
-            caseName = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, entryIndex, HxUnitKey.HxUnit_CaseName, 0))
-            Company = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, entryIndex, HxUnitKey.HxUnit_JobNumber, 0))
-            Dim Item_Number As String = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, entryIndex, HxUnitKey.HxUnit_ItemNumber, 0))
-            Dim htri_remarks As String = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, entryIndex, HxUnitKey.HxUnit_ProblemName, 0))
-            Dim Cfundef_EndHeadType As Integer = CInt(CallByName(_readerCase, StringTable.qa(-1645743632), CallType.Get, entryIndex, ShellEndKey.End_HeadType, StringTable.qa(-1645743647)))
+            caseName = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, outputDataSet, HxUnitKey.HxUnit_CaseName, 0))
+            Company = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, outputDataSet, HxUnitKey.HxUnit_JobNumber, 0))
+            Dim Item_Number As String = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, outputDataSet, HxUnitKey.HxUnit_ItemNumber, 0))
+            Dim htri_remarks As String = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, outputDataSet, HxUnitKey.HxUnit_ProblemName, 0))
+            Dim Cfundef_EndHeadType As Integer = CInt(CallByName(_readerCase, StringTable.qa(-1645743632), CallType.Get, outputDataSet, ShellEndKey.End_HeadType, StringTable.qa(-1645743647)))
             ' Head type 17 is the only value that sets the flag. The flag picks BundleType once
             ' the With block has run.
             If Cfundef_EndHeadType = 17 Then
@@ -96,91 +96,91 @@ Partial Public Class mainform
                 Cfundef_BundleType = False
             End If
 
-            insideX = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeTypeParameter.TType_InsideDiameter, 0))
-            outsideX = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeTypeParameter.TType_OutsideDiameter, 0))
-            shellside_TP_flow_rate = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, FlowKey.Flow_MassFlowRate, StringTable.qa(-1645742562)))
-            tubeside_TP_flow_rate = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, FlowKey.Flow_MassFlowRate, StringTable.qa(-1645742587)))
-            viscosity_tinlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TransportProperty.Trans_Viscosity, StringTable.qa(-1645742562)))
-            viscosity_toutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TransportProperty.Trans_Viscosity, StringTable.qa(-1645742547)))
-            density_tinlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, PvtPropertyKey.PVT_DensityMass, StringTable.qa(-1645742562)))
-            density_toutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, PvtPropertyKey.PVT_DensityMass, StringTable.qa(-1645742547)))
-            conductivity_tinlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TransportProperty.Trans_Conductivity, StringTable.qa(-1645742562)))
-            conductivity_toutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TransportProperty.Trans_Conductivity, StringTable.qa(-1645742547)))
-            cp_t_in = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, PhysicalPropertyKey.Prop_CpMass, StringTable.qa(-1645742562)))
-            cp_t_out = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, PhysicalPropertyKey.Prop_CpMass, StringTable.qa(-1645742547)))
-            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742507)))
-            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742525)))
-            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742507)))
-            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742525)))
+            insideX = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeTypeParameter.TType_InsideDiameter, 0))
+            outsideX = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeTypeParameter.TType_OutsideDiameter, 0))
+            shellside_TP_flow_rate = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, FlowKey.Flow_MassFlowRate, StringTable.qa(-1645742562)))
+            tubeside_TP_flow_rate = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, FlowKey.Flow_MassFlowRate, StringTable.qa(-1645742587)))
+            viscosity_tinlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TransportProperty.Trans_Viscosity, StringTable.qa(-1645742562)))
+            viscosity_toutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TransportProperty.Trans_Viscosity, StringTable.qa(-1645742547)))
+            density_tinlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, PvtPropertyKey.PVT_DensityMass, StringTable.qa(-1645742562)))
+            density_toutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, PvtPropertyKey.PVT_DensityMass, StringTable.qa(-1645742547)))
+            conductivity_tinlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TransportProperty.Trans_Conductivity, StringTable.qa(-1645742562)))
+            conductivity_toutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TransportProperty.Trans_Conductivity, StringTable.qa(-1645742547)))
+            cp_t_in = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, PhysicalPropertyKey.Prop_CpMass, StringTable.qa(-1645742562)))
+            cp_t_out = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, PhysicalPropertyKey.Prop_CpMass, StringTable.qa(-1645742547)))
+            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742507)))
+            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742525)))
+            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742507)))
+            zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742525)))
 
 
             ' Vapor-side zone values are read only when the inlet flag is exactly 1.
             If datatype = 1 Then
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742507)))
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742525)))
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742507)))
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742525)))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742507)))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742525)))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742507)))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742525)))
             End If
-            Shellside_heat_transfer_Allowable_PressureDrop = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeDesignParameter.TDesign_AllowableDeltaP, 0))
-            Process_ShellInletNozzleDesignPressureDropEntrance = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742479)))
-            Process_ShellInletNozzleDesignPressureDropExit = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742489)))
+            Shellside_heat_transfer_Allowable_PressureDrop = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeDesignParameter.TDesign_AllowableDeltaP, 0))
+            Process_ShellInletNozzleDesignPressureDropEntrance = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742479)))
+            Process_ShellInletNozzleDesignPressureDropExit = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742489)))
             ' The nozzle drop handed to the form is inlet plus outlet, for example 0.3 + 0.5 =
             ' 0.8. A non-condenser reads its own two drops in the branch below, and their sum
             ' replaces this one.
             NozzlePresDropShell = Process_ShellInletNozzleDesignPressureDropEntrance + Process_ShellInletNozzleDesignPressureDropExit
 
-            Shell_temp_inlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, ProcessKey.Process_InletTemperature, StringTable.qa(-1645742450)))
-            Shell_temp_outlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, ProcessKey.Process_OutletTemperature, StringTable.qa(-1645742450)))
-            Tube_temp_inlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, ProcessKey.Process_InletTemperature, StringTable.qa(-1645743998)))
-            Tube_temp_outlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, ProcessKey.Process_OutletTemperature, StringTable.qa(-1645743998)))
+            Shell_temp_inlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, ProcessKey.Process_InletTemperature, StringTable.qa(-1645742450)))
+            Shell_temp_outlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, ProcessKey.Process_OutletTemperature, StringTable.qa(-1645742450)))
+            Tube_temp_inlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, ProcessKey.Process_InletTemperature, StringTable.qa(-1645743998)))
+            Tube_temp_outlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, ProcessKey.Process_OutletTemperature, StringTable.qa(-1645743998)))
 
-            Shell_film_coeff = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, ShellPerformanceKey.SPerf_BulkFilmCoefficient, 0))
-            tubesideheat_film_coeff_cleanoutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubePerformanceResult.TPerf_BulkFilmCoefficient, 0))
-            shellside_fouling = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, ShellPerformanceKey.SPerf_FoulingResistance, 0))
-            tubeside_fouling = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubePerformanceResult.TPerf_FoulingResistance, 0))
+            Shell_film_coeff = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, ShellPerformanceKey.SPerf_BulkFilmCoefficient, 0))
+            tubesideheat_film_coeff_cleanoutlet = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubePerformanceResult.TPerf_BulkFilmCoefficient, 0))
+            shellside_fouling = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, ShellPerformanceKey.SPerf_FoulingResistance, 0))
+            tubeside_fouling = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubePerformanceResult.TPerf_FoulingResistance, 0))
 
             ' Condensers take their tube count, length, passes and areas from the crossflow bundle
             ' keys. Every other type takes them from the shell bundle keys.
             If unit_type = 11 Then
-                FluidName = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, entryIndex, MaterialStreamKey.MatStrm_Name, 0))
-                Bundle_NumberOfPasses = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowBundleKey.CFBundle_NumberOfPasses, String.Empty))
-                number_rows = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowBundleKey.CFBundle_NumberOfRows, StringTable.qa(-1645742406)))
-                totaltubesinevenrow = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowBundleKey.CFBundle_NumberTubesInEachEvenRow, StringTable.qa(-1645742406)))
-                totaltubesinoddrow = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowBundleKey.CFBundle_NumberTubesInEachOddRow, StringTable.qa(-1645742406)))
+                FluidName = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, outputDataSet, MaterialStreamKey.MatStrm_Name, 0))
+                Bundle_NumberOfPasses = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowBundleKey.CFBundle_NumberOfPasses, String.Empty))
+                number_rows = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowBundleKey.CFBundle_NumberOfRows, StringTable.qa(-1645742406)))
+                totaltubesinevenrow = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowBundleKey.CFBundle_NumberTubesInEachEvenRow, StringTable.qa(-1645742406)))
+                totaltubesinoddrow = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowBundleKey.CFBundle_NumberTubesInEachOddRow, StringTable.qa(-1645742406)))
                 totaltubes = CInt(Utilities.SumAlternating(number_rows, totaltubesinevenrow, totaltubesinoddrow))
 
-                prim_ex_tube_length = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowBundleKey.CFBundle_TubeStraightLength, StringTable.qa(-1645742406)))
-                bundlesinbay = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowUnitKey.CFUnit_NumberOfBundlesPerBay, 0))
-                bundlebayparallel = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowUnitKey.CFUnit_NumberOfBaysInParallel, 0))
-                areafin = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowBundleKey.CFBundle_ExtendedArea, String.Empty))
-                area_bare = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, CrossflowBundleKey.CFBundle_BareArea, String.Empty))
+                prim_ex_tube_length = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowBundleKey.CFBundle_TubeStraightLength, StringTable.qa(-1645742406)))
+                bundlesinbay = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowUnitKey.CFUnit_NumberOfBundlesPerBay, 0))
+                bundlebayparallel = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowUnitKey.CFUnit_NumberOfBaysInParallel, 0))
+                areafin = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowBundleKey.CFBundle_ExtendedArea, String.Empty))
+                area_bare = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, CrossflowBundleKey.CFBundle_BareArea, String.Empty))
                 ' Both areas are Double, so a bare area of 0 gives Infinity or NaN rather than an
                 ' exception. Example: 250 / 10 = 25.
                 area_ratio_fin_over_bare = areafin / area_bare
             Else
                 ' On this path bundlesinbay, bundlebayparallel and areafin are never read. They
                 ' keep 0 and are written to the form as 0.
-                FluidName = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, entryIndex, MaterialStreamKey.MatStrm_Name, 0))
+                FluidName = CStr(CallByName(_readerCase, StringTable.qa(-1645743666), CallType.Get, outputDataSet, MaterialStreamKey.MatStrm_Name, 0))
 
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742410) & 0))
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742410) & (i - 1)))
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742410) & 0))
-                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742410) & (i - 1)))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742410) & 0))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidReynolds, StringTable.qa(-1645742410) & (i - 1)))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742410) & 0))
+                zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_LiquidPrandtl, StringTable.qa(-1645742410) & (i - 1)))
                 If datatype = 1 Then
-                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742410) & 0))
-                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742410) & (i - 1)))
-                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742410) & 0))
-                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742410) & (i - 1)))
+                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742410) & 0))
+                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporReynolds, StringTable.qa(-1645742410) & (i - 1)))
+                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742410) & 0))
+                    zone_value = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeZoneKey.TubeZone_VaporPrandtl, StringTable.qa(-1645742410) & (i - 1)))
                 End If
 
-                Process_ShellInletNozzleDesignPressureDropEntrance = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742417)))
-                Process_ShellInletNozzleDesignPressureDropExit = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742375)))
+                Process_ShellInletNozzleDesignPressureDropEntrance = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742417)))
+                Process_ShellInletNozzleDesignPressureDropExit = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, NozzlePerformanceKey.NozzPerf_DeltaP, StringTable.qa(-1645742375)))
                 NozzlePresDropShell = Process_ShellInletNozzleDesignPressureDropEntrance + Process_ShellInletNozzleDesignPressureDropExit
-                Bundle_NumberOfPasses = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, BundleKey.Bundle_TubePassesPerShell, String.Empty))
-                totaltubes = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, BundleKey.Bundle_Tubes, StringTable.qa(-1645742406)))
-                prim_ex_tube_length = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, BundleKey.Bundle_TubeStraightLength, StringTable.qa(-1645742406)))
-                num_parallel_shells = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, UnitKey.Unit_NumberShellsInParallel, 0))
-                area_ratio_fin_over_bare = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, entryIndex, TubeTypeParameter.TType_OutsideInsideAreaRatio, StringTable.qa(-1645742417)))
+                Bundle_NumberOfPasses = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, BundleKey.Bundle_TubePassesPerShell, String.Empty))
+                totaltubes = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, BundleKey.Bundle_Tubes, StringTable.qa(-1645742406)))
+                prim_ex_tube_length = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, BundleKey.Bundle_TubeStraightLength, StringTable.qa(-1645742406)))
+                num_parallel_shells = CInt(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, UnitKey.Unit_NumberShellsInParallel, 0))
+                area_ratio_fin_over_bare = CDbl(CallByName(_readerCase, StringTable.qa(-1645743984), CallType.Get, outputDataSet, TubeTypeParameter.TType_OutsideInsideAreaRatio, StringTable.qa(-1645742417)))
             End If
 
             ' After the remapping above, unit_type holds either 0 or 11 at this point.
