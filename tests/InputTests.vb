@@ -1,7 +1,7 @@
 ''' <summary>
-''' The calculation window's inputs (issue 6): entry, validation, one field's unit, the unit system,
+''' The calculation window's inputs: entry, validation, one field's unit, the unit system,
 ''' and the wall temperature and wall viscosity options. Validation reads a property whose name is a
-''' hidden string and so throws MissingMemberException (RULES.md); the tests check what runs up to
+''' hidden string and so throws MissingMemberException; the tests check what runs up to
 ''' that point.
 ''' </summary>
 Public Class InputTests
