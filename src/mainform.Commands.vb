@@ -316,7 +316,7 @@ Partial Public Class mainform
                     ' Printing is skipped without a message when the chosen printer settings are
                     ' not valid.
                     If PrintForm.PrinterSettings.IsValid() Then
-                        PrintForm.Form = DirectCast(ActiveCalc, Form)
+                        PrintForm.Form = ActiveCalc
 
                         'This wait is intended to permit the drawing process to complete before the print command is issued
                         Application.DoEvents()
