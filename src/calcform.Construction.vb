@@ -28,7 +28,7 @@ Partial Public Class calcform
     Private _awaitingOperand As Boolean = False
     Private _displayText As String = String.Empty
     Private _errorCode As Integer = 0
-    Private _entryCount As Integer = 0
+    Private _outletTempsStatus As Integer = 0
     Private _accumulator As Single = 0.0F
 
     ''' <summary>

@@ -20,10 +20,10 @@ Partial Public Class calcform
         'Checking for missing viscosities. If missing then this is fatal to calculations so exit.
         _errorCode = CalculationEngine.HiPerfCheckMissingViscosities()
 
-        _entryCount = CalculationEngine.HiPerfCheckOutletTempsPresence()
+        _outletTempsStatus = CalculationEngine.HiPerfCheckOutletTempsPresence()
 
         If Utilities.HasRun = True Then
-            MessageBox.Show(StringTable.GetString(-1645761841) & _errorCode & StringTable.GetString(-1645761804) & _entryCount, StringTable.GetString(-1645761771), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(StringTable.GetString(-1645761841) & _errorCode & StringTable.GetString(-1645761804) & _outletTempsStatus, StringTable.GetString(-1645761771), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
 
         _displayText = String.Empty
@@ -292,7 +292,7 @@ Partial Public Class calcform
 
         'Populate Maximum Pressure Drop Combobox 
         Me.RefreshMaxPresDropCombobox()
-        UpdateStatusLabel(_entryCount)
+        UpdateStatusLabel(_outletTempsStatus)
 
         Pego1.Visible = True
 
