@@ -165,12 +165,12 @@ Module Utilities
         Return result
     End Function
 
-    Public Function CalculateFlowVelocity(ByVal size As Double, ByVal flowRate As Double, ByVal density As Double, ByVal tubeCount As Integer, ByVal passCount As Integer) As Double
+    Public Function CalculateReynoldsNumber(ByVal viscosity As Double, ByVal flowRate As Double, ByVal bore As Double, ByVal tubeCount As Integer, ByVal passCount As Integer) As Double
 
-        ' For example, flowRate 2, passCount 2, size 0.0004, density 1000 and tubeCount 100 give 8
+        ' For example, flowRate 2, passCount 2, viscosity 0.0004, bore 1000 and tubeCount 100 give 8
         ' / 125.66 ≈ 0.0637.
-        Dim velocity As Double = 4 * flowRate * passCount / (CSng(Math.PI) * size * density * tubeCount)
-        Return velocity
+        Dim reynolds As Double = 4 * flowRate * passCount / (CSng(Math.PI) * viscosity * bore * tubeCount)
+        Return reynolds
 
     End Function
 

@@ -307,71 +307,71 @@ Partial Public Class calcform
                         StringTable.qa(-1645754627) & tubesideInletFluidViscTxt.Text & StringTable.qa(-1645759249) & tubesideInletFluidViscUnitsLbl.Text & StringTable.qa(-1645757445) & tubesideOutletFluidViscTxt.Text & StringTable.qa(-1645772729) & tubesideOutletFluidViscUnitsLbl.Text & _
                         StringTable.qa(-1645754608) & fluidViscWallInletTxt.Text & StringTable.qa(-1645759249) & fluidViscWallInletUnitsLbl.Text & StringTable.qa(-1645757445) & fluidViscWallOutletTxt.Text & StringTable.qa(-1645772729) & fluidViscWallOutletUnitsLbl.Text & _
                         StringTable.qa(-1645754569)
-        Dim U1, U2, U10, U11, U14 As Single
-        U1 = (DensityInlet + DensityOutlet) / 2
+        Dim meanDensity, tubeBore, inletViscosity, outletViscosity, inletWallViscosity As Single
+        meanDensity = (DensityInlet + DensityOutlet) / 2
         ' Inner diameter scaled by 1/1000. For example, 25 and 2 give 0.021.
-        U2 = (TubeOD - 2 * WallThickness) / 1000
+        tubeBore = (TubeOD - 2 * WallThickness) / 1000
         ' Viscosities are scaled by 1/1000 and specific heats by 1000 before they are passed to
         ' the calculation helpers.
-        U10 = FluidViscosityInlet / 1000
-        U11 = FluidViscosityOutlet / 1000
-        U14 = FluidViscoWallInlet / 1000
-        Dim UH15 As Single = FluidViscoWallOutlet / 1000
-        Dim UH10, UH11, UH14 As Single
-        UH10 = SpecificHeatInlet * 1000
-        UH11 = SpecificHeatOutlet * 1000
-        UH14 = (UH10 + UH11) / 2
-        Dim UH12, UH13 As Single
+        inletViscosity = FluidViscosityInlet / 1000
+        outletViscosity = FluidViscosityOutlet / 1000
+        inletWallViscosity = FluidViscoWallInlet / 1000
+        Dim outletWallViscosity As Single = FluidViscoWallOutlet / 1000
+        Dim inletSpecificHeat, outletSpecificHeat, meanSpecificHeat As Single
+        inletSpecificHeat = SpecificHeatInlet * 1000
+        outletSpecificHeat = SpecificHeatOutlet * 1000
+        meanSpecificHeat = (inletSpecificHeat + outletSpecificHeat) / 2
+        Dim inletConductivity, outletConductivity As Single
 
-        UH12 = ConductivityInlet
-        UH13 = ConductivityOutlet
-        Dim UH16 As Single = (ConductivityInlet + ConductivityOutlet) / 2
-        ' The mean temperature feeds the third, mean-condition column. UH18 and UH19 are the bulk
-        ' and wall viscosities derived for that temperature.
-        Dim UH17 As Single = (InletTempTubeside + OutletTempTubeside) / 2
-        Dim UH18 As Single = Utilities.CalculateLogRatio(U10, U11, InletTempTubeside, OutletTempTubeside, UH17)
-        Dim UH19 As Single = Utilities.CalculateLogRatio(U14, UH15, InletTempTubeside, OutletTempTubeside, UH17)
-        Dim CUU1, CUU2, CUU3, CUH10, CUH11, CUH14 As Single
+        inletConductivity = ConductivityInlet
+        outletConductivity = ConductivityOutlet
+        Dim meanConductivity As Single = (ConductivityInlet + ConductivityOutlet) / 2
+        ' The mean temperature feeds the third, mean-condition column. meanViscosity and
+        ' meanWallViscosity are the bulk and wall viscosities derived for that temperature.
+        Dim meanTemperature As Single = (InletTempTubeside + OutletTempTubeside) / 2
+        Dim meanViscosity As Single = Utilities.CalculateLogRatio(inletViscosity, outletViscosity, InletTempTubeside, OutletTempTubeside, meanTemperature)
+        Dim meanWallViscosity As Single = Utilities.CalculateLogRatio(inletWallViscosity, outletWallViscosity, InletTempTubeside, OutletTempTubeside, meanTemperature)
+        Dim inletReynolds, outletReynolds, meanReynolds, inletPrandtl, outletPrandtl, meanPrandtl As Single
 
         ' Each value is computed twice: once to round it and once to choose the number of
         ' decimals. Math.Round accepts only 0 to 15 digits and throws otherwise. CDbl widens the
         ' result, but the assignment narrows it back to Single.
-        CUU1 = CDbl(Math.Round(Utilities.CalculateFlowVelocity(U10, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateFlowVelocity(U10, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle))))
-        CUU2 = CDbl(Math.Round(Utilities.CalculateFlowVelocity(U11, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateFlowVelocity(U11, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle))))
-        CUU3 = CDbl(Math.Round(Utilities.CalculateFlowVelocity(UH18, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateFlowVelocity(UH18, TotalFlowRate, U2, TotalTubesBundle, NumTubePassesBundle))))
-        CUH10 = CDbl(Math.Round(Utilities.CalculateRatio(U10, UH10, UH12), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(U10, UH10, UH12))))
-        CUH11 = CDbl(Math.Round(Utilities.CalculateRatio(U11, UH11, UH13), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(U11, UH11, UH13))))
-        CUH14 = CDbl(Math.Round(Utilities.CalculateRatio(UH18, UH14, UH16), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(UH18, UH14, UH16))))
+        inletReynolds = CDbl(Math.Round(Utilities.CalculateReynoldsNumber(inletViscosity, TotalFlowRate, tubeBore, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateReynoldsNumber(inletViscosity, TotalFlowRate, tubeBore, TotalTubesBundle, NumTubePassesBundle))))
+        outletReynolds = CDbl(Math.Round(Utilities.CalculateReynoldsNumber(outletViscosity, TotalFlowRate, tubeBore, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateReynoldsNumber(outletViscosity, TotalFlowRate, tubeBore, TotalTubesBundle, NumTubePassesBundle))))
+        meanReynolds = CDbl(Math.Round(Utilities.CalculateReynoldsNumber(meanViscosity, TotalFlowRate, tubeBore, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(Utilities.CalculateReynoldsNumber(meanViscosity, TotalFlowRate, tubeBore, TotalTubesBundle, NumTubePassesBundle))))
+        inletPrandtl = CDbl(Math.Round(Utilities.CalculateRatio(inletViscosity, inletSpecificHeat, inletConductivity), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(inletViscosity, inletSpecificHeat, inletConductivity))))
+        outletPrandtl = CDbl(Math.Round(Utilities.CalculateRatio(outletViscosity, outletSpecificHeat, outletConductivity), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(outletViscosity, outletSpecificHeat, outletConductivity))))
+        meanPrandtl = CDbl(Math.Round(Utilities.CalculateRatio(meanViscosity, meanSpecificHeat, meanConductivity), Utilities.GetDecimalPlaceCode(Utilities.CalculateRatio(meanViscosity, meanSpecificHeat, meanConductivity))))
 
-        Dim CC1, CC2, CC3 As Single
+        Dim inletFrictionFactor, outletFrictionFactor, meanFrictionFactor As Single
 
         ' The first argument of each column is the same field printed for that column in the
         ' pressure row below. Column one uses inlet properties, column two outlet properties and
         ' column three mean values.
-        CC1 = Utilities.CalculateFrictionFactor(_inletPresDrop, U2, DensityInlet, TubeLength, NumTubePassesBundle, CUU1, U10, U14)
-        CC1 = CDbl(Math.Round(CC1, Utilities.GetDecimalPlaceCode(CC1)))
-        CC2 = Utilities.CalculateFrictionFactor(_outletPresDrop, U2, DensityOutlet, TubeLength, NumTubePassesBundle, CUU2, U11, UH15)
-        CC2 = CDbl(Math.Round(CC2, Utilities.GetDecimalPlaceCode(CC2)))
-        CC3 = Utilities.CalculateFrictionFactor(_totalPressureDrop, U2, U1, TubeLength, NumTubePassesBundle, CUU3, UH18, UH19)
-        CC3 = CDbl(Math.Round(CC3, Utilities.GetDecimalPlaceCode(CC3)))
+        inletFrictionFactor = Utilities.CalculateFrictionFactor(_inletPresDrop, tubeBore, DensityInlet, TubeLength, NumTubePassesBundle, inletReynolds, inletViscosity, inletWallViscosity)
+        inletFrictionFactor = CDbl(Math.Round(inletFrictionFactor, Utilities.GetDecimalPlaceCode(inletFrictionFactor)))
+        outletFrictionFactor = Utilities.CalculateFrictionFactor(_outletPresDrop, tubeBore, DensityOutlet, TubeLength, NumTubePassesBundle, outletReynolds, outletViscosity, outletWallViscosity)
+        outletFrictionFactor = CDbl(Math.Round(outletFrictionFactor, Utilities.GetDecimalPlaceCode(outletFrictionFactor)))
+        meanFrictionFactor = Utilities.CalculateFrictionFactor(_totalPressureDrop, tubeBore, meanDensity, TubeLength, NumTubePassesBundle, meanReynolds, meanViscosity, meanWallViscosity)
+        meanFrictionFactor = CDbl(Math.Round(meanFrictionFactor, Utilities.GetDecimalPlaceCode(meanFrictionFactor)))
 
-        Dim CH1, CH2, CH3 As Single
+        Dim inletHeatTransferFactor, outletHeatTransferFactor, meanHeatTransferFactor As Single
 
         ' The HTC columns follow the same inlet, outlet and mean pattern, and the heating or
         ' cooling case selects the variant.
-        CH1 = Utilities.CalculateFactorByType(_inletCoefficient, U2, ConductivityInlet, CUH10, U10, U14, HeatingOrCoolingCase)
-        CH1 = CDbl(Math.Round(CH1, Utilities.GetDecimalPlaceCode(CH1)))
-        CH2 = Utilities.CalculateFactorByType(_outletCoefficient, U2, ConductivityOutlet, CUH11, U11, UH15, HeatingOrCoolingCase)
-        CH2 = CDbl(Math.Round(CH2, Utilities.GetDecimalPlaceCode(CH2)))
-        CH3 = Utilities.CalculateFactorByType(TubesideHTChiTRAN, U2, UH16, CUH14, UH18, UH19, HeatingOrCoolingCase)
-        CH3 = CDbl(Math.Round(CH3, Utilities.GetDecimalPlaceCode(CH3)))
+        inletHeatTransferFactor = Utilities.CalculateFactorByType(_inletCoefficient, tubeBore, ConductivityInlet, inletPrandtl, inletViscosity, inletWallViscosity, HeatingOrCoolingCase)
+        inletHeatTransferFactor = CDbl(Math.Round(inletHeatTransferFactor, Utilities.GetDecimalPlaceCode(inletHeatTransferFactor)))
+        outletHeatTransferFactor = Utilities.CalculateFactorByType(_outletCoefficient, tubeBore, ConductivityOutlet, outletPrandtl, outletViscosity, outletWallViscosity, HeatingOrCoolingCase)
+        outletHeatTransferFactor = CDbl(Math.Round(outletHeatTransferFactor, Utilities.GetDecimalPlaceCode(outletHeatTransferFactor)))
+        meanHeatTransferFactor = Utilities.CalculateFactorByType(TubesideHTChiTRAN, tubeBore, meanConductivity, meanPrandtl, meanViscosity, meanWallViscosity, HeatingOrCoolingCase)
+        meanHeatTransferFactor = CDbl(Math.Round(meanHeatTransferFactor, Utilities.GetDecimalPlaceCode(meanHeatTransferFactor)))
 
         rptTextUnits = rptTextUnits & _
         StringTable.qa(-1645754589)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645754556) & CUU1 & StringTable.qa(-1645759219) & CUU2
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & CUU3 & StringTable.qa(-1645761735)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645754467) & CUH10 & StringTable.qa(-1645759219) & CUH11
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & CUH14 & StringTable.qa(-1645761735)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754556) & inletReynolds & StringTable.qa(-1645759219) & outletReynolds
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & meanReynolds & StringTable.qa(-1645761735)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645754467) & inletPrandtl & StringTable.qa(-1645759219) & outletPrandtl
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & meanPrandtl & StringTable.qa(-1645761735)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645754442) & _inletReynolds & StringTable.qa(-1645759219) & _outletReynolds & StringTable.qa(-1645759219) & _meanReynolds & StringTable.qa(-1645761735)
         ' Stored pressures are converted from the symbol looked up for the stored value into the
         ' unit selected in PressureDropCalcUnitsLbl. The HTC rows below do the same with TubesideHTCCalcUnitsLbl.
@@ -383,8 +383,8 @@ Partial Public Class calcform
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _outletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645759219) & UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.qa(-1645763389)), TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645772729) & TubesideHTCCalcUnitsLbl.Text & StringTable.qa(-1645755370)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645755298) & CC1 & StringTable.qa(-1645759219) & CC2 & StringTable.qa(-1645759219) & CC3 & StringTable.qa(-1645761735)
-        rptTextUnits = rptTextUnits & StringTable.qa(-1645755288) & CH1 & StringTable.qa(-1645759219) & CH2 & StringTable.qa(-1645759219) & CH3 & StringTable.qa(-1645754755)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755298) & inletFrictionFactor & StringTable.qa(-1645759219) & outletFrictionFactor & StringTable.qa(-1645759219) & meanFrictionFactor & StringTable.qa(-1645761735)
+        rptTextUnits = rptTextUnits & StringTable.qa(-1645755288) & inletHeatTransferFactor & StringTable.qa(-1645759219) & outletHeatTransferFactor & StringTable.qa(-1645759219) & meanHeatTransferFactor & StringTable.qa(-1645754755)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645755262)
         rptTextUnits = rptTextUnits & StringTable.qa(-1645755107)
 
@@ -402,9 +402,7 @@ Partial Public Class calcform
             rptText = rptHeading & rptScriptHTC
         End If
 
-        Dim e1 As Drawing.Graphics
-        e1 = e.Graphics
-        e1.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+        e.Graphics.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
 
         With PrintDocument1
 
@@ -421,7 +419,7 @@ Partial Public Class calcform
             Dim contentHeight As Integer = pageSize.Height - topMargin - bottomMargin
             Dim contentRect As New Rectangle(leftMargin, topMargin, contentWidth, contentHeight)
 
-            With e1
+            With e.Graphics
                 .DrawRectangle(Pens.Black, contentRect)
                 ' Logos are placed 10 units below the frame's top, one 10 units inside its left
                 ' edge and one 100 units inside its right edge.

@@ -48,27 +48,27 @@ Partial Public Class calcform
 
         ' The bore in metres comes from millimetre inputs. For example, a 25.4 mm OD with a 2.11
         ' mm wall gives 21.18 mm, which is 0.02118 m.
-        Dim _DTube As Single = (TubeOD - 2 * WallThickness) / 1000
+        Dim TubeBore As Single = (TubeOD - 2 * WallThickness) / 1000
 
         Dim InTubeViscosityInletUsed As Single
         Dim InTubeViscosityOutletUsed As Single
-        Dim BulkViscosityNozzleCalc As Single
+        Dim BulkViscosityMean As Single
 
         Dim OutTubeViscosityInletUsed As Single
         Dim OutTubeViscosityOutletUsed As Single
-        Dim WallViscosityForNozzleCalc As Single
+        Dim WallViscosityMean As Single
 
-        Dim InletSpecificHeatForNozzleCalc As Single
-        Dim OutletSpecificHeatForNozzleCalc As Single
-        Dim AverageSpecificHeatNozzleCalc As Single
+        Dim InletSpecificHeatUsed As Single
+        Dim OutletSpecificHeatUsed As Single
+        Dim AverageSpecificHeatUsed As Single
 
-        Dim InletConductivityNozzleCalc As Single
-        Dim OutletConductivityNozzleCalc As Single
+        Dim InletConductivityUsed As Single
+        Dim OutletConductivityUsed As Single
         Dim AvgThermConductivity As Single
 
-        Dim InletTempForNozzleCalc As Single
-        Dim OutletTempForNozzleCalc As Single
-        Dim AverageTempNozzleCalc As Single
+        Dim InletTempUsed As Single
+        Dim OutletTempUsed As Single
+        Dim AverageTempUsed As Single
 
         'CALCULATE AVERAGES
         Dim AvgDensity As Single = (DensityInlet + DensityOutlet) / 2
@@ -79,37 +79,37 @@ Partial Public Class calcform
         OutTubeViscosityInletUsed = FluidViscoWallInlet / 1000 ' Viscosity near tube - inletside 
         OutTubeViscosityOutletUsed = FluidViscoWallOutlet / 1000 ' Viscosity near tube - outletside
 
-        InletSpecificHeatForNozzleCalc = SpecificHeatInlet * 1000 'Converted to j/kg/oC
-        OutletSpecificHeatForNozzleCalc = SpecificHeatOutlet * 1000
+        InletSpecificHeatUsed = SpecificHeatInlet * 1000 'Converted to j/kg/oC
+        OutletSpecificHeatUsed = SpecificHeatOutlet * 1000
 
-        AverageSpecificHeatNozzleCalc = (InletSpecificHeatForNozzleCalc + OutletSpecificHeatForNozzleCalc) / 2
+        AverageSpecificHeatUsed = (InletSpecificHeatUsed + OutletSpecificHeatUsed) / 2
 
-        InletConductivityNozzleCalc = ConductivityInlet
-        OutletConductivityNozzleCalc = ConductivityOutlet
+        InletConductivityUsed = ConductivityInlet
+        OutletConductivityUsed = ConductivityOutlet
         AvgThermConductivity = (ConductivityInlet + ConductivityOutlet) / 2
 
-        InletTempForNozzleCalc = InletTempTubeside
-        OutletTempForNozzleCalc = OutletTempTubeside
+        InletTempUsed = InletTempTubeside
+        OutletTempUsed = OutletTempTubeside
 
-        AverageTempNozzleCalc = (InletTempForNozzleCalc + OutletTempForNozzleCalc) / 2
+        AverageTempUsed = (InletTempUsed + OutletTempUsed) / 2
 
         ' Both the bulk and the wall viscosity are taken at the tube-side inlet, outlet and mean
         ' temperatures. InletWallTemp and OutletTempWall are not used in this method.
-        BulkViscosityNozzleCalc = CSng(Utilities.CalculateLogRatio(InTubeViscosityInletUsed, InTubeViscosityOutletUsed, InletTempForNozzleCalc, OutletTempForNozzleCalc, AverageTempNozzleCalc))
-        WallViscosityForNozzleCalc = CSng(Utilities.CalculateLogRatio(OutTubeViscosityInletUsed, OutTubeViscosityOutletUsed, InletTempForNozzleCalc, OutletTempForNozzleCalc, AverageTempNozzleCalc))
+        BulkViscosityMean = CSng(Utilities.CalculateLogRatio(InTubeViscosityInletUsed, InTubeViscosityOutletUsed, InletTempUsed, OutletTempUsed, AverageTempUsed))
+        WallViscosityMean = CSng(Utilities.CalculateLogRatio(OutTubeViscosityInletUsed, OutTubeViscosityOutletUsed, InletTempUsed, OutletTempUsed, AverageTempUsed))
 
         ' Each value is calculated twice, once to be rounded and once to choose the number of
         ' decimals. The decimal count therefore depends on the unrounded result. The inlet, outlet
         ' and mean sets use the inlet, outlet and bulk viscosities respectively.
-        Dim FinalInwardNozzleRounded As Single = CSng(Math.Round(Utilities.CalculateFlowVelocity(InTubeViscosityInletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateFlowVelocity(InTubeViscosityInletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle)))))
-        Dim FinalOutwardNozzleRounded As Single = CSng(Math.Round(Utilities.CalculateFlowVelocity(InTubeViscosityOutletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateFlowVelocity(InTubeViscosityOutletUsed, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle)))))
-        Dim FinalMeanNozzleRounded As Single = CSng(Math.Round(Utilities.CalculateFlowVelocity(BulkViscosityNozzleCalc, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateFlowVelocity(BulkViscosityNozzleCalc, TotalFlowRate, _DTube, TotalTubesBundle, NumTubePassesBundle)))))
+        Dim InletReynoldsRounded As Single = CSng(Math.Round(Utilities.CalculateReynoldsNumber(InTubeViscosityInletUsed, TotalFlowRate, TubeBore, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateReynoldsNumber(InTubeViscosityInletUsed, TotalFlowRate, TubeBore, TotalTubesBundle, NumTubePassesBundle)))))
+        Dim OutletReynoldsRounded As Single = CSng(Math.Round(Utilities.CalculateReynoldsNumber(InTubeViscosityOutletUsed, TotalFlowRate, TubeBore, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateReynoldsNumber(InTubeViscosityOutletUsed, TotalFlowRate, TubeBore, TotalTubesBundle, NumTubePassesBundle)))))
+        Dim MeanReynoldsRounded As Single = CSng(Math.Round(Utilities.CalculateReynoldsNumber(BulkViscosityMean, TotalFlowRate, TubeBore, TotalTubesBundle, NumTubePassesBundle), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateReynoldsNumber(BulkViscosityMean, TotalFlowRate, TubeBore, TotalTubesBundle, NumTubePassesBundle)))))
 
         ' This follows the same round-by-own-magnitude pattern. It takes viscosity, specific heat
         ' in J/kg/°C and conductivity, so the conversions above must run first.
-        Dim FinalInwardShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(InTubeViscosityInletUsed, InletSpecificHeatForNozzleCalc, InletConductivityNozzleCalc), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(InTubeViscosityInletUsed, InletSpecificHeatForNozzleCalc, InletConductivityNozzleCalc)))))
-        Dim FinalOutwardShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatForNozzleCalc, OutletConductivityNozzleCalc), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatForNozzleCalc, OutletConductivityNozzleCalc)))))
-        Dim FinalMeanShellRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(BulkViscosityNozzleCalc, AverageSpecificHeatNozzleCalc, AvgThermConductivity)))))
+        Dim InletPrandtlRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(InTubeViscosityInletUsed, InletSpecificHeatUsed, InletConductivityUsed), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(InTubeViscosityInletUsed, InletSpecificHeatUsed, InletConductivityUsed)))))
+        Dim OutletPrandtlRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatUsed, OutletConductivityUsed), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(InTubeViscosityOutletUsed, OutletSpecificHeatUsed, OutletConductivityUsed)))))
+        Dim MeanPrandtlRounded As Single = CSng(Math.Round(Utilities.CalculateRatio(BulkViscosityMean, AverageSpecificHeatUsed, AvgThermConductivity), Utilities.GetDecimalPlaceCode(CSng(Utilities.CalculateRatio(BulkViscosityMean, AverageSpecificHeatUsed, AvgThermConductivity)))))
 
         TubesideHTC = CalculationEngine.GetTubesideHTC()
         tubesideHTCTxt.Text = CStr(UnitConversion.ConvertUnitValueToName(UnitConversion.UnitCode.WattPerSquareMetreKelvin, tubesideHTCUnitsLbl.Text, TubesideHTC, UnitConversion.UnitKind.HeatTransferCoefficient))
@@ -148,19 +148,19 @@ Partial Public Class calcform
         _outletCoefficient = CalculationEngine.GetOutletCoefficient()
         _combinedPressureDrop = UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.Pressure, StringTable.GetString(-1645763389)), PressureDropCalcUnitsLbl.Text, TotalPresDrophiTRAN + NozzlePresDrop, UnitConversion.UnitKind.Pressure)
 
-        Dim FinalInwardTube As Single = Utilities.CalculateFrictionFactor(_inletPresDrop, _DTube, DensityInlet, TubeLength, NumTubePassesBundle, FinalInwardNozzleRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
-        FinalInwardTube = CSng(Math.Round(FinalInwardTube, Utilities.GetDecimalPlaceCode(FinalInwardTube)))
-        Dim FinalOutwardTube As Single = Utilities.CalculateFrictionFactor(_outletPresDrop, _DTube, DensityOutlet, TubeLength, NumTubePassesBundle, FinalOutwardNozzleRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed)
-        FinalOutwardTube = CSng(Math.Round(FinalOutwardTube, Utilities.GetDecimalPlaceCode(FinalOutwardTube)))
-        Dim FinalMeanTube As Single = Utilities.CalculateFrictionFactor(_totalPressureDrop, _DTube, AvgDensity, TubeLength, NumTubePassesBundle, FinalMeanNozzleRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc)
-        FinalMeanTube = CSng(Math.Round(FinalMeanTube, Utilities.GetDecimalPlaceCode(FinalMeanTube)))
+        Dim InletFrictionFactor As Single = Utilities.CalculateFrictionFactor(_inletPresDrop, TubeBore, DensityInlet, TubeLength, NumTubePassesBundle, InletReynoldsRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed)
+        InletFrictionFactor = CSng(Math.Round(InletFrictionFactor, Utilities.GetDecimalPlaceCode(InletFrictionFactor)))
+        Dim OutletFrictionFactor As Single = Utilities.CalculateFrictionFactor(_outletPresDrop, TubeBore, DensityOutlet, TubeLength, NumTubePassesBundle, OutletReynoldsRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed)
+        OutletFrictionFactor = CSng(Math.Round(OutletFrictionFactor, Utilities.GetDecimalPlaceCode(OutletFrictionFactor)))
+        Dim MeanFrictionFactor As Single = Utilities.CalculateFrictionFactor(_totalPressureDrop, TubeBore, AvgDensity, TubeLength, NumTubePassesBundle, MeanReynoldsRounded, BulkViscosityMean, WallViscosityMean)
+        MeanFrictionFactor = CSng(Math.Round(MeanFrictionFactor, Utilities.GetDecimalPlaceCode(MeanFrictionFactor)))
 
-        Dim FinalInwardWall As Single = Utilities.CalculateFactorByType(_inletCoefficient, _DTube, ConductivityInlet, FinalInwardShellRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed, HeatingOrCoolingCase)
-        FinalInwardWall = CSng(Math.Round(FinalInwardWall, Utilities.GetDecimalPlaceCode(FinalInwardWall)))
-        Dim FinalOutwardWall As Single = Utilities.CalculateFactorByType(_outletCoefficient, _DTube, ConductivityOutlet, FinalOutwardShellRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed, HeatingOrCoolingCase)
-        FinalOutwardWall = CSng(Math.Round(FinalOutwardWall, Utilities.GetDecimalPlaceCode(FinalOutwardWall)))
-        Dim FinalMeanWall As Single = Utilities.CalculateFactorByType(TubesideHTC, _DTube, AvgThermConductivity, FinalMeanShellRounded, BulkViscosityNozzleCalc, WallViscosityForNozzleCalc, HeatingOrCoolingCase)
-        FinalMeanWall = CSng(Math.Round(FinalMeanWall, Utilities.GetDecimalPlaceCode(FinalMeanWall)))
+        Dim InletHeatTransferFactor As Single = Utilities.CalculateFactorByType(_inletCoefficient, TubeBore, ConductivityInlet, InletPrandtlRounded, InTubeViscosityInletUsed, OutTubeViscosityInletUsed, HeatingOrCoolingCase)
+        InletHeatTransferFactor = CSng(Math.Round(InletHeatTransferFactor, Utilities.GetDecimalPlaceCode(InletHeatTransferFactor)))
+        Dim OutletHeatTransferFactor As Single = Utilities.CalculateFactorByType(_outletCoefficient, TubeBore, ConductivityOutlet, OutletPrandtlRounded, InTubeViscosityOutletUsed, OutTubeViscosityOutletUsed, HeatingOrCoolingCase)
+        OutletHeatTransferFactor = CSng(Math.Round(OutletHeatTransferFactor, Utilities.GetDecimalPlaceCode(OutletHeatTransferFactor)))
+        Dim MeanHeatTransferFactor As Single = Utilities.CalculateFactorByType(TubesideHTC, TubeBore, AvgThermConductivity, MeanPrandtlRounded, BulkViscosityMean, WallViscosityMean, HeatingOrCoolingCase)
+        MeanHeatTransferFactor = CSng(Math.Round(MeanHeatTransferFactor, Utilities.GetDecimalPlaceCode(MeanHeatTransferFactor)))
 
         ' The optional segment is added only when AppNameOutput is non-empty. The placeholders in
         ' this template are filled by the Replace calls that follow.
@@ -216,7 +216,7 @@ Partial Public Class calcform
         headerText = headerText.Replace(StringTable.GetString(-1645759298), MaterialRequired)
         headerText = headerText.Replace(StringTable.GetString(-1645759268), BundleType)
         headerText = headerText.Replace(StringTable.GetString(-1645759292), StringTable.GetString(-1645759249) & TubeODUnitsLbl.Text & StringTable.GetString(-1645772688))
-        ' The bore is taken from the text boxes in display units rather than from _DTube. CSng
+        ' The bore is taken from the text boxes in display units rather than from TubeBore. CSng
         ' throws if either box is not numeric.
         headerText = headerText.Replace(StringTable.GetString(-1645759257), CStr(CSng(TubeODTxt.Text) - 2 * CSng(WallThicknessTxt.Text)) & StringTable.GetString(-1645759219) & TubeODTxt.Text)
         headerText = headerText.Replace(StringTable.GetString(-1645759225), StringTable.GetString(-1645759249) & TubeLengthUnitsLbl.Text & StringTable.GetString(-1645772688))
@@ -250,17 +250,17 @@ Partial Public Class calcform
         detailText = detailText.Replace(StringTable.GetString(-1645758448), tubesideInletSpecHeatTxt.Text & StringTable.GetString(-1645772729) & tubesideInletSpecHeatUnitsLbl.Text & StringTable.GetString(-1645757445) & tubesideOutletSpecHeatTxt.Text & StringTable.GetString(-1645772729) & tubesideOutletSpecHeatUnitsLbl.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645758458), tubesideInletFluidViscTxt.Text & StringTable.GetString(-1645772729) & tubesideInletFluidViscUnitsLbl.Text & StringTable.GetString(-1645757445) & tubesideOutletFluidViscTxt.Text & StringTable.GetString(-1645772729) & tubesideOutletFluidViscUnitsLbl.Text & StringTable.GetString(-1645772688))
         detailText = detailText.Replace(StringTable.GetString(-1645758432), fluidViscWallInletTxt.Text & StringTable.GetString(-1645772729) & fluidViscWallInletUnitsLbl.Text & StringTable.GetString(-1645757445) & fluidViscWallOutletTxt.Text & StringTable.GetString(-1645772729) & fluidViscWallOutletUnitsLbl.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645758386), CStr(FinalInwardNozzleRounded))
-        detailText = detailText.Replace(StringTable.GetString(-1645758359), CStr(FinalOutwardNozzleRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758386), CStr(InletReynoldsRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758359), CStr(OutletReynoldsRounded))
         ' This is the plain average of the inlet and outlet values. It is reported next to the
         ' value worked out at the mean viscosity on the following line, so the two can differ.
-        detailText = detailText.Replace(StringTable.GetString(-1645758315), CStr((FinalInwardNozzleRounded + FinalOutwardNozzleRounded) / 2))
-        detailText = detailText.Replace(StringTable.GetString(-1645758285), CStr(FinalMeanNozzleRounded))
-        detailText = detailText.Replace(StringTable.GetString(-1645758244), CStr(FinalInwardShellRounded))
-        detailText = detailText.Replace(StringTable.GetString(-1645758266), CStr(FinalOutwardShellRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758315), CStr((InletReynoldsRounded + OutletReynoldsRounded) / 2))
+        detailText = detailText.Replace(StringTable.GetString(-1645758285), CStr(MeanReynoldsRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758244), CStr(InletPrandtlRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758266), CStr(OutletPrandtlRounded))
         ' This is the same plain inlet/outlet average, reported beside the mean-property value.
-        detailText = detailText.Replace(StringTable.GetString(-1645758239), CStr((FinalInwardShellRounded + FinalOutwardShellRounded) / 2))
-        detailText = detailText.Replace(StringTable.GetString(-1645758194), CStr(FinalMeanShellRounded))
+        detailText = detailText.Replace(StringTable.GetString(-1645758239), CStr((InletPrandtlRounded + OutletPrandtlRounded) / 2))
+        detailText = detailText.Replace(StringTable.GetString(-1645758194), CStr(MeanPrandtlRounded))
         detailText = detailText.Replace(StringTable.GetString(-1645758154), CStr(_inletReynolds))
         detailText = detailText.Replace(StringTable.GetString(-1645758114), CStr(_outletReynolds))
         detailText = detailText.Replace(StringTable.GetString(-1645758137), CStr(_meanReynolds))
@@ -272,12 +272,12 @@ Partial Public Class calcform
         detailText = detailText.Replace(StringTable.GetString(-1645757958), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, _outletCoefficient, UnitConversion.UnitKind.HeatTransferCoefficient)))
         detailText = detailText.Replace(StringTable.GetString(-1645757983), CStr(UnitConversion.ConvertUnitValueByNames(UnitConversion.GetUnitSymbol(UnitConversion.UnitKind.HeatTransferCoefficient, StringTable.GetString(-1645763389)), TubesideHTCCalcUnitsLbl.Text, TubesideHTChiTRAN, UnitConversion.UnitKind.HeatTransferCoefficient)))
         detailText = detailText.Replace(StringTable.GetString(-1645756907), StringTable.GetString(-1645759249) & TubesideHTCCalcUnitsLbl.Text & StringTable.GetString(-1645772688))
-        detailText = detailText.Replace(StringTable.GetString(-1645756865), CStr(FinalInwardTube))
-        detailText = detailText.Replace(StringTable.GetString(-1645756892), CStr(FinalOutwardTube))
-        detailText = detailText.Replace(StringTable.GetString(-1645756854), CStr(FinalMeanTube))
-        detailText = detailText.Replace(StringTable.GetString(-1645756803), CStr(FinalInwardWall))
-        detailText = detailText.Replace(StringTable.GetString(-1645756830), CStr(FinalOutwardWall))
-        detailText = detailText.Replace(StringTable.GetString(-1645756792), CStr(FinalMeanWall))
+        detailText = detailText.Replace(StringTable.GetString(-1645756865), CStr(InletFrictionFactor))
+        detailText = detailText.Replace(StringTable.GetString(-1645756892), CStr(OutletFrictionFactor))
+        detailText = detailText.Replace(StringTable.GetString(-1645756854), CStr(MeanFrictionFactor))
+        detailText = detailText.Replace(StringTable.GetString(-1645756803), CStr(InletHeatTransferFactor))
+        detailText = detailText.Replace(StringTable.GetString(-1645756830), CStr(OutletHeatTransferFactor))
+        detailText = detailText.Replace(StringTable.GetString(-1645756792), CStr(MeanHeatTransferFactor))
 
         footerText = footerText.Replace(StringTable.GetString(-1645756741), Utilities.RemoveSeparators(noteText))
 
@@ -382,7 +382,7 @@ Partial Public Class calcform
 
         If My.Forms.mainform.CalculationButtonsEnabled Then
 
-            Dim _DTube As Single = (TubeOD - 2 * WallThickness) / 1000
+            Dim TubeBore As Single = (TubeOD - 2 * WallThickness) / 1000
 
             ' The pressure budget for the tube side is the allowable drop less the nozzle drop,
             ' multiplied by 1000. For example, 70 − 10 = 60 becomes 60000. A nozzle drop larger
@@ -398,7 +398,7 @@ Partial Public Class calcform
 
             ' This call produces the results that the Get methods read in CalculateAndReport, so
             ' it has to run before the report is built.
-            CalculationEngine.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, _DTube, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, RatingModeChk.Checked, Utilities.PadToFiftyChars(hitranpartnumTxt.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
+            CalculationEngine.Calculate(TotalTubesBundle, NumTubePassesBundle, TubeLength, TubeBore, TubesidePresDrop, TotalFlowRate, FluidViscosityInletConv, FluidViscosityOutletConv, FluidViscoWallInletConv, FluidViscoWallOutletConv, DensityInlet, DensityOutlet, FoulingResistTube, SpecificHeatInletConv, SpecificHeatOutletConv, ConductivityInlet, ConductivityOutlet, NozzlePresDrop, RatingModeChk.Checked, Utilities.PadToFiftyChars(hitranpartnumTxt.Text), InletTempTubeside, OutletTempTubeside, InletWallTemp, OutletTempWall, My.Forms.mainform.My_DLLAuthorisationLevel, My.Settings.DataValuesInGraphDisplay, BundleType)
 
             ' Text that is not numeric leaves the previous _accumulator in place, so the chart
             ' keeps its last limit.
