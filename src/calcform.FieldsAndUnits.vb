@@ -81,7 +81,7 @@ Partial Public Class calcform
     End Sub
 
     Private Function FindControlByName(ByVal sName As String, ByVal parent As Control) As Control
-        Dim control_ As Control
+        Dim child As Control
         Dim found As Control
         Try
             ' Check if clickedone is at the same level
@@ -89,14 +89,14 @@ Partial Public Class calcform
                 FindControlByName = parent
                 Exit Function
             End If
-            For Each control_ In parent.Controls
-                If control_.Name = sName Then
-                    FindControlByName = control_
+            For Each child In parent.Controls
+                If child.Name = sName Then
+                    FindControlByName = child
                     Exit Function
                 End If
                 ' Check children, if any
-                If control_.Controls.Count > 0 Then
-                    found = FindControlByName(sName, control_)
+                If child.Controls.Count > 0 Then
+                    found = FindControlByName(sName, child)
                     If Not found Is Nothing Then
                         FindControlByName = found
                         Exit Function
@@ -113,17 +113,17 @@ Partial Public Class calcform
     ''' searched depth-first.
     ''' </summary>
     Private Function LocalizeControls(ByVal e As Control) As Control
-        Dim control_ As Control
+        Dim child As Control
         Dim found As Control
         Try
-            For Each control_ In e.Controls
-                If (control_.Tag <> String.Empty) Then
+            For Each child In e.Controls
+                If (child.Tag <> String.Empty) Then
                     'chuyen don vi cho label
-                    control_.Text = UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem)
+                    child.Text = UnitConversion.ResolveUnitSymbolByName(CStr(child.Tag), _unitSystem)
                 End If
                 ' Check children, if any
-                If control_.Controls.Count > 0 Then
-                    found = LocalizeControls(control_)
+                If child.Controls.Count > 0 Then
+                    found = LocalizeControls(child)
                     If Not found Is Nothing Then
                         LocalizeControls = found
                         Exit Function
@@ -138,24 +138,24 @@ Partial Public Class calcform
         End Try
     End Function
     Private Function FormatTaggedControls(ByVal e As Control) As Control
-        Dim control_ As Control
+        Dim child As Control
         Dim found As Control
         Dim _labelcontrol As Control
         Try
-            For Each control_ In e.Controls
-                If (control_.Tag <> String.Empty) Then
-                    _labelcontrol = FindControlByName((control_.Name.Replace(Prefix, String.Empty) + "_"), Me)
+            For Each child In e.Controls
+                If (child.Tag <> String.Empty) Then
+                    _labelcontrol = FindControlByName((child.Name.Replace(Prefix, String.Empty) + "_"), Me)
                     ' The field value is converted from this quantity's unit in the system the form
                     ' stores its values in (the first of UnitSystemNames) to its unit in
                     ' _unitSystem. The Tag holds the quantity name used in both lookups.
-                    _labelcontrol.Text = CStr(UnitConversion.ConvertUnitValueByName(UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), UnitConversion.UnitSystemNames(0)), UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem), CSng(UnitConversion.ReadCalcFormValue(_labelcontrol.Name, Me)), CStr(control_.Tag)))
+                    _labelcontrol.Text = CStr(UnitConversion.ConvertUnitValueByName(UnitConversion.ResolveUnitSymbolByName(CStr(child.Tag), UnitConversion.UnitSystemNames(0)), UnitConversion.ResolveUnitSymbolByName(CStr(child.Tag), _unitSystem), CSng(UnitConversion.ReadCalcFormValue(_labelcontrol.Name, Me)), CStr(child.Tag)))
                     ' The label switches to the new unit symbol only after its field has been
                     ' converted.
-                    control_.Text = UnitConversion.ResolveUnitSymbolByName(CStr(control_.Tag), _unitSystem)
+                    child.Text = UnitConversion.ResolveUnitSymbolByName(CStr(child.Tag), _unitSystem)
                 End If
                 ' Check children, if any
-                If control_.Controls.Count > 0 Then
-                    found = FormatTaggedControls(control_)
+                If child.Controls.Count > 0 Then
+                    found = FormatTaggedControls(child)
                     If Not found Is Nothing Then
                         FormatTaggedControls = found
                         Exit Function
@@ -208,9 +208,9 @@ Partial Public Class calcform
     Private Sub OnFieldLeave(ByVal e As Object, ByVal args As System.EventArgs) Handles TubeODTxt.Leave, WallThicknessTxt.Leave, TubeLengthTxt.Leave, totalFlowRateTxt.Leave, tubesideHTCTxt.Leave, shellsideHTCTxt.Leave, inletTempTxt.Leave, inletWallTempTxt.Leave, inletTempShellTxt.Leave, outletTempTxt.Leave, outletWallTempTxt.Leave, outletTempShellTxt.Leave, allowedPresDropTubesideTxt.Leave, nozzlePresDropTubesideTxt.Leave, tubesideInletDensityTxt.Leave, tubesideOutletDensityTxt.Leave, tubesideInletConductTxt.Leave, tubesideOutletConductTxt.Leave, tubesideInletSpecHeatTxt.Leave, tubesideOutletSpecHeatTxt.Leave, tubesideInletFluidViscTxt.Leave, tubesideOutletFluidViscTxt.Leave, fluidViscWallInletTxt.Leave, fluidViscWallOutletTxt.Leave, foulingResistanceTxt.Leave
         If Not _awaitingOperand Then
             Dim namefindform As String = e.Name.Replace(Prefix, String.Empty) & "_"
-            Dim constant_ As Control = FindControlByName(namefindform, Me)
-            If (constant_ IsNot Nothing) Then
-                ParseInputValues(constant_)
+            Dim field As Control = FindControlByName(namefindform, Me)
+            If (field IsNot Nothing) Then
+                ParseInputValues(field)
             End If
         End If
         ' The form is marked changed even when nothing was re-parsed.

@@ -17,12 +17,9 @@ Partial Public Class calcform
     ''' and a sender without a Name property throws here. A control name matching no Case still
     ''' reaches validation and sets the dirty flag.
     ''' </summary>
-    Private Sub OnInputChanged(ByVal e As Object, ByVal [as] As EventArgs) Handles caseDescTxt.TextChanged, jobNoTxt.TextChanged, itemNoTxt.TextChanged, RemarksTxt.TextChanged, BundleTypeCombo.SelectedIndexChanged, NoTubePassPerBundleTxt.TextChanged, TotalTubesPerBundleTxt.TextChanged, fluidNameTxt.TextChanged, materialCombobox.TextChanged, shellsideFlowCombobox.SelectedIndexChanged, foulingTendencyCombobox.SelectedIndexChanged, foulingTypeTxt.TextChanged
-        Dim tso As Object
-        tso = e.Name
-
+    Private Sub OnInputChanged(ByVal e As Object, ByVal args As EventArgs) Handles caseDescTxt.TextChanged, jobNoTxt.TextChanged, itemNoTxt.TextChanged, RemarksTxt.TextChanged, BundleTypeCombo.SelectedIndexChanged, NoTubePassPerBundleTxt.TextChanged, TotalTubesPerBundleTxt.TextChanged, fluidNameTxt.TextChanged, materialCombobox.TextChanged, shellsideFlowCombobox.SelectedIndexChanged, foulingTendencyCombobox.SelectedIndexChanged, foulingTypeTxt.TextChanged
         'save the change in what ever variable the control is linked to
-        Select Case tso
+        Select Case e.Name
             Case "TextBox_HitNum_CaseDes"
                 CaseDescription = Me.caseDescTxt.Text
             Case "TextBox_Job_Run_Num"
@@ -77,7 +74,7 @@ Partial Public Class calcform
     ''' Checked hides the inlet/outlet tubeside label and checkbox and gives the wall-temperature
     ''' button the plain Control colour. Unchecked shows them and uses ButtonHighlight.
     ''' </summary>
-    Private Sub OnAdvancedToggled(ByVal e As Object, ByVal [as] As EventArgs)
+    Private Sub OnAdvancedToggled(ByVal e As Object, ByVal args As EventArgs)
         'user selects to go to HiTRAN with wall tube program to get the tubw wall 
         '  temperature or not to go to the tube wall program
         If wallTempProgSetOpt.Checked Then

@@ -198,7 +198,7 @@ Partial Public Class calcform
         ' ShowTab always leaves exactly one page in the control, so the last page's name is
         ' the page currently on screen. An empty control gives an empty string, which ShowTab
         ' ignores through Case Else.
-        Dim tstr = GetLastTabName()
+        Dim lastTabName = GetLastTabName()
 
         ' The tab control is hidden while pages are cleared and re-added, so the rebuild is
         ' not seen page by page.
@@ -208,7 +208,7 @@ Partial Public Class calcform
         AddTabPages()
         LocalizeControls(Me.TabControl1)
 
-        ShowTab(tstr)
+        ShowTab(lastTabName)
 
         TabControl1.Visible = True
 
@@ -218,14 +218,14 @@ Partial Public Class calcform
 
         _awaitingOperand = True
 
-        Dim tstr = GetLastTabName()
+        Dim lastTabName = GetLastTabName()
 
         TabControl1.Visible = False
         AddTabPages()
 
         FormatTaggedControls(Me.TabControl1)
 
-        ShowTab(tstr)
+        ShowTab(lastTabName)
 
         TabControl1.Visible = True
 

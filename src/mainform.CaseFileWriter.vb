@@ -12,15 +12,15 @@ Partial Public Class mainform
             ' Most values are read from cf, but the part number, the units-per-calc selection and
             ' the wall-temperature options are read from the active MDI child. The file describes
             ' one case only when the caller passes that same child as cf.
-            Dim calcform_ As calcform = Me.ActiveMdiChild
+            Dim ActiveCalc As calcform = Me.ActiveMdiChild
 
             ' With no active child the sub returns quietly. No file is created and no message is
             ' shown.
-            If calcform_ Is Nothing Then Exit Sub
+            If ActiveCalc Is Nothing Then Exit Sub
 
             ' This runs before the writer exists, so if it throws, the target file is neither
             ' created nor truncated.
-            calcform_.StoreAllUnitFields()   ''Store all unit fields 
+            ActiveCalc.StoreAllUnitFields()   ''Store all unit fields 
 
             'Start XML file 
 
@@ -51,7 +51,7 @@ Partial Public Class mainform
             ' Replace removes the standard spec text from the toolbar label and keeps only the
             ' rest. If that text is absent, the label is stored unchanged.
             writeelement(writer, "Spec_Title", Replace(CustNameLbl.Text, SpecificationTexts.StandardSpecNumText, String.Empty), String.Empty)
-            writeelement(writer, "Part_Number", calcform_.HitranPartNum, String.Empty)
+            writeelement(writer, "Part_Number", ActiveCalc.HitranPartNum, String.Empty)
             writeelement(writer, "Tube_Spec", Replace(CustNumberLbl.Text, SpecificationTexts.StandardTubeSpecText, String.Empty), String.Empty)
             writeelement(writer, "Material_Required", cf.MaterialRequired, String.Empty)
             ' Each WriteEndElement closes the most recently opened element. The start and end
@@ -140,7 +140,7 @@ Partial Public Class mainform
 
             'write proceess option tab 
             writer.WriteStartElement("Process_Options")
-            writeelement(writer, "Process_Option_Selection", calcform_.UnitsPerCalc, String.Empty)
+            writeelement(writer, "Process_Option_Selection", ActiveCalc.UnitsPerCalc, String.Empty)
             ' This element is always written empty, so the Process_Options structure stays the
             ' same shape in every file.
             writer.WriteStartElement("ProcessOptions_Inputs")
@@ -148,7 +148,7 @@ Partial Public Class mainform
             writer.WriteStartElement("Process_Option_Combinations")
             'program control is Tube_Wall_Viscosity_At_Wall
 
-            If calcform_.ProcessOptWalltempProgramSet = True Then 'then wall temp is prog controlled 
+            If ActiveCalc.ProcessOptWalltempProgramSet = True Then 'then wall temp is prog controlled 
                 'which way is prog controled
 
                 writeelement(writer, "Cal_Option_Type_1_Calculated", "Inlet_Wall_Temp_programed", String.Empty)
@@ -165,7 +165,7 @@ Partial Public Class mainform
             ' The child element names are the same as in Process_Option_Combinations. Only the
             ' parent name and the flag PropOptWallViscoProgramset tell the two blocks apart.
             writer.WriteStartElement("Process_Option_Combinations_2")
-            If calcform_.PropOptWallViscoProgramset = True Then 'then wall temp is viscositity prog controlled 
+            If ActiveCalc.PropOptWallViscoProgramset = True Then 'then wall temp is viscositity prog controlled 
                 writeelement(writer, "Cal_Option_Type_1_Calculated", "Inlet_Wall_Temp_programed", String.Empty)
                 writeelement(writer, "Cal_Option_Type_1_ProgramSet", "Tube_Wall_Viscosity_At_Wall", String.Empty)
             Else
@@ -176,7 +176,7 @@ Partial Public Class mainform
 
             ' Exactly one control option is written. If wallTempProgSetOpt is not checked, the option is
             ' always the viscosity one.
-            If calcform_.wallTempProgSetOpt.Checked = True Then
+            If ActiveCalc.wallTempProgSetOpt.Checked = True Then
                 writeelement(writer, "Wall_Temp_Calc_Control_OptionType", "Inlet_Wall_Temp_programed", String.Empty)
             Else
                 writeelement(writer, "Wall_Temp_Calc_Control_OptionType", "Tube_Wall_Viscosity_At_Wall", String.Empty)

@@ -11,7 +11,7 @@ Partial Public Class mainform
     ''' skipped. A numeric line that fails IsNumeric leaves the form's prior value unchanged. Any
     ''' exception shows a message, and fields set before the failing line stay set.
     ''' </summary>
-    Private Sub ReadInputFileIntoForm(ByVal file2read As String, ByVal calcForm_a As calcform)
+    Private Sub ReadInputFileIntoForm(ByVal file2read As String, ByVal TargetCalc As calcform)
         Dim goalflowrate As Single
         Dim fs As FileStream = Nothing
         Dim sr As StreamReader = Nothing
@@ -29,224 +29,224 @@ Partial Public Class mainform
                     Case 1
                         Select Case linetext
                             Case StringTable.qa(-1645744455)
-                                calcForm_a.UnitsPerCalc = StringTable.qa(-1645763389)
+                                TargetCalc.UnitsPerCalc = StringTable.qa(-1645763389)
                             Case StringTable.qa(-1645743340)
-                                calcForm_a.UnitsPerCalc = StringTable.qa(-1645751849)
+                                TargetCalc.UnitsPerCalc = StringTable.qa(-1645751849)
                             Case StringTable.qa(-1645746084)
-                                calcForm_a.UnitsPerCalc = StringTable.qa(-1645751842)
+                                TargetCalc.UnitsPerCalc = StringTable.qa(-1645751842)
                         End Select
-                        calcForm_a.InitializeDefaultUnits()
+                        TargetCalc.InitializeDefaultUnits()
                     Case 2
-                        calcForm_a.CaseDescription = linetext
+                        TargetCalc.CaseDescription = linetext
                     Case 14
-                        calcForm_a.FlowDirectionFirstPass = linetext
+                        TargetCalc.FlowDirectionFirstPass = linetext
                     Case 20
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.NumShellsParallel = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
+                            TargetCalc.NumShellsParallel = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
                         End If
                     Case 21
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.NumShellsSeries = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
+                            TargetCalc.NumShellsSeries = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
                         End If
                     Case 39
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.NumTubePassesBundle = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
+                            TargetCalc.NumTubePassesBundle = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
                         End If
                     Case 40
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.TubeOD = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.TubeOD = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 41
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.WallThickness = CType(Utilities.LocalizeDecimalSeparator(CType((calcForm_a.TubeOD - CType(linetext, Single)) / 2, String)), Single)
+                            TargetCalc.WallThickness = CType(Utilities.LocalizeDecimalSeparator(CType((TargetCalc.TubeOD - CType(linetext, Single)) / 2, String)), Single)
                         End If
                     Case 43
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.TubePitch = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.TubePitch = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 46
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.TotalTubesBundle = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
+                            TargetCalc.TotalTubesBundle = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
                         End If
                     Case 53
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.TubeLength = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.TubeLength = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 68
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.TotalFlowRate = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.TotalFlowRate = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 98
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.DensityInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.DensityInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 100
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.SpecificHeatInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.SpecificHeatInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 102
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.FluidViscosityInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.FluidViscosityInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 104
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.ConductivityInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.ConductivityInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 114
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.DensityOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.DensityOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 116
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.SpecificHeatOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.SpecificHeatOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 118
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.FluidViscosityOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.FluidViscosityOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 120
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.ConductivityOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.ConductivityOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 136
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.PDTotaltubePlainImported = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.PDTotaltubePlainImported = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 142
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.AllowTubesidePresDrop = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.AllowTubesidePresDrop = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 150
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.InletTempShellside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.InletTempShellside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 151
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.OutletTempShellside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.OutletTempShellside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 152
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.InletTempTubeside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.InletTempTubeside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 153
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.OutletTempTubeside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.OutletTempTubeside = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 166
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.ShellsideHTC = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.ShellsideHTC = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 168
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.TubesideHTC = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.TubesideHTC = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 171
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.FoulingResistShell = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.FoulingResistShell = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 173
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.FoulingResistTube = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.FoulingResistTube = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 175
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.TubeWallResistance = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.TubeWallResistance = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 223
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.AreaRatioFinBare = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.AreaRatioFinBare = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 241
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.FinEfficiency = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.FinEfficiency = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 277
-                        calcForm_a.FluidName = linetext
+                        TargetCalc.FluidName = linetext
                     Case 439
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.UnheatedUnfinnedLength = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.UnheatedUnfinnedLength = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 440
-                        calcForm_a.AppNameOutput = linetext
+                        TargetCalc.AppNameOutput = linetext
                     Case 488
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.UnitType = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
+                            TargetCalc.UnitType = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
                         End If
                     Case 489
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.NoBundlesinBay = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
+                            TargetCalc.NoBundlesinBay = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
                         End If
                     Case 490
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.NoBaysinParallel = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
+                            TargetCalc.NoBaysinParallel = CType(Utilities.LocalizeDecimalSeparator(linetext), Integer)
                         End If
                     Case 501
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.FluidViscoWallInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.FluidViscoWallInlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 502
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.FluidViscoWallOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.FluidViscoWallOutlet = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 503
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.InletWallTemp = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.InletWallTemp = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 504
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.OutletTempWall = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.OutletTempWall = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
                     Case 510
                         If IsNumeric(linetext) = True Then
-                            calcForm_a.NozzlePresDrop = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
+                            TargetCalc.NozzlePresDrop = CType(Utilities.LocalizeDecimalSeparator(linetext), Single)
                         End If
 
                     Case 526
-                        calcForm_a.JobRunNumber = linetext
+                        TargetCalc.JobRunNumber = linetext
                     Case 527
-                        calcForm_a.ItemNumber = linetext
+                        TargetCalc.ItemNumber = linetext
                     Case 528
-                        calcForm_a.RemarksSpec = linetext
+                        TargetCalc.RemarksSpec = linetext
                     Case 530
-                        calcForm_a.GeometryOptTubeside = CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
+                        TargetCalc.GeometryOptTubeside = CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
                     Case 531
-                        calcForm_a.GeometryOptTubeside = Not CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
+                        TargetCalc.GeometryOptTubeside = Not CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
                     Case 532
-                        calcForm_a.ProcessOptWalltempProgramSet = CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
+                        TargetCalc.ProcessOptWalltempProgramSet = CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
                     Case 533
-                        calcForm_a.ProcessOptWalltempProgramSet = Not CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
+                        TargetCalc.ProcessOptWalltempProgramSet = Not CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
                     Case 534
-                        calcForm_a.PropOptWallViscoProgramset = CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
+                        TargetCalc.PropOptWallViscoProgramset = CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
                     Case 535
-                        calcForm_a.PropOptWallViscoProgramset = Not CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
+                        TargetCalc.PropOptWallViscoProgramset = Not CType(linetext.Replace(StringTable.qa(-1645743348), String.Empty), Boolean)
                     Case 540
-                        calcForm_a.HitranPartNum = linetext
+                        TargetCalc.HitranPartNum = linetext
                 End Select
             End While
 
 
-            Select Case calcForm_a.UnitType
+            Select Case TargetCalc.UnitType
                 Case 0
                     ' The count is forced to at least 1 so the division below never uses zero or a
                     ' negative divisor. The corrected count is also written back to the form.
-                    If calcForm_a.NumShellsParallel < 1 Then calcForm_a.NumShellsParallel = 1
+                    If TargetCalc.NumShellsParallel < 1 Then TargetCalc.NumShellsParallel = 1
                     ' Example: a total of 100 with 4 shells in parallel gives 25 per shell.
-                    goalflowrate = CType(calcForm_a.TotalFlowRate / CType(calcForm_a.NumShellsParallel, Single), Single)
+                    goalflowrate = CType(TargetCalc.TotalFlowRate / CType(TargetCalc.NumShellsParallel, Single), Single)
                 Case 1 To 2
                     ' Unit types 1-2 only get a warning. goalflowrate is not set for them.
                     MessageBox.Show(StringTable.qa(-1645743356), StringTable.qa(-1645762597), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Case 11 To 13
-                    If calcForm_a.NoBundlesinBay < 1 Then calcForm_a.NoBundlesinBay = 1
-                    If calcForm_a.NoBaysinParallel < 1 Then calcForm_a.NoBaysinParallel = 1
+                    If TargetCalc.NoBundlesinBay < 1 Then TargetCalc.NoBundlesinBay = 1
+                    If TargetCalc.NoBaysinParallel < 1 Then TargetCalc.NoBaysinParallel = 1
 
                     ' Example: a total of 120 with 2 bundles per bay and 3 bays gives 120 / (2 *
                     ' 3) = 20 per bundle.
-                    goalflowrate = CType(calcForm_a.TotalFlowRate / (calcForm_a.NoBundlesinBay * calcForm_a.NoBaysinParallel), Single)
+                    goalflowrate = CType(TargetCalc.TotalFlowRate / (TargetCalc.NoBundlesinBay * TargetCalc.NoBaysinParallel), Single)
             End Select
 
             ' TotalFlowRate is replaced by the per-shell or per-bundle share. For unit types 1-2
             ' or any unlisted type, goalflowrate is still 0, so the stored flow becomes 0.
-            calcForm_a.TotalFlowRate = goalflowrate
+            TargetCalc.TotalFlowRate = goalflowrate
 
             fs.Close()
             sr.Close()
@@ -267,24 +267,24 @@ Partial Public Class mainform
     End Sub
     Private Sub ExportActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExportReportToolStripMenuItem.Click
         ' ActiveMdiChild is Nothing when no child window is open, and then nothing is exported.
-        Dim calcForm_a As calcform = CType(Me.ActiveMdiChild, calcform)
-        If calcForm_a IsNot Nothing Then
-            calcForm_a.ExportReport()
-            calcForm_a = Nothing
+        Dim TargetCalc As calcform = CType(Me.ActiveMdiChild, calcform)
+        If TargetCalc IsNot Nothing Then
+            TargetCalc.ExportReport()
+            TargetCalc = Nothing
         End If
     End Sub
 
     Private Sub PrintActiveReport(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintReportToolStripMenuItem.Click
         ' With no active child window, the print request does nothing.
-        Dim calcform_a As calcform = CType(Me.ActiveMdiChild, calcform)
-        If calcform_a IsNot Nothing Then
-            calcform_a.PrintReport()
-            calcform_a = Nothing
+        Dim TargetCalc As calcform = CType(Me.ActiveMdiChild, calcform)
+        If TargetCalc IsNot Nothing Then
+            TargetCalc.PrintReport()
+            TargetCalc = Nothing
         End If
     End Sub
 
     Private Sub OpenHitFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles HTRIXchangerToolStripMenuItem.Click
-        Dim calcform_a As calcform
+        Dim TargetCalc As calcform
         Try
             ' An empty server name creates the object on the local machine. If creation fails, the
             ' Catch shows a message and no file dialog opens.
@@ -299,16 +299,16 @@ Partial Public Class mainform
                 ' NewCalculationForm must run first, because the next line takes the active MDI
                 ' child as the form to fill.
                 NewCalculationForm()
-                calcform_a = CType(Me.ActiveMdiChild, calcform)
+                TargetCalc = CType(Me.ActiveMdiChild, calcform)
                 ' The name is upper-cased before Replace, whose default comparison is
                 ' case-sensitive, so the match does not depend on the case of the chosen path.
-                calcform_a.SavedFilename = Replace(UCase(openfile_dialog.FileName), StringTable.qa(-1645743115), StringTable.qa(-1645743135))
-                FileOpen_HTRI_htri_file_import(calcform_a, openfile_dialog.FileName)
-                calcform_a.RetrieveFieldsUnits_OldHITFile()
+                TargetCalc.SavedFilename = Replace(UCase(openfile_dialog.FileName), StringTable.qa(-1645743115), StringTable.qa(-1645743135))
+                FileOpen_HTRI_htri_file_import(TargetCalc, openfile_dialog.FileName)
+                TargetCalc.RetrieveFieldsUnits_OldHITFile()
                 ' The imported data has no saved file of its own yet, so the form is flagged as
                 ' unsaved and changed.
-                calcform_a.SavedYet = False
-                calcform_a.ChangesMadeSinceSaved = True
+                TargetCalc.SavedYet = False
+                TargetCalc.ChangesMadeSinceSaved = True
                 Me.Cursor = Cursors.Default
 
             End If
@@ -322,7 +322,7 @@ Partial Public Class mainform
         ' The COM reference is dropped before GC.Collect so the collection can release it.
         _caseFileReader = Nothing
         _readerCase = Nothing
-        calcform_a = Nothing
+        TargetCalc = Nothing
         GC.Collect()
     End Sub
 #End Region
