@@ -358,7 +358,7 @@ Partial Public Class calcform
 
     Private Function ValidateInputs() As Boolean
         Dim failure As Boolean = False
-        Dim shellidlower, ODmin, ODmax As Single
+        Dim tubeBore, ODmin, ODmax As Single
 
         ' A failed check only sets the flag and the remaining checks still run, so every invalid
         ' control on this page gets its error provider mark at once instead of only the first one.
@@ -374,14 +374,14 @@ Partial Public Class calcform
         ' This is the bore, taken as outside diameter minus two walls. For example, 25.4 - 2 *
         ' 2.11 = 21.18. It uses the stored TubeOD and WallThickness fields, not the text currently
         ' in the boxes, so it reflects the last values written to those fields.
-        shellidlower = TubeOD - 2 * WallThickness
+        tubeBore = TubeOD - 2 * WallThickness
         ' This goes through the same millimetre-to-label conversion as the OD limits above, so the
         ' bore is handed to the range check along with them.
-        shellidlower = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(TubeODUnitsLbl.Text), shellidlower, UnitConversion.UnitKind.ShortLength)
+        tubeBore = UnitConversion.ConvertUnitValueFromName(UnitConversion.UnitCodeToName(UnitConversion.UnitCode.Millimeter), UnitConversion.ParseUnitCode(TubeODUnitsLbl.Text), tubeBore, UnitConversion.UnitKind.ShortLength)
 
         ' This must come after the bore and both limits are computed, because all three are passed
         ' into this single range check.
-        If Not Utilities.ValidateRange(TubeODTxt, shellidlower, ODmin, ODmax, TubeODUnitsLbl.Text, ErrorProvider1) Then failure = True
+        If Not Utilities.ValidateRange(TubeODTxt, tubeBore, ODmin, ODmax, TubeODUnitsLbl.Text, ErrorProvider1) Then failure = True
 
         If Not Utilities.ValidateAboveZero(WallThicknessTxt, ErrorProvider1) Then failure = True
         ' The thickness is checked both for being above zero and for being numeric. The results
