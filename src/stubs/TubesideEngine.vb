@@ -220,12 +220,12 @@ Public Class TubesideEngine
     End Sub
 
     ''' <summary>
-    ''' Viscosity at the mean temperature, with ln μ linear in 1/T through the two given values.
+    ''' Viscosity at the mean temperature, with ln μ linear in 1/T through the two given values
+    ''' (Utilities.CalculateLogRatio, as the window's report takes it).
     ''' </summary>
     Private Shared Function MeanViscosity(ByVal inlet As Double, ByVal outlet As Double, ByVal inletTemp As Double, ByVal outletTemp As Double) As Double
         If inletTemp = outletTemp Then Return Math.Sqrt(inlet * outlet)
-        Dim share As Double = (1 / ((inletTemp + outletTemp) / 2 + 273.15) - 1 / (inletTemp + 273.15)) / (1 / (outletTemp + 273.15) - 1 / (inletTemp + 273.15))
-        Return inlet * (outlet / inlet) ^ share
+        Return Utilities.CalculateLogRatio(inlet, outlet, inletTemp, outletTemp, (inletTemp + outletTemp) / 2)
     End Function
 
     ''' <summary>
